@@ -1,0 +1,19 @@
+''' <summary>
+''' 数値判定処理クラスを提供します。
+''' </summary>
+Public NotInheritable Class Validation01 
+
+    Public Shared Function IsNumeric(ByVal stTarget As String) As Boolean
+
+        Return Double.TryParse(stTarget, Globalization.NumberStyles.Any, Nothing, 0.0#)
+
+    End Function
+
+    Public Shared Function IsNumeric(ByVal oTarget As Object) As Boolean
+
+        ' A Nothing argument throws on ToString here instead of returning False.
+        Return IsNumeric(oTarget.ToString)
+
+    End Function
+
+End Class

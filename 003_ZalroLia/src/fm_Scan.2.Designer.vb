@@ -1,0 +1,65 @@
+Partial Class fm_Scan
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Combo1 As System.Windows.Forms.ComboBox
+    Public WithEvents B_スキャナー選択 As System.Windows.Forms.Button
+    Public WithEvents B_スキャナー取込 As System.Windows.Forms.Button
+    Friend WithEvents ImageKit1 As AxIMAGEKIT7Lib.AxImageKit
+    Public WithEvents B_閉じる As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents B_説明 As System.Windows.Forms.Button
+    Friend WithEvents 画像編集_CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents 画像サイズTextBox As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents B_説明複写 As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Txt検索状況 As System.Windows.Forms.TextBox
+    Friend WithEvents 保管場所 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt保管フォルダ As System.Windows.Forms.TextBox
+    Friend WithEvents Txt画像サイズ As System.Windows.Forms.TextBox
+    Friend WithEvents Txt画像縦横 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtグループ As System.Windows.Forms.TextBox
+    Friend WithEvents TxtアイコンID As System.Windows.Forms.TextBox
+    Friend WithEvents Chk画像削除 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk画像編集 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chkスキャナー取り込み区分 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Txt追番 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl追番 As System.Windows.Forms.Label
+    Friend WithEvents Chk分類05 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk分類04 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk分類03 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk分類02 As System.Windows.Forms.CheckBox
+    Friend WithEvents Cmb分類名05 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb分類名04 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb分類名03 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb分類名02 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents B_複写 As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Txt備考 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtデータ管理ID As System.Windows.Forms.TextBox
+    Friend WithEvents Txt説明 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt保管場所 As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb分類名01 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmbデータ種類 As System.Windows.Forms.ComboBox
+    Friend WithEvents B_クリアー内容 As System.Windows.Forms.Button
+    Friend WithEvents B_登録 As System.Windows.Forms.Button
+    Friend WithEvents lbl説明 As System.Windows.Forms.Label
+    Friend WithEvents lbl保管場所 As System.Windows.Forms.Label
+    Friend WithEvents B_登録解除 As System.Windows.Forms.Button
+    Friend WithEvents Chk備考 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chkデータ種類 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk分類01 As System.Windows.Forms.CheckBox
+    Friend WithEvents B_分類01選択 As System.Windows.Forms.Button
+    Friend WithEvents B_分類02選択 As System.Windows.Forms.Button
+    Friend WithEvents B_分類03選択 As System.Windows.Forms.Button
+    Friend WithEvents B_分類04選択 As System.Windows.Forms.Button
+    Friend WithEvents B_分類05選択 As System.Windows.Forms.Button
+    Friend WithEvents B_データ種類選択 As System.Windows.Forms.Button
+    Friend WithEvents B_画像編集 As System.Windows.Forms.Button
+
+End Class

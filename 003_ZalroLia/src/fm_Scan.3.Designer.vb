@@ -1,0 +1,4 @@
+Partial Class fm_Scan
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,396 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class fm_Scan_並び替え
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(fm_Scan_並び替え))
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.ImageList1_L = New System.Windows.Forms.ImageList(Me.components)
+        Me.B_説明 = New System.Windows.Forms.Button()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.B_登録 = New System.Windows.Forms.Button()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.No = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.説明 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.B_閉じる = New System.Windows.Forms.Button()
+        Me.Chk操作順連続表示 = New System.Windows.Forms.CheckBox()
+        Me.lblヘルプ10 = New System.Windows.Forms.Label()
+        Me.lblヘルプ09 = New System.Windows.Forms.Label()
+        Me.lblヘルプ08 = New System.Windows.Forms.Label()
+        Me.lblヘルプ07 = New System.Windows.Forms.Label()
+        Me.lblヘルプ06 = New System.Windows.Forms.Label()
+        Me.lblヘルプ05 = New System.Windows.Forms.Label()
+        Me.lblヘルプ04 = New System.Windows.Forms.Label()
+        Me.lblヘルプ03 = New System.Windows.Forms.Label()
+        Me.lblヘルプ02 = New System.Windows.Forms.Label()
+        Me.lblヘルプ01 = New System.Windows.Forms.Label()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.ListView2 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.B_追加 = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(18, 18)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'ImageList1_L
+        '
+        Me.ImageList1_L.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1_L.ImageSize = New System.Drawing.Size(36, 36)
+        Me.ImageList1_L.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'B_説明
+        '
+        Me.B_説明.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.B_説明.ForeColor = System.Drawing.Color.Olive
+        Me.B_説明.Location = New System.Drawing.Point(663, 9)
+        Me.B_説明.Name = "B_説明"
+        Me.B_説明.Size = New System.Drawing.Size(59, 32)
+        Me.B_説明.TabIndex = 192
+        Me.B_説明.TabStop = False
+        Me.B_説明.Text = "説明"
+        Me.B_説明.UseVisualStyleBackColor = True
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Black
+        Me.Label2.Location = New System.Drawing.Point(3, 33)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(618, 16)
+        Me.Label2.TabIndex = 191
+        Me.Label2.Text = "項目の見出しをクリックすると昇順、降順に並び替えることが出来ます。"
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Location = New System.Drawing.Point(3, 9)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(618, 16)
+        Me.Label1.TabIndex = 190
+        Me.Label1.Text = "対象データをクリックすると、画面上に詳細情報が表示され、編集・削除入力をする" & _
+    "ことが出来ます。"
+        '
+        'B_登録
+        '
+        Me.B_登録.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.B_登録.ForeColor = System.Drawing.Color.Black
+        Me.B_登録.Location = New System.Drawing.Point(333, 135)
+        Me.B_登録.Name = "B_登録"
+        Me.B_登録.Size = New System.Drawing.Size(72, 32)
+        Me.B_登録.TabIndex = 72
+        Me.B_登録.TabStop = False
+        Me.B_登録.Text = "登録"
+        Me.B_登録.UseVisualStyleBackColor = True
+        '
+        'ListView1
+        '
+        Me.ListView1.BackColor = System.Drawing.Color.LightCyan
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.No, Me.説明})
+        Me.ListView1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ListView1.ForeColor = System.Drawing.Color.Black
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.GridLines = True
+        Me.ListView1.LargeImageList = Me.ImageList1_L
+        Me.ListView1.Location = New System.Drawing.Point(3, 57)
+        Me.ListView1.MultiSelect = False
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(315, 208)
+        Me.ListView1.SmallImageList = Me.ImageList1
+        Me.ListView1.TabIndex = 188
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        '
+        'No
+        '
+        Me.No.Text = "ID"
+        '
+        '説明
+        '
+        Me.説明.Text = "説明"
+        Me.説明.Width = 250
+        '
+        'B_閉じる
+        '
+        Me.B_閉じる.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.B_閉じる.ForeColor = System.Drawing.Color.Black
+        Me.B_閉じる.Location = New System.Drawing.Point(722, 9)
+        Me.B_閉じる.Name = "B_閉じる"
+        Me.B_閉じる.Size = New System.Drawing.Size(59, 32)
+        Me.B_閉じる.TabIndex = 187
+        Me.B_閉じる.TabStop = False
+        Me.B_閉じる.Text = "閉じる"
+        Me.B_閉じる.UseVisualStyleBackColor = True
+        '
+        'Chk操作順連続表示
+        '
+        Me.Chk操作順連続表示.ForeColor = System.Drawing.Color.Black
+        Me.Chk操作順連続表示.Location = New System.Drawing.Point(547, 12)
+        Me.Chk操作順連続表示.Name = "Chk操作順連続表示"
+        Me.Chk操作順連続表示.Size = New System.Drawing.Size(111, 29)
+        Me.Chk操作順連続表示.TabIndex = 221
+        Me.Chk操作順連続表示.TabStop = False
+        Me.Chk操作順連続表示.Text = "操作順連続表示"
+        Me.Chk操作順連続表示.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Chk操作順連続表示.UseVisualStyleBackColor = True
+        '
+        'lblヘルプ10
+        '
+        Me.lblヘルプ10.AutoSize = True
+        Me.lblヘルプ10.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ10.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ10.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ10.Name = "lblヘルプ10"
+        Me.lblヘルプ10.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ10.TabIndex = 251
+        Me.lblヘルプ10.Text = "ヘルプ10"
+        Me.lblヘルプ10.Visible = False
+        '
+        'lblヘルプ09
+        '
+        Me.lblヘルプ09.AutoSize = True
+        Me.lblヘルプ09.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ09.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ09.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ09.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ09.Name = "lblヘルプ09"
+        Me.lblヘルプ09.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ09.TabIndex = 250
+        Me.lblヘルプ09.Text = "ヘルプ09"
+        Me.lblヘルプ09.Visible = False
+        '
+        'lblヘルプ08
+        '
+        Me.lblヘルプ08.AutoSize = True
+        Me.lblヘルプ08.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ08.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ08.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ08.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ08.Name = "lblヘルプ08"
+        Me.lblヘルプ08.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ08.TabIndex = 249
+        Me.lblヘルプ08.Text = "ヘルプ08"
+        Me.lblヘルプ08.Visible = False
+        '
+        'lblヘルプ07
+        '
+        Me.lblヘルプ07.AutoSize = True
+        Me.lblヘルプ07.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ07.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ07.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ07.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ07.Name = "lblヘルプ07"
+        Me.lblヘルプ07.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ07.TabIndex = 248
+        Me.lblヘルプ07.Text = "ヘルプ07"
+        Me.lblヘルプ07.Visible = False
+        '
+        'lblヘルプ06
+        '
+        Me.lblヘルプ06.AutoSize = True
+        Me.lblヘルプ06.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ06.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ06.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ06.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ06.Name = "lblヘルプ06"
+        Me.lblヘルプ06.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ06.TabIndex = 247
+        Me.lblヘルプ06.Text = "ヘルプ06"
+        Me.lblヘルプ06.Visible = False
+        '
+        'lblヘルプ05
+        '
+        Me.lblヘルプ05.AutoSize = True
+        Me.lblヘルプ05.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ05.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ05.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ05.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ05.Name = "lblヘルプ05"
+        Me.lblヘルプ05.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ05.TabIndex = 246
+        Me.lblヘルプ05.Text = "ヘルプ05"
+        Me.lblヘルプ05.Visible = False
+        '
+        'lblヘルプ04
+        '
+        Me.lblヘルプ04.AutoSize = True
+        Me.lblヘルプ04.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ04.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ04.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ04.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ04.Name = "lblヘルプ04"
+        Me.lblヘルプ04.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ04.TabIndex = 245
+        Me.lblヘルプ04.Text = "ヘルプ04"
+        Me.lblヘルプ04.Visible = False
+        '
+        'lblヘルプ03
+        '
+        Me.lblヘルプ03.AutoSize = True
+        Me.lblヘルプ03.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ03.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ03.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ03.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ03.Name = "lblヘルプ03"
+        Me.lblヘルプ03.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ03.TabIndex = 244
+        Me.lblヘルプ03.Text = "ヘルプ03"
+        Me.lblヘルプ03.Visible = False
+        '
+        'lblヘルプ02
+        '
+        Me.lblヘルプ02.AutoSize = True
+        Me.lblヘルプ02.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ02.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ02.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ02.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ02.Name = "lblヘルプ02"
+        Me.lblヘルプ02.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ02.TabIndex = 243
+        Me.lblヘルプ02.Text = "ヘルプ02"
+        Me.lblヘルプ02.Visible = False
+        '
+        'lblヘルプ01
+        '
+        Me.lblヘルプ01.AutoSize = True
+        Me.lblヘルプ01.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblヘルプ01.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblヘルプ01.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.lblヘルプ01.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblヘルプ01.Location = New System.Drawing.Point(548, 30)
+        Me.lblヘルプ01.Name = "lblヘルプ01"
+        Me.lblヘルプ01.Size = New System.Drawing.Size(73, 17)
+        Me.lblヘルプ01.TabIndex = 242
+        Me.lblヘルプ01.Text = "ヘルプ01"
+        Me.lblヘルプ01.Visible = False
+        '
+        'Timer1
+        '
+        Me.Timer1.Enabled = True
+        '
+        'ListView2
+        '
+        Me.ListView2.BackColor = System.Drawing.Color.LightCyan
+        Me.ListView2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
+        Me.ListView2.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ListView2.ForeColor = System.Drawing.Color.Black
+        Me.ListView2.FullRowSelect = True
+        Me.ListView2.GridLines = True
+        Me.ListView2.LargeImageList = Me.ImageList1_L
+        Me.ListView2.Location = New System.Drawing.Point(3, 310)
+        Me.ListView2.MultiSelect = False
+        Me.ListView2.Name = "ListView2"
+        Me.ListView2.Size = New System.Drawing.Size(315, 208)
+        Me.ListView2.SmallImageList = Me.ImageList1
+        Me.ListView2.TabIndex = 252
+        Me.ListView2.UseCompatibleStateImageBehavior = False
+        Me.ListView2.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "ID"
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "説明"
+        Me.ColumnHeader2.Width = 250
+        '
+        'B_追加
+        '
+        Me.B_追加.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.B_追加.ForeColor = System.Drawing.Color.Black
+        Me.B_追加.Location = New System.Drawing.Point(102, 271)
+        Me.B_追加.Name = "B_追加"
+        Me.B_追加.Size = New System.Drawing.Size(72, 32)
+        Me.B_追加.TabIndex = 253
+        Me.B_追加.TabStop = False
+        Me.B_追加.Text = "↓追加"
+        Me.B_追加.UseVisualStyleBackColor = True
+        '
+        'fm_Scan_並び替え
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.ClientSize = New System.Drawing.Size(884, 522)
+        Me.Controls.Add(Me.B_追加)
+        Me.Controls.Add(Me.ListView2)
+        Me.Controls.Add(Me.lblヘルプ10)
+        Me.Controls.Add(Me.B_登録)
+        Me.Controls.Add(Me.lblヘルプ09)
+        Me.Controls.Add(Me.lblヘルプ08)
+        Me.Controls.Add(Me.lblヘルプ07)
+        Me.Controls.Add(Me.lblヘルプ06)
+        Me.Controls.Add(Me.lblヘルプ05)
+        Me.Controls.Add(Me.lblヘルプ04)
+        Me.Controls.Add(Me.lblヘルプ03)
+        Me.Controls.Add(Me.lblヘルプ02)
+        Me.Controls.Add(Me.lblヘルプ01)
+        Me.Controls.Add(Me.Chk操作順連続表示)
+        Me.Controls.Add(Me.B_説明)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.ListView1)
+        Me.Controls.Add(Me.B_閉じる)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "fm_Scan_並び替え"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Scan_並び替え"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList1_L As System.Windows.Forms.ImageList
+    Friend WithEvents B_説明 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents B_登録 As System.Windows.Forms.Button
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents No As System.Windows.Forms.ColumnHeader
+    Friend WithEvents 説明 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents B_閉じる As System.Windows.Forms.Button
+    Friend WithEvents Chk操作順連続表示 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblヘルプ10 As Label
+    Friend WithEvents lblヘルプ09 As Label
+    Friend WithEvents lblヘルプ08 As Label
+    Friend WithEvents lblヘルプ07 As Label
+    Friend WithEvents lblヘルプ06 As Label
+    Friend WithEvents lblヘルプ05 As Label
+    Friend WithEvents lblヘルプ04 As Label
+    Friend WithEvents lblヘルプ03 As Label
+    Friend WithEvents lblヘルプ02 As Label
+    Friend WithEvents lblヘルプ01 As Label
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents ListView2 As ListView
+    Friend WithEvents ColumnHeader1 As ColumnHeader
+    Friend WithEvents ColumnHeader2 As ColumnHeader
+    Friend WithEvents B_追加 As Button
+End Class

@@ -1,0 +1,49 @@
+Imports Microsoft.Reporting.WinForms
+Module MD_レポート
+
+    '*== GS_用紙サイズ設定 : ReportPageSetup ===================================================================
+    Public Sub GS_用紙サイズ設定(ByVal L_ReportViewer1 As Object, ByVal L_用紙サイズ As String, ByVal L_印刷方向 As String)
+        Try
+            Dim L_Set As String
+            L_Set = "無し"
+
+            With L_ReportViewer1.PrinterSettings
+                For Each ps As System.Drawing.Printing.PaperSize In .PaperSizes
+                    Select Case True
+                        ' Select Case True runs only the first true branch, so papers whose name
+                        ' starts with "A3 ﾉ" are skipped even if their first two characters match
+                        ' L_用紙サイズ.
+                        Case Mid(ps.PaperName, 1, 4) = "A3 ﾉ"
+                        Case Mid(ps.PaperName, 1, 2) = L_用紙サイズ
+                            ' There is no Exit For, so when several papers match, the last one in
+                            ' PaperSizes is kept.
+                            .DefaultPageSettings.PaperSize = ps
+                            L_Set = "有り"
+                    End Select
+                Next
+            End With
+
+            ' A missing size is only reported; orientation and margins are still applied.
+            If L_Set = "無し" Then
+                MD_基本.GS_ERRMSG("", L_用紙サイズ & "用紙に印刷出来ません。手動で操作願います。")
+            End If
+
+            If L_印刷方向 = "横" Then
+                L_ReportViewer1.PrinterSettings.DefaultPageSettings.Landscape = True
+            Else
+                L_ReportViewer1.PrinterSettings.DefaultPageSettings.Landscape = False
+            End If
+
+            ' Margins are in hundredths of an inch, so 20 gives 0.2 inch.
+            L_ReportViewer1.PrinterSettings.DefaultPageSettings.Margins.Left = 20
+            L_ReportViewer1.PrinterSettings.DefaultPageSettings.Margins.Top = 20
+            L_ReportViewer1.PrinterSettings.DefaultPageSettings.Margins.Right = 0
+            L_ReportViewer1.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
+            L_ReportViewer1.SetPageSettings(L_ReportViewer1.PrinterSettings.DefaultPageSettings)
+        Catch ex As Exception
+            GS_Cursors_Default()
+            MessageBox.Show(ex.Message, "GS_用紙サイズ設定", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+End Module
