@@ -9,7 +9,7 @@ using System.Runtime.InteropServices;
 /// <guid>{77F478DE-EB36-4636-AF7F-1817DCC8177C}</guid>
 [ComImport, Guid("77F478DE-EB36-4636-AF7F-1817DCC8177C"), TypeLibType(TypeLibTypeFlags.FCanCreate)]
 [ClassInterface(ClassInterfaceType.None), ComSourceInterfaces("IMAGEKIT7Lib._IImageKitEvents\0\0")]
-public class ImageKitClass : IImageKit, ImageKit, _IImageKitEvents_Event
+public partial class ImageKitClass : IImageKit, ImageKit, _IImageKitEvents_Event
 {
     [MethodImpl(MethodImplOptions.InternalCall), SpecialName]
     [DispId(-523)]

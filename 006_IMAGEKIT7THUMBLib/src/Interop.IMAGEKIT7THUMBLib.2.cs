@@ -120,7 +120,7 @@ namespace IMAGEKIT7THUMBLib
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("IMAGEKIT7THUMBLib._IImageKitThumbEvents\0\0")]
 	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
-	public class ImageKitThumbClass : IImageKitThumb, ImageKitThumb, _IImageKitThumbEvents_Event
+	public partial class ImageKitThumbClass : IImageKitThumb, ImageKitThumb, _IImageKitThumbEvents_Event
 	{
 		/// <summary>
 		/// The members on this class must keep the same DispIds as IImageKitThumb, because

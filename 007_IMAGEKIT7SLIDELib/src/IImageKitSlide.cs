@@ -80,5 +80,27 @@ namespace IMAGEKIT7SLIDELib {
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(9)]
         void Clear();
+        
+        // The properties that AxImageKitSlide (002) reads and sets, with its DispIds.
+        [DispId(-501)] uint BackColor { get; set; }
+        [DispId(-503)] uint BorderColor { get; set; }
+        [DispId(-519)] bool BorderVisible { get; set; }
+        [DispId(-520)] AppearanceConstants Appearance { get; set; }
+        [DispId(-514)] bool Enabled { get; set; }
+        [DispId(20)] SlideFileReadWayConstants FileReadWay { get; set; }
+        [DispId(21)] string SlideFileName { get; set; }
+        [DispId(22)] string FilePath { get; set; }
+        [DispId(23)] string FileExt { get; set; }
+        [DispId(24)] int IntervalTime { get; set; }
+        [DispId(25)] bool Endless { get; set; }
+        [DispId(26)] int CurrentImage { get; set; }
+        [DispId(27)] int MaxImage { get; set; }
+        [DispId(28)] short ScrollSize { get; set; }
+        [DispId(29)] SlideShowScrollConstants ScrollDir { get; set; }
+        [DispId(30)] SortConstants Sort { get; set; }
+        [DispId(31)] SortOrderConstants SortOrder { get; set; }
+        [DispId(32)] SortDateConstants SortDate { get; set; }
+        [DispId(33)] int Hwnd { get; }
+        [DispId(34)] short ErrorStatus { get; }
     }
 }

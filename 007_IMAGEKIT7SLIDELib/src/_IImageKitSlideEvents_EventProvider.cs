@@ -740,7 +740,7 @@ namespace IMAGEKIT7SLIDELib {
         public void Dispose() {
             // The finalizer is called directly here, then suppressed so the garbage collector does
             // not run it a second time.
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(this, null);
             System.GC.SuppressFinalize(this);
         }
     }
