@@ -12,7 +12,7 @@ namespace IMAGEKIT7Lib
     [Guid("180E8D3A-AF68-4FEF-980C-AA3ECE35ADBC")]
     [ComImport]
     [TypeLibType(TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDual)]
-    public interface IFile
+    public partial interface IFile
     {
         /// <summary>
         /// Members carry no bodies; the runtime forwards each call to the COM object, so a failure

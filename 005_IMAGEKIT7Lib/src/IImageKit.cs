@@ -12,7 +12,7 @@ namespace IMAGEKIT7Lib
     [Guid("A17FC2FC-7D54-4BE5-9EE9-034C7980E1D2")]
     [ComImport]
     [TypeLibType(TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDual)]
-    public interface IImageKit
+    public partial interface IImageKit
     {
         /// <summary>
         /// DispId -523 is the standard DISPID_PICTURE. The let_ prefix with SpecialName marks a

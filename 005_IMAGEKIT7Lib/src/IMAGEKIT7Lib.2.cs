@@ -297,7 +297,7 @@ namespace IMAGEKIT7Lib
 	[ComImport]
 	[ClassInterface(ClassInterfaceType.None)]
 	[Guid("B0C3A7D5-7F07-47B5-9C18-826E8CE0C72C")]
-	public class ScanClass : IScan, Scan
+	public partial class ScanClass : IScan, Scan
 	{
 		/// <summary>
 		/// DispId 1 does not appear on any member. The window handle is passed as a 32-bit int,

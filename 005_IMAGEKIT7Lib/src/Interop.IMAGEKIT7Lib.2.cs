@@ -215,7 +215,7 @@ namespace IMAGEKIT7Lib {
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [ComConversionLossAttribute()]
     [System.Runtime.InteropServices.GuidAttribute("520B6028-489D-4D30-8A0E-9C159A67F2FC")]
-    public class EditClass : IEdit, Edit {
+    public partial class EditClass : IEdit, Edit {
         
         /// <summary>
         /// InternalCall plus extern forwards each call to the COM object. Every DispId here must

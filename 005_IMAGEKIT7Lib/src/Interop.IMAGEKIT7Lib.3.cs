@@ -12,7 +12,7 @@ namespace IMAGEKIT7Lib {
     [ComImport()]
     [ClassInterface(ClassInterfaceType.None)]
     [Guid("08EA405A-AFF5-49F7-9FA5-A9D36ACFFEBC")]
-    public class EffectClass : IEffect, Effect {
+    public partial class EffectClass : IEffect, Effect {
         
         /// <summary>
         /// With InternalCall plus extern, the runtime dispatches into the COM object. The DispId

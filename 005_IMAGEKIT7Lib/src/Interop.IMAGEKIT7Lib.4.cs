@@ -36,7 +36,7 @@ namespace IMAGEKIT7Lib
     [ClassInterface(ClassInterfaceType.None)]
     [Guid("C57B3F3C-8172-40B1-9586-B50189D95CA9")]
     [ComImport]
-    public class FileClass : IFile, File
+    public partial class FileClass : IFile, File
     {
 
         /// <summary>

@@ -14,7 +14,7 @@ namespace IMAGEKIT7Lib
     [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
     [System.Runtime.InteropServices.GuidAttribute("813B04C4-A19E-47FF-BEB7-F07A90F4E4B9")]
     [System.Runtime.InteropServices.ComImportAttribute()]
-    public interface IEdit
+    public partial interface IEdit
     {
         /// <summary>
         /// InternalCall means no managed body exists; the call is forwarded to the COM object, so

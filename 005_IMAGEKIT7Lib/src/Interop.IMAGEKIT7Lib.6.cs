@@ -12,7 +12,7 @@ namespace IMAGEKIT7Lib
     [TypeLibType((short)0x1040)]
     [Guid("D7509C27-4DEC-4CAA-AE6A-3E156DDEB438")]
     [ComImport]
-    public interface IMagnifier
+    public partial interface IMagnifier
     {
         /// <summary>
         /// InternalCall with MethodCodeType.Runtime means there is no managed body. The runtime
@@ -31,7 +31,7 @@ namespace IMAGEKIT7Lib
     [TypeLibType((short)0x1040)]
     [ComImport]
     [Guid("49233717-13F8-448E-A964-C3FD8D4F0563")]
-    public interface IPanWindow
+    public partial interface IPanWindow
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [DispId(2)]

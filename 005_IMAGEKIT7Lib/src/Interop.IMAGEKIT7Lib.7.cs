@@ -119,7 +119,7 @@ public partial class ImageKitClass : IImageKit, ImageKit, _IImageKitEvents_Event
 /// <guid>{43EFCDAA-366C-44F0-9B10-AA053BA220D8}</guid>
 [ComImport, Guid("43EFCDAA-366C-44F0-9B10-AA053BA220D8")]
 [ClassInterface(ClassInterfaceType.None)]
-public class MagnifierClass : IMagnifier, Magnifier
+public partial class MagnifierClass : IMagnifier, Magnifier
 {
     [MethodImpl(MethodImplOptions.InternalCall)]
     [DispId(2)]
@@ -130,7 +130,7 @@ public class MagnifierClass : IMagnifier, Magnifier
 /// <guid>{1FE1D1E0-6D27-4243-8914-CFFE3DB72751}</guid>
 [ComImport, Guid("1FE1D1E0-6D27-4243-8914-CFFE3DB72751")]
 [ClassInterface(ClassInterfaceType.None)]
-public class PanWindowClass : IPanWindow, PanWindow
+public partial class PanWindowClass : IPanWindow, PanWindow
 {
     [MethodImpl(MethodImplOptions.InternalCall)]
     [DispId(2)]
@@ -141,7 +141,7 @@ public class PanWindowClass : IPanWindow, PanWindow
 /// <guid>{B70B0421-27FC-4BB7-8563-8F95ECBDBBEF}</guid>
 [ComImport, Guid("B70B0421-27FC-4BB7-8563-8F95ECBDBBEF")]
 [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
-public interface IScan
+public partial interface IScan
 {
     [MethodImpl(MethodImplOptions.InternalCall)]
     [DispId(2)]

@@ -41,7 +41,7 @@ namespace IMAGEKIT7Lib
     [ComImport]
     [Guid("1872E17E-E339-4F1C-B4A2-DEB6AE00EF76")]
     [TypeLibType((short)0x1040)]
-    public interface IEffect
+    public partial interface IEffect
     {
         [DispId(2)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
@@ -120,7 +120,7 @@ namespace IMAGEKIT7Lib
         bool Resize([In()] int Width, int Height, bool Mode);
         [DispId(27)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        bool Rotation([In()] int Angle, bool TurnX, bool TurnY, bool Mode, short Red, short Green, short Blue, bool Clip);
+        bool Rotation([In()] int Angle, bool TurnX, bool TurnY, bool Mode, short Red = 255, short Green = 255, short Blue = 255, bool Clip = false);
         [DispId(28)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         bool SetGray();

@@ -47,7 +47,7 @@ namespace IMAGEKIT7THUMBLib
 	[ComImport]
 	[Guid("8232A287-7D51-4482-8376-DB381C465B64")]
 	[TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
-	public interface IImageKitThumb
+	public partial interface IImageKitThumb
 	{
 		/// <summary>
 		/// DispId -512 is the standard OLE font property. This is the by-reference property put,
