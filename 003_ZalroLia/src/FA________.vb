@@ -76,7 +76,7 @@ Public Class FA_メインメニュー
                 G_初期_環境設定 = "ON"
                 Call GS_ERRMSG("FA_メインメニュー_Load", "環境設定にエラーがありました。環境設定を行って下さい。")
                 '環境設定画面起動
-                Call GS_画面OPEN(Me, "")
+                Call GS_画面OPEN(Me, "F_環境設定")
                 System.Windows.Forms.Cursor.Current = Cursors.Default
             Else
                 G_初期_環境設定 = "OFF"
@@ -110,7 +110,7 @@ Public Class FA_メインメニュー
                     If GF_利用者情報_購入数() = 0 Then '「フリーウェア」ご利用の場合
                     Else
                         '画面OPEN
-                        Call GS_画面OPEN(Me, "")
+                        Call GS_画面OPEN(Me, "F_バックアップ")
 
                     End If
             End Select
@@ -122,7 +122,7 @@ Public Class FA_メインメニュー
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             'コンピュー名＆利用者情報作成
             Call GS_接続状況_クライアント作成()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_照会_Tree")
             G_Cmb操作パターン = ""
             G_初期_環境設定 = "OFF"
         Catch ex As Exception
@@ -150,13 +150,13 @@ Public Class FA_メインメニュー
         Try
             '管理テーブル
             WK_RtnCode = GF_RefreshLinks(Application.StartupPath & "\QUAVORO-ManagerWK.mdb", Application.StartupPath & "\QUAVORO-Manager.mdb")
-            If WK_RtnCode = "DBERR" Then RefreshLinks_処理 = WK_RtnCode : Call GS_画面OPEN(Me, "") : Exit Function
+            If WK_RtnCode = "DBERR" Then RefreshLinks_処理 = WK_RtnCode : Call GS_画面OPEN(Me, "FX_初回起動エラー") : Exit Function
             'サンプル台帳データベース
             WK_RtnCode = GF_RefreshLinks(G_メインDBフォルダ & "\QUAVORO-ManagerDB.mdb", Application.StartupPath & "\QUAVORO-Manager.mdb")
-            If WK_RtnCode = "DBERR" Then RefreshLinks_処理 = WK_RtnCode : Call GS_画面OPEN(Me, "") : Exit Function
+            If WK_RtnCode = "DBERR" Then RefreshLinks_処理 = WK_RtnCode : Call GS_画面OPEN(Me, "FX_初回起動エラー") : Exit Function
             'マスターテーブル用データベース
             WK_RtnCode = GF_RefreshLinks(G_メインDBフォルダ & "\QUAVORO-ManagerMA.mdb", Application.StartupPath & "\QUAVORO-Manager.mdb")
-            If WK_RtnCode = "DBERR" Then RefreshLinks_処理 = WK_RtnCode : Call GS_画面OPEN(Me, "") : Exit Function
+            If WK_RtnCode = "DBERR" Then RefreshLinks_処理 = WK_RtnCode : Call GS_画面OPEN(Me, "FX_初回起動エラー") : Exit Function
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -207,7 +207,7 @@ Public Class FA_メインメニュー
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             '画面OPEN
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_照会_Tree")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " 入力_照会ToolStripMenuItem_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -229,7 +229,7 @@ Public Class FA_メインメニュー
     Private Sub バージョン情報ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles バージョン情報ToolStripMenuItem.Click
         Try
             If GF_起動フォーム_チェック("F_AboutBox") = "ERR" Then Exit Sub
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_AboutBox")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " バージョン情報ToolStripMenuItem_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -246,7 +246,7 @@ Public Class FA_メインメニュー
                     If GF_接続状況_CHK(0, "") = "ERR" Then Exit Sub
             End Select
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類登録")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " 分類登録ToolStripMenuItem_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -264,7 +264,7 @@ Public Class FA_メインメニュー
                     If GF_接続状況_CHK(0, "") = "ERR" Then Exit Sub
             End Select
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_データ種類登録")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -276,7 +276,7 @@ Public Class FA_メインメニュー
         Try
             If GF_起動フォーム_チェック("F_分類_データ種類_備考一括変更") = "ERR" Then Exit Sub
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類_データ種類_備考一括変更")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -289,7 +289,7 @@ Public Class FA_メインメニュー
             If GF_起動フォーム_チェック("F_環境設定") = "ERR" Then Exit Sub
 
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_環境設定")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " 環境設定ToolStripMenuItem_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -310,7 +310,7 @@ Public Class FA_メインメニュー
 
             If GF_接続状況_CHK(0, "") = "OK" Then
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-                Call GS_画面OPEN(Me, "")
+                Call GS_画面OPEN(Me, "F_バックアップ")
             End If
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -331,7 +331,7 @@ Public Class FA_メインメニュー
 
             If GF_接続状況_CHK(0, "") = "OK" Then
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-                Call GS_画面OPEN(Me, "")
+                Call GS_画面OPEN(Me, "F_復元")
             End If
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -344,7 +344,7 @@ Public Class FA_メインメニュー
             If GF_起動フォーム_チェック("F_パスワード") = "ERR" Then Exit Sub
 
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_パスワード")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " 製品登録ToolStripMenuItem_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -355,7 +355,7 @@ Public Class FA_メインメニュー
         Try
             If GF_起動フォーム_チェック("FZ_使用許諾契約書_表示") = "ERR" Then Exit Sub
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "FZ_使用許諾契約書_表示")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -368,7 +368,7 @@ Public Class FA_メインメニュー
             If GF_起動フォーム_チェック("F_ご注文") = "ERR" Then Exit Sub
 
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_ご注文")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " ご注文ToolStripMenuItem_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -396,10 +396,10 @@ Public Class FA_メインメニュー
         Try
             If Label_コンピュータ１ = "DEV01-PC" Then
                 If GF_起動フォーム_チェック("FZ_システム変更履歴登録") = "ERR" Then Exit Sub
-                Call GS_画面OPEN(Me, "")
+                Call GS_画面OPEN(Me, "FZ_システム変更履歴登録")
             Else
                 If GF_起動フォーム_チェック("FZ_システム変更履歴表示") = "ERR" Then Exit Sub
-                Call GS_画面OPEN(Me, "")
+                Call GS_画面OPEN(Me, "FZ_システム変更履歴表示")
             End If
 
         Catch ex As Exception

@@ -65,7 +65,7 @@ Public Class FP_カレンダー入力
     End Sub
     Private Sub 年_ComboBox1_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles 年_ComboBox1.SelectedValueChanged
         Try
-            W_年月日 = DateSerial(年_ComboBox1.Text, Month(W_年月日), Day(W_年月日))
+            W_年月日 = DateSerial(年_ComboBox1.Text, Month(W_年月日), DateAndTime.Day(W_年月日))
             Call カレンダー日付ボタン_セット("", W_年月日)            '*総プロコールスルー＊
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -74,7 +74,7 @@ Public Class FP_カレンダー入力
     End Sub
     Private Sub 月_ComboBox1_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles 月_ComboBox1.SelectedValueChanged
         Try
-            W_年月日 = DateSerial(Year(W_年月日), 月_ComboBox1.Text, Day(W_年月日))
+            W_年月日 = DateSerial(Year(W_年月日), 月_ComboBox1.Text, DateAndTime.Day(W_年月日))
             Call カレンダー日付ボタン_セット("", W_年月日)            '*総プロコールスルー＊
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -114,7 +114,7 @@ Public Class FP_カレンダー入力
             Call 日付ボタン_Objectセット()     '*総プロコールスルー＊
             W_YYYY = Year(L_DATE)     '対象YYYY
             W_MM = Month(L_DATE)      '対象MM
-            W_DD = Day(L_DATE)        '対象DD
+            W_DD = DateAndTime.Day(L_DATE)        '対象DD
 
             W_対象年月日 = DateSerial(W_YYYY, W_MM, 1)
             W_Index = 曜日_Index(W_対象年月日)        '*総プロコールスルー＊

@@ -332,7 +332,7 @@ Public Class FZ_システム変更履歴登録
         Try
             G_Object_カレンダー日付 = Date変更日付
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "FP_カレンダー入力")
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             MessageBox.Show(ex.Message, Me.Name & " B_変更日付Date_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

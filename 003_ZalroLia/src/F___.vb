@@ -415,7 +415,7 @@ Public Class F_復元
                 復元データ_存在チェック = "ERR"
             Else
                 W_PATH = GF_フォルダ_抽出(Txtバックアップファイル.Text) & "\" & "QUAVORO-ManagerDB.mdb" & W_WeekDay
-                If GF_ファイル_フォルダ_チェック(W_PATH, "") <> "有" Then
+                If GF_ファイル_フォルダ_チェック(W_PATH, "データ") <> "有" Then
                     GS_ERRMSG("復元データ_存在チェック", "バックアップファイル（" & W_PATH & ")がありません。")
                     復元データ_存在チェック = "ERR"
                 End If
@@ -456,7 +456,7 @@ Public Class F_復元
         Try
 
             '旧PATH
-            If GF_ファイル_フォルダ_チェック(L_DB_旧, "") = "有" Then
+            If GF_ファイル_フォルダ_チェック(L_DB_旧, "データ") = "有" Then
                 '旧ファイル名に日付を付加して退避
                 Rename(L_DB_旧, L_DB_旧 & GF_日付_変換(Now))
             End If

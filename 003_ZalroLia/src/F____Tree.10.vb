@@ -389,7 +389,7 @@ Partial Public Class F_照会_Tree
 
                     ヘルプ非表示()
 
-                    F_コード譜入力.GS_画面OPEN(Me, "")
+                    GS_画面OPEN(Me, "F_コード譜入力")
                 Case 2
                     AxWindowsMediaPlayer1.close()
                     If GF_接続状況_CHK(0, "") = "ERR" Then
@@ -398,7 +398,7 @@ Partial Public Class F_照会_Tree
 
                     ヘルプ非表示()
 
-                    F_コード譜入力.GS_画面OPEN(Me, "")
+                    GS_画面OPEN(Me, "F_コード譜入力")
             End Select
 
         Catch ex As Exception
@@ -446,7 +446,7 @@ Partial Public Class F_照会_Tree
 
                     ヘルプ非表示()
 
-                    F_コード譜_F押し.GS_画面OPEN(Me, "")
+                    GS_画面OPEN(Me, "F_コード譜表示")
                 Case 2
                     AxWindowsMediaPlayer1.close()
                     If GF_接続状況_CHK(0, "") = "ERR" Then
@@ -455,7 +455,7 @@ Partial Public Class F_照会_Tree
 
                     ヘルプ非表示()
 
-                    F_コード譜_F押し.GS_画面OPEN(Me, "")
+                    GS_画面OPEN(Me, "F_コード譜表示")
             End Select
 
         Catch ex As Exception

@@ -40,7 +40,7 @@ Partial Public Class F_照会_Tree
             ヘルプ非表示()
 
             'コード譜入力画面表示 'マップ作成する。
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_コード譜登録")
 
 
             'コード譜入力画面

@@ -39,7 +39,7 @@ Partial Public Class F_照会_Tree
 
             ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類毎登録解除")
 
         Catch ex As Exception
             GS_Cursors_Default()
@@ -81,7 +81,7 @@ Partial Public Class F_照会_Tree
 
             ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類_データ種類_備考一括変更")
 
         Catch ex As Exception
             GS_Cursors_Default()
@@ -183,7 +183,7 @@ Partial Public Class F_照会_Tree
 
             ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "fm_Disp")
 
         Catch ex As Exception
             GS_Cursors_Default()
@@ -279,7 +279,7 @@ Partial Public Class F_照会_Tree
                     Dim IRET1做 As Boolean = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料A4", IncHokan)
                     Else
                         'skip
                     End If
@@ -288,7 +288,7 @@ Partial Public Class F_照会_Tree
                     IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料A4", IncHokan)
                     Else
                         'skip
                     End If
@@ -299,7 +299,7 @@ Partial Public Class F_照会_Tree
                     Dim IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料A4", IncHokan)
                     Else
                         'skip
                     End If
@@ -308,7 +308,7 @@ Partial Public Class F_照会_Tree
                     IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料A4", IncHokan)
                     Else
                         'skip
                     End If
@@ -322,7 +322,7 @@ Partial Public Class F_照会_Tree
                         IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                         If IRET1做 Then
                             印刷起動数 += 1
-                            GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                            GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料A4", IncHokan)
                         Else
                             'skip
                         End If
@@ -331,7 +331,7 @@ Partial Public Class F_照会_Tree
                         IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                         If IRET1做 Then
                             印刷起動数 += 1
-                            GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                            GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料A4", IncHokan)
                         Else
                             'skip
                         End If
@@ -442,7 +442,7 @@ Partial Public Class F_照会_Tree
                     Dim IRET1做 As Boolean = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B5", IncHokan)
                     Else
                         'skip
                     End If
@@ -451,7 +451,7 @@ Partial Public Class F_照会_Tree
                     IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B5", IncHokan)
                     Else
                         'skip
                     End If
@@ -462,7 +462,7 @@ Partial Public Class F_照会_Tree
                     Dim IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B5", IncHokan)
                     Else
                         'skip
                     End If
@@ -471,7 +471,7 @@ Partial Public Class F_照会_Tree
                     IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B5", IncHokan)
                     Else
                         'skip
                     End If
@@ -485,7 +485,7 @@ Partial Public Class F_照会_Tree
                         IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                         If IRET1做 Then
                             印刷起動数 += 1
-                            GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                            GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B5", IncHokan)
                         Else
                             'skip
                         End If
@@ -494,7 +494,7 @@ Partial Public Class F_照会_Tree
                         IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                         If IRET1做 Then
                             印刷起動数 += 1
-                            GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                            GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B5", IncHokan)
                         Else
                             'skip
                         End If
@@ -605,7 +605,7 @@ Partial Public Class F_照会_Tree
                     Dim IRET1做 As Boolean = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B4", IncHokan)
                     Else
                         'skip
                     End If
@@ -614,7 +614,7 @@ Partial Public Class F_照会_Tree
                     IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B4", IncHokan)
                     Else
                         'skip
                     End If
@@ -625,7 +625,7 @@ Partial Public Class F_照会_Tree
                     Dim IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B4", IncHokan)
                     Else
                         'skip
                     End If
@@ -634,7 +634,7 @@ Partial Public Class F_照会_Tree
                     IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                     If IRET1做 Then
                         印刷起動数 += 1
-                        GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                        GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B4", IncHokan)
                     Else
                         'skip
                     End If
@@ -648,7 +648,7 @@ Partial Public Class F_照会_Tree
                         IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                         If IRET1做 Then
                             印刷起動数 += 1
-                            GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                            GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B4", IncHokan)
                         Else
                             'skip
                         End If
@@ -657,7 +657,7 @@ Partial Public Class F_照会_Tree
                         IRET1做 = a照会.getListQ_データ管理_印刷データ(rTBL, G_P_Txt説明, IncHokan)
                         If IRET1做 Then
                             印刷起動数 += 1
-                            GS_外部レポート_パラメータ設定(印刷起動数, "", IncHokan)
+                            GS_外部レポート_パラメータ設定(印刷起動数, "FR_" & IncHokan & "_資料B4", IncHokan)
                         Else
                             'skip
                         End If

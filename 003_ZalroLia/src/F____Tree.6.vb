@@ -65,14 +65,14 @@ Partial Public Class F_照会_Tree
                     P_横縦 = "横"
                     If B_照会.getListQ_データ管理_印刷データ(D_データ管理, G_P_Txt説明, P_横縦) Then
                         Idx_照会 += 1
-                        Call GS_外部レポート_パラメータ設定(Idx_照会, "", P_横縦)
+                        Call GS_外部レポート_パラメータ設定(Idx_照会, "FR_" & P_横縦 & "_資料A3", P_横縦)
 
                     End If
 
                     P_横縦 = "縦"
                     If B_照会.getListQ_データ管理_印刷データ(D_データ管理, G_P_Txt説明, P_横縦) Then
                         Idx_照会 += 1
-                        Call GS_外部レポート_パラメータ設定(Idx_照会, "", P_横縦)
+                        Call GS_外部レポート_パラメータ設定(Idx_照会, "FR_" & P_横縦 & "_資料A3", P_横縦)
 
                     End If
 
@@ -81,14 +81,14 @@ Partial Public Class F_照会_Tree
                     P_横縦 = "横"
                     If B_照会.getListQ_データ管理_印刷データ(D_データ管理, G_P_Txt説明, P_横縦) Then
                         Idx_照会 += 1
-                        Call GS_外部レポート_パラメータ設定(Idx_照会, "", P_横縦)
+                        Call GS_外部レポート_パラメータ設定(Idx_照会, "FR_" & P_横縦 & "_資料A3", P_横縦)
                     End If
 
 
                     P_横縦 = "縦"
                     If B_照会.getListQ_データ管理_印刷データ(D_データ管理, G_P_Txt説明, P_横縦) Then
                         Idx_照会 += 1
-                        Call GS_外部レポート_パラメータ設定(Idx_照会, "", P_横縦)
+                        Call GS_外部レポート_パラメータ設定(Idx_照会, "FR_" & P_横縦 & "_資料A3", P_横縦)
                     End If
 
 
@@ -99,14 +99,14 @@ Partial Public Class F_照会_Tree
                         P_横縦 = "横"
                         If B_照会.getListQ_データ管理_印刷データ(D_データ管理, G_P_Txt説明, P_横縦) Then
                             Idx_照会 += 1
-                            Call GS_外部レポート_パラメータ設定(Idx_照会, "", P_横縦)
+                            Call GS_外部レポート_パラメータ設定(Idx_照会, "FR_" & P_横縦 & "_資料A3", P_横縦)
                         End If
 
 
                         P_横縦 = "縦"
                         If B_照会.getListQ_データ管理_印刷データ(D_データ管理, G_P_Txt説明, P_横縦) Then
                             Idx_照会 += 1
-                            Call GS_外部レポート_パラメータ設定(Idx_照会, "", P_横縦)
+                            Call GS_外部レポート_パラメータ設定(Idx_照会, "FR_" & P_横縦 & "_資料A3", P_横縦)
                         End If
 
 
@@ -156,7 +156,7 @@ Partial Public Class F_照会_Tree
         Try
             G_Object_分類_選択用 = Cmb分類名01
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -169,7 +169,7 @@ Partial Public Class F_照会_Tree
         Try
             G_Object_分類_選択用 = Cmb分類名02
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -182,7 +182,7 @@ Partial Public Class F_照会_Tree
         Try
             G_Object_分類_選択用 = Cmb分類名03
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -195,7 +195,7 @@ Partial Public Class F_照会_Tree
         Try
             G_Object_分類_選択用 = Cmb分類名04
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -208,7 +208,7 @@ Partial Public Class F_照会_Tree
         Try
             G_Object_分類_選択用 = Cmb分類名05
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -221,7 +221,7 @@ Partial Public Class F_照会_Tree
         Try
             G_Object_データ種類_選択用 = Cmbデータ種類
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_データ種類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -296,14 +296,14 @@ Partial Public Class F_照会_Tree
                     If GF_接続状況_CHK(0, "") = "ERR" Then Exit Sub
 
                     Call ヘルプ非表示()
-                    Call GS_画面OPEN(Me, "")
+                    Call GS_画面OPEN(Me, "F_楽器練習_楽譜01")
 
                 Case 2
                     AxWindowsMediaPlayer1.close()
                     If GF_接続状況_CHK(0, "") = "ERR" Then Exit Sub
 
                     Call ヘルプ非表示()
-                    Call GS_画面OPEN(Me, "")
+                    Call GS_画面OPEN(Me, "F_楽器練習_楽譜02")
 
             End Select
 
@@ -417,7 +417,7 @@ Partial Public Class F_照会_Tree
                     Call GS_クリアー処理()
                     Call GS_クリアー処理_RESET()
                     Call ヘルプ非表示()
-                    Call GS_画面OPEN(Me, "")
+                    Call GS_画面OPEN(Me, "F_音源_楽譜_登録")
 
             End Select
 

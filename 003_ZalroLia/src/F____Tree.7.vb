@@ -284,7 +284,7 @@ Partial Public Class F_照会_Tree
                 GS_クリアー処理_RESET()
 
                 Call ヘルプ非表示()
-                Call GS_画面OPEN(Me, "")
+                Call GS_画面OPEN(Me, "F_保管場所_フォルダ一括変更")
 
             End If
 

@@ -166,7 +166,7 @@ Public Class F_分類選択
             G_Object_PictureBox = PictureBox2
             G_Object_ImageList = ImageList1_L
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_アイコン選択")
 
         Catch ex As Exception
             GS_Cursors_Default()

@@ -22,7 +22,7 @@ Public Class F_環境設定
             End If
 
             '親フォームを起動
-            Call MD_画面制御.GS_画面OPEN(Me, "")
+            Call MD_画面制御.GS_画面OPEN(Me, "F_照会_Tree")
         Catch ex As Exception
             '例外が発生した時の処理
             Cursor.Current = Cursors.Default

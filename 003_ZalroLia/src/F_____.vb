@@ -380,7 +380,7 @@ Public Class F_分類登録
 
             ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_アイコン選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_アイコン選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -393,7 +393,7 @@ Public Class F_分類登録
             G_アイコン種類 = "分類"
             ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_アイコン選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_アイコン選択_クリック後_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

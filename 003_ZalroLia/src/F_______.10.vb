@@ -209,7 +209,7 @@ Next_Loop:
 
                     Call ヘルプ非表示()
 
-                    Call GS_画面OPEN(Me, "")
+                    Call GS_画面OPEN(Me, "F_コード譜入力")
 
                 Case vbCancel
                     'メディアプレイヤークローズ
@@ -221,7 +221,7 @@ Next_Loop:
 
                     Call ヘルプ非表示()
 
-                    Call GS_画面OPEN(Me, "")
+                    Call GS_画面OPEN(Me, "F_コード譜入力")
 
 
             End Select

@@ -155,7 +155,7 @@ Public Class F_バックアップ
 
             End Select
 
-            If MD_基本.GF_ファイル_フォルダ_チェック(W_Database, "") = "有" Then
+            If MD_基本.GF_ファイル_フォルダ_チェック(W_Database, "データ") = "有" Then
                 Kill(W_Database)
             End If
 

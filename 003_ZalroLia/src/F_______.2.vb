@@ -165,7 +165,7 @@ Public Class F_コード譜入力
             MessageBox.Show(ex.Message, Me.Name & " F_コード譜入力_FormClosed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
-    Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+    Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
         Dim ImageType As Boolean
         Try
             'メモリ開放
@@ -174,8 +174,8 @@ Public Class F_コード譜入力
                 ImageKit1.ImageHandle = 0
             End If
             'ファイル読み込み
-            ImageKit1.File.FileName = FileName
-            ImageKit1.File.LoadPage = Page
+            ImageKit1.File.FileName = e.fileName
+            ImageKit1.File.LoadPage = e.page
             ImageKit1.File.LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
             ImageType = ImageKit1.GetImageType
             If ImageType = False Then
@@ -846,14 +846,14 @@ Public Class F_コード譜入力
                         Exit Sub
                     End If
                     ヘルプ非表示()
-                    Call GS_画面OPEN(Me, "")
+                    Call GS_画面OPEN(Me, "F_コード譜表示")
                 Case 2  '楽譜
                     AxWindowsMediaPlayer1.close()
                     If GF_接続状況_CHK(0, "") = "ERR" Then
                         Exit Sub
                     End If
                     ヘルプ非表示()
-                    Call GS_画面OPEN(Me, "")
+                    Call GS_画面OPEN(Me, "F_コード譜表示")
             End Select
         Catch ex As Exception
             GS_Cursors_Default()  'カーソルを元に戻す

@@ -339,7 +339,7 @@ Public Class F_コード譜登録
         Try
             G_Object_分類_選択用 = Cmb分類名01
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -353,7 +353,7 @@ Public Class F_コード譜登録
 
             G_Object_分類_選択用 = Cmb分類名02
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -366,7 +366,7 @@ Public Class F_コード譜登録
         Try
             G_Object_分類_選択用 = Cmb分類名03
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -379,7 +379,7 @@ Public Class F_コード譜登録
         Try
             G_Object_分類_選択用 = Cmb分類名04
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()
@@ -392,7 +392,7 @@ Public Class F_コード譜登録
         Try
             G_Object_分類_選択用 = Cmb分類名05
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()

@@ -8,7 +8,7 @@ Partial Public Class F_コード譜表示
     'タイマー用変数  ここでクリアーしないで利用側で対応した
 
     'Imagekitの処理
-    Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+    Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
         ' The previous image is freed before loading, so the new file does not sit on top of the
         ' old handle.
         Dim ReturnValue As Boolean
@@ -17,9 +17,9 @@ Partial Public Class F_コード譜表示
                 ImageKit1.FreeMemory(0)
                 ImageKit1.ImageHandle = 0
             End If
-            ImageKit1.File.FileName = FileName
+            ImageKit1.File.FileName = e.fileName
             ' Page picks the page to load from a multi-page file such as a PDF.
-            ImageKit1.File.LoadPage = Page
+            ImageKit1.File.LoadPage = e.page
             ImageKit1.File.LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
             ' GetImageType returns zero when nothing was loaded, which turns into False here. In
             ' that case the display step is skipped and the old image is not shown, because it was

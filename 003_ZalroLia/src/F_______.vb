@@ -32,7 +32,7 @@ Public Class F_アイコン選択
 
                     Case Strings.Right(画像ファイル名, 4) = ".bmp" And Not Strings.Right(画像ファイル名, 6) = "_O.bmp"
 
-                        Dim tmp画像 As Image = Image.FromFile(G_アイコンフォルダ + "\" + 画像ファイル名)
+                        Dim tmp画像 As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(G_アイコンフォルダ + "\" + 画像ファイル名)))
                         Call Me.ImageList1.Images.Add(tmp画像)
 
                         Dim 画像No As Integer = Mid(画像ファイル名, 1, 3)
@@ -72,7 +72,7 @@ Public Class F_アイコン選択
 
                     Case Strings.Right(画像ファイル名, 4) = ".bmp" And Not Strings.Right(画像ファイル名, 6) = "_O.bmp"
 
-                        Dim tmp画像 As Image = Image.FromFile(Application.StartupPath + "\ICON_L\" + 画像ファイル名)
+                        Dim tmp画像 As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Application.StartupPath + "\ICON_L\" + 画像ファイル名)))
                         Call Me.ImageList1_L.Images.Add(tmp画像)
 
                         i = i + 1

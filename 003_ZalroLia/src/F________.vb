@@ -411,7 +411,7 @@ Public Class F_データ種類登録
             G_Object_ImageList = ImageList1_L
 
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_アイコン選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_アイコン選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -424,7 +424,7 @@ Public Class F_データ種類登録
             G_アイコン種類 = "データ"
 
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_アイコン選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_アイコン選択_クリック後_Click", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -149,7 +149,7 @@ Public Class F_楽器練習_楽譜02
     End Sub
 
     '******************************************************************************************************************************************
-    Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+    Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
         '******************************************************************************************************************************************
         Try
 
@@ -159,8 +159,8 @@ Public Class F_楽器練習_楽譜02
             End If
 
             'ドラッグ・アンド・ドロップされたファイルを読み込む
-            ImageKit1.File.FileName = FileName
-            ImageKit1.File.LoadPage = Page
+            ImageKit1.File.FileName = e.fileName
+            ImageKit1.File.LoadPage = e.page
             ImageKit1.File.LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
 
             '該当ファイルが画像ファイルでない場合

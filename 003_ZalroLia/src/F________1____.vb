@@ -87,14 +87,14 @@ Public Class F_楽器練習_楽譜01
   '------------------------------------------------------------------------------------
 
   '------------------------------------------------------------------------------------
-  Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+  Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
     Try
       If ImageKit1.ImageHandle <> 0 Then
         ImageKit1.FreeMemory(0)
         ImageKit1.ImageHandle = 0
       End If
-      ImageKit1.File.FileName = FileName
-      ImageKit1.File.LoadPage = Page
+      ImageKit1.File.FileName = e.fileName
+      ImageKit1.File.LoadPage = e.page
       ImageKit1.File.LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
 
       '    GetImageTypeファンクションはファイル読込み後そのイメージ種類を示すためのファンクション

@@ -333,7 +333,7 @@ Public Class F_音源_楽譜_登録
         Try
             G_Object_分類_選択用 = Cmb分類名01
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類01選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -346,7 +346,7 @@ Public Class F_音源_楽譜_登録
         Try
             G_Object_分類_選択用 = Cmb分類名02
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類02選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -359,7 +359,7 @@ Public Class F_音源_楽譜_登録
         Try
             G_Object_分類_選択用 = Cmb分類名03
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類03選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -372,7 +372,7 @@ Public Class F_音源_楽譜_登録
         Try
             G_Object_分類_選択用 = Cmb分類名04
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類04選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -385,7 +385,7 @@ Public Class F_音源_楽譜_登録
         Try
             G_Object_分類_選択用 = Cmb分類名05
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             Call GS_Cursors_Default()

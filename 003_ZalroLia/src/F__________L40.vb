@@ -712,7 +712,7 @@ Public Class F_フォルダ一括登録
         Try
             G_Object_分類_選択用 = Cmb分類名01
             ヘルプ非表示()
-            MD_画面制御.GS_画面OPEN(Me, "")
+            MD_画面制御.GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             MD_変数宣言.GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_分類01選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -722,7 +722,7 @@ Public Class F_フォルダ一括登録
         Try
             G_Object_分類_選択用 = Cmb分類名02
             ヘルプ非表示()
-            MD_画面制御.GS_画面OPEN(Me, "")
+            MD_画面制御.GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             MD_変数宣言.GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_分類02選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -732,7 +732,7 @@ Public Class F_フォルダ一括登録
         Try
             G_Object_分類_選択用 = Cmb分類名03
             ヘルプ非表示()
-            MD_画面制御.GS_画面OPEN(Me, "")
+            MD_画面制御.GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             MD_変数宣言.GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_分類03選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -742,7 +742,7 @@ Public Class F_フォルダ一括登録
         Try
             G_Object_分類_選択用 = Cmb分類名04
             ヘルプ非表示()
-            MD_画面制御.GS_画面OPEN(Me, "")
+            MD_画面制御.GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             MD_変数宣言.GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_分類04選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -752,7 +752,7 @@ Public Class F_フォルダ一括登録
         Try
             G_Object_分類_選択用 = Cmb分類名05
             ヘルプ非表示()
-            MD_画面制御.GS_画面OPEN(Me, "")
+            MD_画面制御.GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             MD_変数宣言.GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_分類05選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -762,7 +762,7 @@ Public Class F_フォルダ一括登録
         Try
             G_Object_データ種類_選択用 = Cmbデータ種類
             ヘルプ非表示()
-            MD_画面制御.GS_画面OPEN(Me, "")
+            MD_画面制御.GS_画面OPEN(Me, "F_データ種類選択")
         Catch ex As Exception
             MD_変数宣言.GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_データ種類選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -180,7 +180,7 @@ Public Class F_保管場所_フォルダ一括変更
                     W_保管場所 = Txt保管場所フォルダ_新.Text & Mid(WDT_データ管理.Rows(WK_i)("保管場所"), WK_StartPosition + 1, WK_GyouLen - WK_StartPosition)
                     W_保管フォルダ = GF_フォルダ_抽出(W_保管場所)
 
-                    If GF_ファイル_フォルダ_チェック(W_保管場所, "") <> "有" Then
+                    If GF_ファイル_フォルダ_チェック(W_保管場所, "データ") <> "有" Then
 
                     Else
                         Dim WT_データ管理_Update As New clsT_データ管理((WDT_データ管理.Rows(WK_i)("データ管理ID")))

@@ -547,7 +547,7 @@ Public Class F_分類_データ種類_備考一括変更
         Try
             G_Object_分類_選択用 = Cmb分類名01_新
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類01選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -557,7 +557,7 @@ Public Class F_分類_データ種類_備考一括変更
         Try
             G_Object_分類_選択用 = Cmb分類名02_新
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類02選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -567,7 +567,7 @@ Public Class F_分類_データ種類_備考一括変更
         Try
             G_Object_分類_選択用 = Cmb分類名03_新
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類03選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -577,7 +577,7 @@ Public Class F_分類_データ種類_備考一括変更
         Try
             G_Object_分類_選択用 = Cmb分類名04_新
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類04選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -587,7 +587,7 @@ Public Class F_分類_データ種類_備考一括変更
         Try
             G_Object_分類_選択用 = Cmb分類名05_新
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_分類05選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -598,7 +598,7 @@ Public Class F_分類_データ種類_備考一括変更
         Try
             G_Object_データ種類_選択用 = Cmbデータ種類_新
             ヘルプ非表示()
-            Call GS_画面OPEN(Me, "")
+            Call GS_画面OPEN(Me, "F_データ種類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " B_データ種類選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

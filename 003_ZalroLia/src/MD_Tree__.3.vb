@@ -4,6 +4,11 @@ Module MD_Tree表示
     '
     Public G_文字検索 As String
     '
+    Public G_Tree_検索区分 As Integer
+
+    ''' <summary>
+    ''' Running counter for generated Nb_ node names. It increases once per generated name.
+    ''' </summary>
     Public G_階層ID As Integer                          'ST  照会用 処理の為 & ID発番用
     Public G_階層ID_Len As Integer = 10
     '
@@ -450,7 +455,7 @@ Module MD_Tree表示
                     W_説明_Node_Name = "Nm_" & S_説明キー
                 End If
                 W_説明_Node_Tag = W_NEW_データ管理ID  ' 説明用 key
-                If UCase(Mid(W_NEW_保管場所, 2, 1)) = ":" And GF_ファイル_フォルダ_チェック(W_NEW_保管場所, "") = "無" Then
+                If UCase(Mid(W_NEW_保管場所, 2, 1)) = ":" And GF_ファイル_フォルダ_チェック(W_NEW_保管場所, "データ") = "無" Then
                     W_説明_Node_ImageIndex = G_Idx_Err        ' データ無し時 異常アイコンIndex 変更
                 Else
                     W_説明_Node_ImageIndex = W_NEW_説明_アイコンID
@@ -689,4 +694,14 @@ Module MD_Tree表示
                    MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub   '
+    Public Structure STR_分類ID
+        Public Classification() As String
+    End Structure
+
+
+    Public G_Node_Add_Flag As Boolean
+    Public G_データ管理ID As Integer
+
+    Public G_Cmb数量単位_Text As String
+
 End Module

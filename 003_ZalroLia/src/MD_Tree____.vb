@@ -43,6 +43,8 @@ Module MD_Tree変数設定
     Public G_NEW_TxtアイコンID_Text As Integer          'QUAVORO
     Public G_NEW_Txtデータ管理ID_Text As Long           'QUAVORO
 
+    Public G_NEW_Cmb数量単位_Text As String
+
     Public G_OLD_NEWグループ変更チェック As String        'QUAVORO
     '=============================================================
     Public Sub GS_OLD_NEWセット()                       'QUAVORO Tree

@@ -171,10 +171,10 @@ Module MD_照会
                 ' Same as I_P < Rows.Count, so every row is read once and an empty result adds
                 ' no images.
                 While (dt1.Rows.Count >= (I_P + 1))
-                    ' Image.FromFile keeps the file open for as long as the image exists. A
-                    ' missing or unreadable file throws, which leaves the images added so far
-                    ' in the list.
-                    img = Image.FromFile(G_アイコンフォルダ & "\" & dt1.Rows(I_P).Item("アイコンファイル"))
+                    ' The file is read through System.IO (MONO_IOMAP maps its backslashes, GDI+ does
+                    ' not), so it is not kept open. A missing or unreadable file throws, which leaves
+                    ' the images added so far in the list.
+                    img = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(G_アイコンフォルダ & "\" & dt1.Rows(I_P).Item("アイコンファイル"))))
                     ' Mid skips the first four characters of the file name and compares the
                     ' rest, so a name is matched only when the text from character five onward
                     ' is exactly "保管場所Err.bmp". For a 19-character name, Mid(name, 5, 15)
@@ -468,7 +468,7 @@ Module MD_照会
                 G_W_アイコンファイル_CNT = 0
                 Dim I_P As Integer = 0
                 While (dt1.Rows.Count >= (I_P + 1))
-                    img = Image.FromFile(G_アイコンフォルダ & "\" & dt1.Rows(I_P).Item("アイコンファイル"))
+                    img = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(G_アイコンフォルダ & "\" & dt1.Rows(I_P).Item("アイコンファイル"))))
                     I_P = I_P + 1
                     L_ImageList1.Images.Add(img) ' アイコン イメージ 追加
                 End While
@@ -484,7 +484,7 @@ Module MD_照会
                 While (dt1.Rows.Count >= (I_P + 1))
                     ' The same file names are read from the ICON_L folder, so every icon must
                     ' exist in both folders or the large list stops short.
-                    img = Image.FromFile(G_アイコンフォルダ_L & "\" & dt1.Rows(I_P).Item("アイコンファイル"))
+                    img = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(G_アイコンフォルダ_L & "\" & dt1.Rows(I_P).Item("アイコンファイル"))))
                     I_P = I_P + 1
                     L_ImageList1_L.Images.Add(img) ' アイコン イメージ 追加
                 End While
@@ -526,7 +526,7 @@ Module MD_照会
                 G_W_アイコンファイル_CNT = 0
                 Dim I_P As Integer = 0
                 While (dt1.Rows.Count >= (I_P + 1))
-                    img = Image.FromFile(G_アイコンフォルダ_L & "\" & dt1.Rows(I_P).Item("アイコンファイル"))
+                    img = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(G_アイコンフォルダ_L & "\" & dt1.Rows(I_P).Item("アイコンファイル"))))
                     I_P = I_P + 1
                     L_ImageList1_L.Images.Add(img) ' アイコン イメージ 追加
                 End While

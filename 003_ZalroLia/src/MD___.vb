@@ -176,7 +176,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
             L_cont = InStr(L_DB_PATH, ";DATABASE=") + 10
             L_DB_PATH = Mid(L_DB_PATH, L_cont)
 
-            If GF_ファイル_フォルダ_チェック(L_DB_PATH, "") = "有" Then
+            If GF_ファイル_フォルダ_チェック(L_DB_PATH, "データ") = "有" Then
                 L_データベース = L_DB_PATH
             Else
                 L_データベース = "無"
@@ -342,7 +342,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
             GF_システム起動_チェック = "OK"
 
-            If GF_ファイル_フォルダ_チェック(L_メインDB, "") = "無" Then
+            If GF_ファイル_フォルダ_チェック(L_メインDB, "データ") = "無" Then
                 GS_ERRMSG("システム起動_チェック", "メインDBがありません。")
                 GF_システム起動_チェック = "ERR"
                 Exit Function
@@ -442,7 +442,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
                 Exit Function
             End If
 
-            If GF_ファイル_フォルダ_チェック(L_ファイル, "") = "無" Then
+            If GF_ファイル_フォルダ_チェック(L_ファイル, "データ") = "無" Then
                 GF_ファイル_チェック7 = "ERR"
             Else
                 GF_ファイル_チェック7 = "OK"
@@ -1903,7 +1903,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
             年 = Year(L_DATE)
             月 = Month(L_DATE)
-            日 = Day(L_DATE)
+            日 = DateAndTime.Day(L_DATE)
             時 = Hour(L_DATE)
             分 = Minute(L_DATE)
             秒 = Second(L_DATE)
@@ -1935,7 +1935,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
             年 = Year(L_DATE)
             月 = Month(L_DATE)
-            日 = Day(L_DATE)
+            日 = DateAndTime.Day(L_DATE)
             年_C = 年
             月_C = GF_数字_String変換(月, 2)
             日_C = GF_数字_String変換(日, 2)

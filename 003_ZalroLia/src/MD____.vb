@@ -281,7 +281,7 @@ Module MD_利用者
                         Else
                             If True = (reader("インストール日付") Is DBNull.Value) Then
                                 GF_利用者情報_チェック = "インストール"
-                                MD_画面制御.GS_画面OPEN(L_Form, "")
+                                MD_画面制御.GS_画面OPEN(L_Form, "FZ_使用許諾契約書")
 
                             Else
                                 If 1 = 1 Then

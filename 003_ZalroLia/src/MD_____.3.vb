@@ -38,6 +38,21 @@ Module MD_変数宣言
     Public G_拡張子_office_Ver As String
     Public G_拡張子_印刷ボタン表示 As Boolean
     Public G_拡張子_データ種類ID As Long
+    ''' <summary>
+    ''' Read by F_照会_Tree's layout: False shows the 音源・楽譜の再生 button under the tree. Nothing sets it.
+    ''' </summary>
+    Public G_Movie As Boolean
+    ''' <summary>
+    ''' Drive kinds that Scripting.Drive.DriveType returns.
+    ''' </summary>
+    Public Enum FsoDriveTypes
+        DrvUnknown = 0
+        DrvRemovable = 1
+        DrvFixed = 2
+        DrvRemote = 3
+        DrvCDRom = 4
+        DrvRamDisk = 5
+    End Enum
     Public G_拡張子ID As Long
     Public G_RectTop As Long
     Public G_RectLeft As Long
@@ -320,6 +335,10 @@ Module MD_変数宣言
 
     Public F_照会_Tree_Cmbデータ種類 As ComboBox
     Public F_照会_Tree_lstDirList As Object
+    Public F_照会_Tree_表示 As 照会_Tree_表示
+    ''' <summary>
+    ''' The tree and checkbox used by MD_Tree追加. Both must be set before nodes are added.
+    ''' </summary>
     Public F_照会_Tree_TreeView1 As TreeView
     Public F_照会_Tree_階層表示 As CheckBox
     Public F_照会_Tree_保管場所表示 As CheckBox

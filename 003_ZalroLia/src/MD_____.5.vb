@@ -67,7 +67,7 @@ Module MD_画像処理
             Select Case True
                 Case UCase(Right(L_保管場所, 3)) <> "PNG"
                 Case GF_フォルダ_抽出(L_保管場所) <> GF_PHOTOフォルダ()
-                Case GF_ファイル_フォルダ_チェック(L_保管場所, "") = "無"
+                Case GF_ファイル_フォルダ_チェック(L_保管場所, "データ") = "無"
                 Case Else
                     Kill(L_保管場所)
             End Select
@@ -84,7 +84,7 @@ Module MD_画像処理
             Select Case True
                 Case UCase(Right(L_保管場所, 3)) <> "PNG"
                 Case GF_フォルダ_抽出(L_保管場所) <> GF_PHOTOフォルダ()
-                Case GF_ファイル_フォルダ_チェック(L_保管場所, "") = "無"
+                Case GF_ファイル_フォルダ_チェック(L_保管場所, "データ") = "無"
                 Case Else
                     Kill(L_保管場所)
             End Select
@@ -516,7 +516,7 @@ Module MD_画像処理
     '   画像_サイズ
     '
     '-------------------------------------------------------
-    Public Sub GS_画像_サイズ(ByVal L_FileName As String, ByVal L_サイズ)
+    Public Sub GS_画像_サイズ(ByVal L_FileName As String, ByVal L_サイズ As Object)
         Try
             Dim i_Len As Long
             Dim i_KB As Long
@@ -573,7 +573,7 @@ Module MD_画像処理
     '
     '-------------------------------------------------------
     Public Function GF_画像読み込み処理(ByVal L_DATA As String, _
-                               ByVal L_ImageKit1) As String
+                               ByVal L_ImageKit1 As Object) As String
         Try
             Dim ret As Boolean
             '
@@ -736,7 +736,7 @@ Module MD_画像処理
             Select Case True
                 Case GF_印刷拡張子_チェック(L_File) = "UnMatch" : GF_画像縦横判定 = "" : Exit Function
                 Case Else
-                    Picture1 = System.Drawing.Image.FromFile(L_File)
+                    Picture1 = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(L_File)))
                     If Picture1.Height / Picture1.Width >= 1 Then
                         GF_画像縦横判定 = "縦"
                     Else
@@ -757,7 +757,7 @@ Module MD_画像処理
             Dim L_Table As New System.Data.DataTable
             '
             Select Case True
-                Case GF_ファイル_フォルダ_チェック(L_保管場所, "") <> "有"
+                Case GF_ファイル_フォルダ_チェック(L_保管場所, "データ") <> "有"
                 Case Else
                     L_clsT_データ管理.pstr画像縦横 = GF_画像縦横判定(L_保管場所)
                     Select Case True

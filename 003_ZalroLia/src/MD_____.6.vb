@@ -378,7 +378,7 @@ Module MD_画面制御
                     G_Form_fm_Paint_Edit = fm_Paint_Edit_フォーム
                     Call 画面OPEN(L_Form, fm_Paint_Edit_フォーム, "単独フォーム")
                 Case "fm_Photo_Edit"
-                    Dim fm_Photo_Edit_フォーム As New fm_Photo_Edit
+                    Dim fm_Photo_Edit_フォーム As New fm_Paint_Edit
                     G_Form_fm_Photo_Edit = fm_Photo_Edit_フォーム
                     Call 画面OPEN(L_Form, fm_Photo_Edit_フォーム, "単独フォーム")
                 Case "fm_Edit"
@@ -386,7 +386,7 @@ Module MD_画面制御
                     G_Form_fm_Edit = fm_Edit_フォーム
                     Call 画面OPEN(L_Form, fm_Edit_フォーム, "単独フォーム")
                 Case "fm_Photo_Read"
-                    Dim fm_Photo_Read_フォーム As New fm_Photo_Read
+                    Dim fm_Photo_Read_フォーム As New fm_File
                     G_Form_fm_Photo_Read = fm_Photo_Read_フォーム
                     G_fm_File_SW = "ON"
                     Call 画面OPEN(L_Form, fm_Photo_Read_フォーム, "単独フォーム")

@@ -90,31 +90,31 @@ CHK_020:
                     Case GF_ファイル_フォルダ_チェック(WK_LINK(TB_CNT), "データ") = "無"
                         GF_LINKTABLE_CHK = "ERR"
                         Call GS_ERRMSG("GF_LINKTABLE_CHK", "データベース " & WK_LINK(TB_CNT) & "がありません。環境設定を行って下さい。")
-                    ' Takes the last 18 characters, the length of the file name. A matching name
+                    ' Takes the last 21 characters, the length of the file name. A matching name
                     ' must also have the exact expected full path. A missing file is reported as
                     ' missing and its path is not compared.
-                    Case Right(WK_LINK(TB_CNT), 18) = "QUAVORO-ManagerDB.mdb"
+                    Case Right(WK_LINK(TB_CNT), 21) = "QUAVORO-ManagerDB.mdb"
                         Select Case True
                             Case G_メインDBフォルダ & "\QUAVORO-ManagerDB.mdb" = WK_LINK(TB_CNT)
                             Case Else
                                 GF_LINKTABLE_CHK = "ERR"
                                 Call GS_ERRMSG("GF_LINKTABLE_CHK", "データベース メインDBが設定されていません。環境設定を行って下さい。")
                         End Select
-                    Case Right(WK_LINK(TB_CNT), 18) = "QUAVORO-ManagerWK.mdb"
+                    Case Right(WK_LINK(TB_CNT), 21) = "QUAVORO-ManagerWK.mdb"
                         Select Case True
                             Case Application.StartupPath & "\QUAVORO-ManagerWK.mdb" = WK_LINK(TB_CNT)
                             Case Else
                                 GF_LINKTABLE_CHK = "ERR"
                                 Call GS_ERRMSG("GF_LINKTABLE_CHK", "データベース WORKDBが設定されていません。環境設定を行って下さい。")
                         End Select
-                    Case Right(WK_LINK(TB_CNT), 19) = "QUAVORO-ManagerSET.mde"
+                    Case Right(WK_LINK(TB_CNT), 22) = "QUAVORO-ManagerSET.mde"
                         Select Case True
                             Case Application.StartupPath & "\QUAVORO-ManagerSET.mde" = WK_LINK(TB_CNT)
                             Case Else
                                 GF_LINKTABLE_CHK = "ERR"
                                 Call GS_ERRMSG("GF_LINKTABLE_CHK", "データベース 環境DBが設定されていません。環境設定を行って下さい。")
                         End Select
-                    Case Right(WK_LINK(TB_CNT), 18) = "QUAVORO-ManagerMA.mdb"
+                    Case Right(WK_LINK(TB_CNT), 21) = "QUAVORO-ManagerMA.mdb"
                         Select Case True
                             Case G_メインDBフォルダ & "\QUAVORO-ManagerMA.mdb" = WK_LINK(TB_CNT)
                             Case Else

@@ -52,7 +52,7 @@ Module MD_テーブルリンク
                 Exit Sub
             End If
 
-            If GF_ファイル_フォルダ_チェック(L_Save_DB, "") = "無" Then
+            If GF_ファイル_フォルダ_チェック(L_Save_DB, "データ") = "無" Then
             Else
                 Kill(L_Save_DB)
             End If
@@ -90,6 +90,7 @@ Module MD_テーブルリンク
 
                     If TABLE_NAME_CHK(tb4.SourceTableName) = "MATCH" Then            'リストにある場合
                         tb4.RefreshLink()                ' テーブルリンクを作成
+                        err_SW = Err.Number
                         '   「エラー処理ルーチン」へジャンプ
                         If err_SW <> 0 Then
                             Call GS_ERRMSG("GF_RefreshLinks", tb4.SourceTableName & "のテーブルが接続できませんでした。")

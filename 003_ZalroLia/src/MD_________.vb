@@ -161,11 +161,11 @@ Module MD_バックアップ処理
 
     Public Sub GS_DBコピー処理(ByVal L_DB_新 As String, ByVal L_DB_旧 As String)
         Try
-            If UCase(Microsoft.VisualBasic.Right(L_DB_旧, 22)) <> "QUAVORO-MANAGERV100RV.MDB" Then
+            If UCase(Microsoft.VisualBasic.Right(L_DB_旧, 25)) <> "QUAVORO-MANAGERV100RV.MDB" Then
                 Call GS_ERRMSG("GS_DBコピー処理", "(" & L_DB_旧 & ")　バックアップのファイルが違います。バックアップ処理が出来ませんでした。")
                 Exit Sub
             End If
-            If GF_ファイル_フォルダ_チェック(L_DB_旧, "") = "無" Then
+            If GF_ファイル_フォルダ_チェック(L_DB_旧, "データ") = "無" Then
             Else
                 Kill(L_DB_旧)
             End If
@@ -275,5 +275,85 @@ Module MD_バックアップ処理
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             MessageBox.Show(ex.Message, "GF_バックアップ_CHK", MessageBoxButtons.OK, MessageBoxIcon.Exclamation) 'エラーレポート表示
         End Try
+    End Function
+    '---------------------------------------------------------------------------------
+    '   機能     : 画像復元処理 (GS_画像データバックアップ の逆)
+    '       バックアップファイルのフォルダの L_フォルダ & L_WeekDay → メインDBフォルダの Data_Photo
+    '---------------------------------------------------------------------------------
+    Public Sub GS_画像データ復元(ByVal L_フォルダ As String, ByVal L_WeekDay As String)
+        Try
+            Dim L_コピー先 As String = G_メインDBフォルダ & "\Data_Photo"
+            If Directory.Exists(L_コピー先) Then
+                System.IO.Directory.Delete(L_コピー先, True)
+            End If
+            Call 画像データバックアップ1(GF_フォルダ_抽出(F_復元_Txtバックアップファイル.Text) & "\" & L_フォルダ & L_WeekDay, L_コピー先)
+        Catch ex As Exception
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            MessageBox.Show(ex.Message, "GS_画像データ復元", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)     'エラーレポート表示
+        End Try
+    End Sub
+
+    '   バックアップ用環境DB (L_環境DB) の TK_環境設定B を読み、F_復元 の画面に表示する
+    Public Sub GS_環境設定_復元READ(ByVal L_環境DB As String)
+        Try
+            Dim dt As DataTable = 環境設定B_READ(L_環境DB)
+            If dt Is Nothing Then Exit Sub
+            F_復元_Txtバックアップフォルダ.Text = G_バックアップフォルダ
+            F_復元_TxtSUN1.Text = 日付_Text(dt.Rows(0)("SUN1"))
+            F_復元_TxtMON1.Text = 日付_Text(dt.Rows(0)("MON1"))
+            F_復元_TxtTUE1.Text = 日付_Text(dt.Rows(0)("TUE1"))
+            F_復元_TxtWED1.Text = 日付_Text(dt.Rows(0)("WED1"))
+            F_復元_TxtTHU1.Text = 日付_Text(dt.Rows(0)("THU1"))
+            F_復元_TxtFRI1.Text = 日付_Text(dt.Rows(0)("FRI1"))
+            F_復元_TxtSAT1.Text = 日付_Text(dt.Rows(0)("SAT1"))
+        Catch ex As Exception
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            MessageBox.Show(ex.Message, "GS_環境設定_復元READ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)     'エラーレポート表示
+        End Try
+    End Sub
+
+    '   TK_環境設定B (GS_環境設定_複写 で書いた内容) を TK_環境設定 に書き戻す
+    Public Sub GS_環境設定_復元(ByVal L_環境DB As String)
+        Try
+            Dim dt As DataTable = 環境設定B_READ(L_環境DB)
+            If dt Is Nothing Then Exit Sub
+            Dim CLS As New clsTK_環境設定(1)
+            CLS.pstrバックアップフォルダ = dt.Rows(0)("バックアップフォルダ")
+            CLS.pstrメインDBフォルダ = dt.Rows(0)("メインDBフォルダ")
+            CLS.pblnサーバー機利用 = dt.Rows(0)("サーバー機利用")
+            CLS.pdteSUN1 = 日付_Value(dt.Rows(0)("SUN1"))
+            CLS.pdteMON1 = 日付_Value(dt.Rows(0)("MON1"))
+            CLS.pdteTUE1 = 日付_Value(dt.Rows(0)("TUE1"))
+            CLS.pdteWED1 = 日付_Value(dt.Rows(0)("WED1"))
+            CLS.pdteTHU1 = 日付_Value(dt.Rows(0)("THU1"))
+            CLS.pdteFRI1 = 日付_Value(dt.Rows(0)("FRI1"))
+            CLS.pdteSAT1 = 日付_Value(dt.Rows(0)("SAT1"))
+            If CLS.updateTK_環境設定_復元 Then
+            Else
+                Call GS_ERRMSG("GS_環境設定_復元", "updateTK_環境設定_復元 エラー")
+            End If
+        Catch ex As Exception
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            MessageBox.Show(ex.Message, "GS_環境設定_復元", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)     'エラーレポート表示
+        End Try
+    End Sub
+
+    '   GF_ConnectionString_RVSet は G_バックアップフォルダ の環境DBを開くので、先にそのフォルダを設定する
+    Private Function 環境設定B_READ(ByVal L_環境DB As String) As DataTable
+        Dim dt As New DataTable
+        G_バックアップフォルダ = GF_フォルダ_抽出(L_環境DB)
+        If New clsTK_環境設定B(1).getTK_環境設定B(dt) Then Return dt
+        Call GS_ERRMSG("環境設定B_READ", "getTK_環境設定B エラー")
+        Return Nothing
+    End Function
+
+    Private Function 日付_Text(ByVal L_値 As Object) As String
+        If 日付_Value(L_値) = Nothing Then Return ""
+        Return L_値
+    End Function
+
+    Private Function 日付_Value(ByVal L_値 As Object) As Date
+        If L_値 Is DBNull.Value OrElse L_値 = System.DateTime.MinValue Then Return Nothing
+        Return L_値
     End Function
 End Module

@@ -154,15 +154,15 @@ Public Class fm_Disp
         End Try
     End Sub
 
-    Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+    Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
         Try
             Dim rtn As Boolean
             If ImageKit1.ImageHandle <> 0 Then
                 ImageKit1.FreeMemory(0)
                 ImageKit1.ImageHandle = 0
             End If
-            ImageKit1.File.FileName = FileName
-            ImageKit1.File.LoadPage = Page
+            ImageKit1.File.FileName = e.fileName
+            ImageKit1.File.LoadPage = e.page
             ImageKit1.File.LoadFile(LoadFileConstants.ikLoad)
             rtn = ImageKit1.GetImageType()
             If rtn = False Then
@@ -177,7 +177,7 @@ Public Class fm_Disp
         End Try
 
     End Sub
-    Private Sub ImageKit1_SelEditFunc(ByVal eventSender As System.Object, ByVal eventArgs As AxIMAGEKIT7Lib._IImageKitEvents_SelEditFuncEvent)
+    Private Sub ImageKit1_SelEditFunc(ByVal eventSender As System.Object, ByVal eventArgs As AxIMAGEKIT7Lib._IImageKitEvents_SelEditFuncEvent) Handles ImageKit1.SelEditFunc
         Try
 
 

@@ -267,9 +267,9 @@ Partial Public Class fm_Edit
     Private Sub B_ファイル読込_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles B_ファイル読込.Click
 
         Try
-            If GF_画面状況_チェック_２重起動("fm_Photo_Read") = "ERR" Then Exit Sub
+            If GF_画面状況_チェック_２重起動("fm_File") = "ERR" Then Exit Sub
             Call ヘルプ非表示()
-            Call GS_画面OPEN(Me, "fm_Photo_Read")
+            Call GS_画面OPEN(Me, "fm_File")
         Catch ex As Exception
             GS_Cursors_Default()
 

@@ -61,7 +61,7 @@ Partial Public Class fm_Edit
 	End Sub
 	''' <summary>2010/03/16 ドラックアンドドロップ='''''
 	''' </summary>
-	Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+	Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
 		Try
 			Dim ImageType As Boolean
 			
@@ -70,8 +70,8 @@ Partial Public Class fm_Edit
 				ImageKit1.ImageHandle = 0
 			End If
 			'ファイルの読込
-			ImageKit1.File.FileName = FileName 'ファイル名の設定
-			ImageKit1.File.LoadPage = Page
+			ImageKit1.File.FileName = e.fileName 'ファイル名の設定
+			ImageKit1.File.LoadPage = e.page
 			ImageKit1.File.LoadFile(LoadFileConstants.ikLoad)
 			
 			ImageType = ImageKit1.GetImageType()

@@ -60,10 +60,6 @@ Partial Public Class fm_Edit
     Dim W_RectLeft As Long
     Dim W_RectRight As Long
     Dim W_RectBottom As Long
-    ''' <summary>
-    ''' With no As clause, the constant takes the type of its literal, Double.
-    ''' </summary>
-    Const W_余白 = 0.19685039370078738
 
     Dim WK_TimeCount As Long
 

@@ -279,13 +279,13 @@ Public Class fm_Paint
 	
 	Private Sub B_ファイル読込_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles B_ファイル読込.Click
         Try
-            If GF_画面状況_チェック_２重起動("fm_Photo_Read") = "ERR" Then
+            If GF_画面状況_チェック_２重起動("fm_File") = "ERR" Then
                 Exit Sub
             End If
 
 
             Call MD_画像処理.GS_ツールバーセット7(Me.ImageKit1, "非表示")
-            Call MD_画面制御.GS_画面OPEN(Me, "fm_Photo_Read")
+            Call MD_画面制御.GS_画面OPEN(Me, "fm_File")
 
         Catch ex As Exception
             Call MD_変数宣言.GS_Cursors_Default()
@@ -426,14 +426,14 @@ Public Class fm_Paint
 	''' </summary>
 	Private Sub B_画像加工_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles B_画像加工.Click
         Try
-            If GF_画面状況_チェック_２重起動("fm_Photo_Edit") = "ERR" Then
+            If GF_画面状況_チェック_２重起動("fm_Paint_Edit") = "ERR" Then
                 Exit Sub
             End If
 
             ImageKit1.Edit.Modify()
             Call MD_画像処理.GS_ツールバーセット7(ImageKit1, "非表示")
 
-            Call MD_画面制御.GS_画面OPEN(Me, "fm_Photo_Edit")
+            Call MD_画面制御.GS_画面OPEN(Me, "fm_Paint_Edit")
             Call MD_画像処理.GS_画像コピー7(ImageKit1, fm_Photo_Edit_ImageKit1, 0)
             fm_Photo_Edit_ImageKit1.Display(1)
 
@@ -525,15 +525,15 @@ Public Class fm_Paint
 	''' LoadPage selects the page when the dropped file has several pages. Any existing image is
 	''' freed before loading.
 	''' </summary>
-	Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+	Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
         Dim result As Boolean
         Try
             If Not ImageKit1.ImageHandle = 0 Then
                 ImageKit1.FreeMemory(0)
                 ImageKit1.ImageHandle = 0
             End If
-            ImageKit1.File.FileName = FileName
-            ImageKit1.File.LoadPage = Page
+            ImageKit1.File.FileName = e.fileName
+            ImageKit1.File.LoadPage = e.page
             ImageKit1.File.LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
             result = ImageKit1.GetImageType
             If Not result Then

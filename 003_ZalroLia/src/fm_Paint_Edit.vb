@@ -132,7 +132,7 @@ Dim WK_TimeCount As Long 'タイマーカウント
     Private Sub fm_Paint_Edit_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
 		
         Try
-            fm_Paint_Edit_ImageKit1 = Me.ImageKit1
+            fm_Photo_Edit_ImageKit1 = Me.ImageKit1
             fm_Paint_Edit_Option1_0 = Me.Option1_0
 
             Dim i As Boolean
@@ -344,14 +344,14 @@ Dim WK_TimeCount As Long 'タイマーカウント
             System.Windows.Forms.MessageBox.Show(ex.Message, Name & " fm_Paint_Edit_Resize_処理", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
         End Try
     End Sub
-    Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+    Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
         Try
             If ImageKit1.ImageHandle <> 0 Then
                 ImageKit1.FreeMemory(0)
                 ImageKit1.ImageHandle = 0
             End If
-            ImageKit1.File.FileName = FileName
-            ImageKit1.File.LoadPage = CShort(Page)
+            ImageKit1.File.FileName = e.fileName
+            ImageKit1.File.LoadPage = CShort(e.page)
             ImageKit1.File.LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
             Dim T_Type As Boolean
             T_Type = ImageKit1.GetImageType()

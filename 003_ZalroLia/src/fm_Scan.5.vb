@@ -629,7 +629,7 @@ Partial Public Class fm_Scan
 
             Call ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             GS_Cursors_Default()
@@ -648,7 +648,7 @@ Partial Public Class fm_Scan
 
             Call ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             GS_Cursors_Default()
@@ -669,7 +669,7 @@ Partial Public Class fm_Scan
 
             Call ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             GS_Cursors_Default()
@@ -689,7 +689,7 @@ Partial Public Class fm_Scan
 
             Call ヘルプ非表示()
 
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
 
         Catch ex As Exception
             GS_Cursors_Default()

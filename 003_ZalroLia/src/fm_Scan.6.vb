@@ -5,7 +5,7 @@ Partial Public Class fm_Scan
         Try
             G_Object_分類_選択用 = Cmb分類名05
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_分類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_分類05選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -16,7 +16,7 @@ Partial Public Class fm_Scan
         Try
             G_Object_データ種類_選択用 = Cmbデータ種類
             ヘルプ非表示()
-            GS_画面OPEN(Me, "")
+            GS_画面OPEN(Me, "F_データ種類選択")
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_データ種類選択_Click", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -335,7 +335,7 @@ Public Class fm_Scan_Disp
 
         End Try
     End Sub
-    Private Sub ImageKit1_GetDragDropFileName(ByVal FileName As String, ByVal Page As Integer)
+    Private Sub ImageKit1_GetDragDropFileName(ByVal sender As Object, ByVal e As AxIMAGEKIT7Lib._IImageKitEvents_GetDragDropFileNameEvent) Handles ImageKit1.GetDragDropFileName
         Dim RetBool As Boolean
 
         Try
@@ -347,8 +347,8 @@ Public Class fm_Scan_Disp
             End If
 
             With ImageKit1.File
-                .FileName = FileName
-                .LoadPage = Page
+                .FileName = e.fileName
+                .LoadPage = e.page
                 .LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
             End With
 

@@ -65,7 +65,7 @@ Public Class FZ_説明表示
     End Sub
 
     Private Sub B_説明_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_説明.Click
-        GS_画面OPEN(Me, "")
+        GS_画面OPEN(Me, "FZ_説明表示_Help")
     End Sub
 
     Private Sub LinkLabel_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel.LinkClicked

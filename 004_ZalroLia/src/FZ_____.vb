@@ -42,7 +42,7 @@ Public Class FZ_説明入力
         End If
 
 
-        If GF_ファイル_フォルダ_チェック(str_Word_フルパス, "") = "無" Then
+        If GF_ファイル_フォルダ_チェック(str_Word_フルパス, "データ") = "無" Then
 
             FileCopy(Application.StartupPath + "\空説明.doc", str_Word_フルパス)
         End If

@@ -46,4 +46,30 @@ Module MD_レポート
         End Try
     End Sub
 
+    '*== GS_日数削除 : 指定日より前の行を削除 ==================================================================
+    ''' <summary>
+    ''' Deletes from L_テーブル the rows whose date (the table's first date column) is before L_日付.
+    ''' A table with no date column keeps all its rows.
+    ''' </summary>
+    Public Sub GS_日数削除(ByVal L_テーブル As String, ByVal L_日付 As Date)
+        Try
+            Using L_Connection As New OleDb.OleDbConnection(GF_ConnectionString())
+                Dim L_Table As New DataTable
+                Call New OleDb.OleDbDataAdapter("SELECT * FROM [" & L_テーブル & "] WHERE 1 = 0", L_Connection).Fill(L_Table)
+                For Each L_列 As DataColumn In L_Table.Columns
+                    If L_列.DataType Is GetType(Date) Then
+                        Dim L_Command As New OleDb.OleDbCommand("DELETE FROM [" & L_テーブル & "] WHERE [" & L_列.ColumnName & "] < ?", L_Connection)
+                        L_Command.Parameters.AddWithValue("@日付", L_日付)
+                        L_Connection.Open()
+                        L_Command.ExecuteNonQuery()
+                        Exit For
+                    End If
+                Next
+            End Using
+        Catch ex As Exception
+            GS_Cursors_Default()
+            MessageBox.Show(ex.Message, "GS_日数削除", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
 End Module

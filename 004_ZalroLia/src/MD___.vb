@@ -85,7 +85,7 @@ Module MD_基本
                 Return "ERR"
             End If
 
-            If GF_ファイル_フォルダ_チェック(L_ファイル, "") = "無" Then
+            If GF_ファイル_フォルダ_チェック(L_ファイル, "データ") = "無" Then
                 Return "ERR"
             Else
                 Return "OK"
@@ -1103,7 +1103,7 @@ Module MD_基本
         Try
             Dim L_YEAR As Integer = Year(L_DATE)
             Dim L_MONTH As Integer = Month(L_DATE)
-            Dim L_DAY As Integer = Day(L_DATE)
+            Dim L_DAY As Integer = DateAndTime.Day(L_DATE)
             Dim L_HOUR As Integer = Hour(L_DATE) 'H 0～23
             Dim L_MINUTE As Integer = Minute(L_DATE) '- 分 0～59
             Dim L_SECOND As Integer = Second(L_DATE) 'S 0～59
@@ -1127,7 +1127,7 @@ Module MD_基本
         Try
             Dim L_YEAR As Integer = Year(L_DATE)
             Dim L_MONTH As Integer = Month(L_DATE)
-            Dim L_DAY As Integer = Day(L_DATE)
+            Dim L_DAY As Integer = DateAndTime.Day(L_DATE)
             Dim W_YEAR_S As String = CStr(L_YEAR)
             Dim W_MONTH_S As String = GF_数字_String変換(L_MONTH, 2)
             Dim W_DAY_S As String = GF_数字_String変換(L_DAY, 2)

@@ -11,7 +11,7 @@ Module MD_画面制御
 
             If GF_起動フォーム_チェック("FZ_説明入力") = "ERR" Then Exit Sub
             If GF_起動フォーム_チェック("FZ_説明表示") = "ERR" Then Exit Sub
-            Call GS_画面OPEN(L_Form, "")
+            Call GS_画面OPEN(L_Form, "FZ_説明表示")
 
         Catch ex As Exception
             Call GS_Cursors_Default()

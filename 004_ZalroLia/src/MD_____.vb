@@ -21,7 +21,7 @@ Module MD_変数宣言
 
 	' FZ_DV_HELP ColorScrollBar
 	Public G_P_Txt説明 As String
-	Public G_Txt縦横 As String
+	Public G_P_Txt縦横(2) As String
 
 	' FZ_DV_説明 ColorScrollBar
 	Public G_P_分類ID01 As Long
@@ -120,7 +120,7 @@ Module MD_変数宣言
 	Public G_アイコン種類 As String
 
 	' Init. Application
-	Public G_フォーム(2) As String
+	Public G_P_フォーム(2) As String
 
 
 	'*******************************
