@@ -45,4 +45,6 @@ INSERT INTO MSysQueries (Seq, Name, SQL) VALUES
   (8, 'Q_TW_データ管理_追加分', 'SELECT M.データ管理IDの最大, W.データ管理ID, W.データ種類ID, W.説明, W.保管場所, W.備考, W.分類ID01, W.分類ID02, W.分類ID03, W.分類ID04, W.分類ID05, W.グループ01, W.グループ02, W.グループ03, W.グループ04, W.グループ05, W.グループ, W.追番, W.スキャナー取り込み区分, W.保管フォルダ, W.画像縦横, iif(W.新規作成日 IS NULL, datetime(''now'',''localtime''), W.新規作成日) AS 新規作成日, W.更新日 FROM TW_データ管理 AS W, Q_データ管理IDの最大 AS M WHERE (W.データ区分 IS NULL OR W.データ区分 = 0) AND NOT EXISTS (SELECT 1 FROM TW_データ管理 AS X WHERE X.データ区分 = 1 AND X.保管場所 = W.保管場所)'),
   (9, 'Q_データ管理_印刷データ', 'SELECT データ管理ID, データ種類ID, 説明, 保管場所, 追番, スキャナー取り込み区分, 画像縦横, 分類ID01, 分類ID02, 分類ID03, 分類ID04, 分類ID05, グループ01, グループ02, グループ03, グループ04, グループ05, グループ FROM T_データ管理 ORDER BY 追番, データ管理ID'),
   (10, 'Q_データ管理_印刷データ_縦', 'SELECT データ管理ID, データ種類ID, 説明, 保管場所, 追番, スキャナー取り込み区分, 画像縦横, 分類ID01, 分類ID02, 分類ID03, 分類ID04, 分類ID05 FROM T_データ管理 WHERE 画像縦横 = ''縦'' ORDER BY 追番'),
-  (11, 'Q_データ管理_印刷データ_横', 'SELECT データ管理ID, データ種類ID, 説明, 保管場所, 追番, スキャナー取り込み区分, 画像縦横, 分類ID01, 分類ID02, 分類ID03, 分類ID04, 分類ID05 FROM T_データ管理 WHERE 画像縦横 = ''横'' ORDER BY 追番');
+  (11, 'Q_データ管理_印刷データ_横', 'SELECT データ管理ID, データ種類ID, 説明, 保管場所, 追番, スキャナー取り込み区分, 画像縦横, 分類ID01, 分類ID02, 分類ID03, 分類ID04, 分類ID05 FROM T_データ管理 WHERE 画像縦横 = ''横'' ORDER BY 追番'),
+  (12, 'Q_データ管理_文字項目01', 'SELECT DISTINCT 文字項目01 FROM T_データ管理 WHERE 文字項目01 > '''' ORDER BY 文字項目01'),
+  (13, 'Q_データ管理_文字項目02', 'SELECT DISTINCT 文字項目02 FROM T_データ管理 WHERE 文字項目02 > '''' ORDER BY 文字項目02');

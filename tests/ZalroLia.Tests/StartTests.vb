@@ -1,0 +1,370 @@
+Imports System.IO
+
+''' <summary>The start and the main menu's screens, each opened from the program's own main menu.</summary>
+<Collection("Database files")>
+Public Class StartTests
+    Implements IDisposable
+
+    Private ReadOnly _files As New JetFiles()
+    Private ReadOnly _pictures As String = Path.Combine(Path.GetTempPath(), "StartTests-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _before As New HashSet(Of String)
+
+    ''' <summary>
+    ''' Adds the folders the program ships beside its databases (the start checks PDF; the tree reads ICON),
+    ''' after noting what the folders the jobs write to (ini, backups, renamed data base) hold.
+    ''' </summary>
+    Public Sub New()
+        For Each folder As String In Watched()
+            If Directory.Exists(folder) Then _before.UnionWith(Directory.GetFileSystemEntries(folder))
+        Next
+        For Each name As String In {"ICON", "ICON_L", "ICON_PG", "F_WORK", "PDF"}
+            Dim target As String = Path.Combine(Application.StartupPath, name)
+            If Not Directory.Exists(target) Then FileIO.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), target)
+        Next
+    End Sub
+
+    Private Shared Function Watched() As String()
+        Return {Application.StartupPath, Path.Combine(Application.StartupPath, "バックアップフォルダ"), Path.Combine(Application.StartupPath, "Data")}
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using New DialogLog()
+            ' The screens first: the menu asks before it closes over open screens.
+            For Each screen As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+                If Not TypeOf screen Is FA_メインメニュー Then screen.Close()
+            Next
+            For Each screen As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                screen.Close()
+            Next
+        End Using
+        For Each entry As String In Watched().Where(AddressOf Directory.Exists).SelectMany(AddressOf Directory.GetFileSystemEntries).Where(Function(e) Not _before.Contains(e)).ToList()
+            If Directory.Exists(entry) Then Directory.Delete(entry, True) Else File.Delete(entry)
+        Next
+        If Directory.Exists(_pictures) Then Directory.Delete(_pictures, True)
+        _files.Dispose()
+    End Sub
+
+    ''' <summary>The main menu's default instance (My.Forms of the program), the form Program.Main runs.</summary>
+    Private Shared Function MainMenu() As FA_メインメニュー
+        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Return CType(CallByName(forms, "FA_メインメニュー", CallType.Get), FA_メインメニュー)
+    End Function
+
+    ''' <summary>The start as Program.Main runs it, without its message loop: the menu's Load does the start.</summary>
+    Private Shared Function StartMenu() As FA_メインメニュー
+        Dim menu As FA_メインメニュー = MainMenu()
+        menu.Show()
+        Application.DoEvents()
+        Return menu
+    End Function
+
+    ''' <summary>
+    ''' Runs open while each modal window that shows (screen or message box) is handed to work, which may use
+    ''' it and returns the answer that closes it; keeps each window's title and message.
+    ''' </summary>
+    Private Shared Function Answering(ByVal open As Action, ByVal work As Func(Of Form, DialogResult)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim handled As New HashSet(Of Form)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso handled.Add(f)).ToList()
+                        Dim text As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        seen.Add(box.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(box))))
+                        ' Outside the tick: a timer does not tick again while its own handler runs.
+                        box.BeginInvoke(New MethodInvoker(
+                            Sub()
+                                Dim answer As DialogResult = work(box)
+                                If Not box.IsDisposed AndAlso box.Visible Then box.DialogResult = answer
+                            End Sub))
+                    Next
+                End Sub
+            timer.Start()
+            open()
+        End Using
+        Return seen
+    End Function
+
+    ''' <summary>Rows in a table, read through the program's own connection (its OleDb stand-in, which 004 repeats).</summary>
+    Private Shared Function Count(ByVal table As String) As Integer
+        Dim program As Reflection.Assembly = GetType(FA_メインメニュー).Assembly
+        Dim text As Object = program.GetType("ZalroLia.MD_変数宣言").GetMethod("GF_ConnectionString").Invoke(Nothing, Nothing)
+        Using connection As Common.DbConnection = CType(Activator.CreateInstance(program.GetType("System.Data.OleDb.OleDbConnection"), text), Common.DbConnection)
+            connection.Open()
+            Dim command As Common.DbCommand = connection.CreateCommand()
+            command.CommandText = "SELECT COUNT(*) FROM " & table
+            Return CInt(command.ExecuteScalar())
+        End Using
+    End Function
+
+    ''' <summary>Registers a picture file that exists: a T_データ管理 row through the program's own data class.</summary>
+    Private Function Register(ByVal id As Integer, ByVal 説明 As String) As Boolean
+        Directory.CreateDirectory(_pictures)
+        Dim file As String = Path.Combine(_pictures, 説明 & ".png")
+        Using picture As New Drawing.Bitmap(8, 8)
+            picture.Save(file, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim record As New clsT_データ管理(id)
+        record.pintデータ種類ID = 27
+        record.pstr説明 = 説明
+        record.pstr保管場所 = file
+        record.pstr保管フォルダ = _pictures
+        Return record.insertデータ管理()
+    End Function
+
+    Private Shared Function Today曜日() As String
+        Return {"SUN", "MON", "TUE", "WED", "THU", "FRI", "SAT"}(Weekday(Today, FirstDayOfWeek.Sunday) - 1)
+    End Function
+
+    <Fact>
+    Public Sub MainOpensTheMenuWithTheTreeOfTheRegisteredFiles()
+        Assert.True(Register(1, "家族写真"))
+        Dim children As New List(Of Form)
+        Dim nodes As New List(Of String)
+        Using dialogs As New DialogLog(), timer As New Timer With {.Interval = 300}
+            Dim ticks As Integer = 0
+            ' Once the menu shows: keep and close its screens, then close the menu, which ends Main.
+            AddHandler timer.Tick,
+                Sub()
+                    ticks += 1
+                    Dim menu As FA_メインメニュー = MainMenu()
+                    If ticks > 100 Then Application.ExitThread()
+                    If Not menu.Visible OrElse ticks > 100 Then Return
+                    If children.Count = 0 Then
+                        children.AddRange(menu.MdiChildren)
+                        For Each child As Form In children
+                            nodes.AddRange(child.Controls.Find("TreeView1", True).Cast(Of TreeView)().SelectMany(Function(t) AllNodes(t.Nodes)))
+                            child.Close()
+                        Next
+                    Else
+                        menu.Close()
+                    End If
+                End Sub
+            timer.Start()
+            MD_MP3.Program.Main()
+            Assert.Empty(dialogs.Messages)
+        End Using
+        Assert.IsType(Of F_照会_Tree)(children.Single())
+        Assert.Contains("家族写真", nodes)
+        Assert.Equal(_files.DataFolder, G_メインDBフォルダ)
+    End Sub
+
+    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of String)
+        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n.Text}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    <Fact>
+    Public Sub CategoryMenuOpensTheCategoryMasterWithItsRows()
+        Using dialogs As New DialogLog()
+            StartMenu().分類登録ToolStripMenuItem.PerformClick()
+            Dim screen As F_分類登録 = Application.OpenForms.OfType(Of F_分類登録)().Single()
+            Assert.Contains("スキャナー", screen.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+            Assert.Empty(dialogs.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DataTypeMenuOpensTheDataTypeMasterWithItsRows()
+        Using dialogs As New DialogLog()
+            StartMenu().データ種類登録ToolStripMenuItem.PerformClick()
+            Dim screen As F_データ種類登録 = Application.OpenForms.OfType(Of F_データ種類登録)().Single()
+            Assert.Contains("画像", screen.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+            Assert.Empty(dialogs.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HelpMenuOpensTheManual()
+        Using dialogs As New DialogLog()
+            StartMenu().操作説明ToolStripMenuItem.PerformClick()
+            Assert.True(Application.OpenForms.OfType(Of FZ_説明表示_Help)().Single().Visible)
+            Assert.Empty(dialogs.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SettingsOpenOnlyWithNoOtherScreenAndSaveTheChangeOnClose()
+        Dim menu As FA_メインメニュー = StartMenu()
+        Dim refused As List(Of String) = Answering(Sub() menu.環境設定ToolStripMenuItem.PerformClick(), Function(box) DialogResult.OK)
+        Assert.Contains("他に起動している画面があります", refused.Single())
+
+        Application.OpenForms.OfType(Of F_照会_Tree)().Single().Close()
+        Dim shownFolder As String = Nothing
+        Dim seen As List(Of String) = Answering(
+            Sub() menu.環境設定ToolStripMenuItem.PerformClick(),
+            Function(box)
+                Dim screen As F_環境設定 = TryCast(box, F_環境設定)
+                If screen Is Nothing Then Return DialogResult.OK
+                shownFolder = screen.メインDBフォルダTextBox.Text
+                screen.Cmb処理種類.Text = "楽器演奏"
+                Return DialogResult.OK
+            End Function)
+
+        Assert.Equal(_files.DataFolder, shownFolder)
+        Assert.Equal(1, seen.Count)
+        Assert.Equal("OK", GF_TK_環境設定_READ())
+        Assert.Equal("楽器演奏", G_設定01)
+    End Sub
+
+    <Fact>
+    Public Sub BackupAndRestoreAreRefusedForFreeware()
+        Using dialogs As New DialogLog()
+            Dim menu As FA_メインメニュー = StartMenu()
+            menu.バックアップToolStripMenuItem.PerformClick()
+            menu.復元処理ToolStripMenuItem.PerformClick()
+
+            Assert.Equal(2, dialogs.Messages.Count)
+            Assert.Contains("バックアップ処理は出来ません", dialogs.Messages(0))
+            Assert.Contains("復元処理は出来ません", dialogs.Messages(1))
+            Assert.Empty(Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f Is F_バックアップ OrElse TypeOf f Is F_復元))
+        End Using
+    End Sub
+
+    ''' <summary>Behind the gate: the backup screen, opened directly, copies the data base to today's slot and dates it.</summary>
+    Private Function Backup() As List(Of String)
+        Using dialogs As New DialogLog()
+            Dim screen As New F_バックアップ()
+            screen.Show()
+            screen.B_実行.PerformClick()
+            Return dialogs.Messages
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub BackupWritesTodaysCopyAndDatesItsSlot()
+        StartMenu()
+        Dim folder As String = _files.StartFolder & "\バックアップフォルダ"
+
+        Assert.Equal({"バックアップが完了しました。"}, Backup().Select(Function(m) m.Substring(m.IndexOf(": ") + 2)))
+
+        Assert.True(File.Exists((folder & "\QUAVORO-ManagerDB.mdb" & Today曜日()).Replace("\"c, Path.DirectorySeparatorChar)))
+        Assert.True(File.Exists((folder & "\QUAVORO-ManagerV100RV.mdb").Replace("\"c, Path.DirectorySeparatorChar)))
+        Assert.Equal("OK", GF_TK_環境設定_READ())
+        Assert.Equal("NO", GF_バックアップ_CHK())
+    End Sub
+
+    <Fact>
+    Public Sub RestoreReadsTheBackupsSlotsAndPutsTheBackedUpDataBack()
+        StartMenu()
+        Assert.True(Register(1, "前"))
+        Backup()
+        Assert.True(Register(2, "後"))
+
+        Dim screen As New F_復元()
+        screen.Show()
+        screen.Txtバックアップファイル.Text = _files.StartFolder & "\バックアップフォルダ\QUAVORO-ManagerV100RV.mdb"
+        GS_環境設定_復元READ(screen.Txtバックアップファイル.Text)
+        Dim slot As TextBox = CType(screen.Controls.Find("Txt" & Today曜日() & "1", True).Single(), TextBox)
+        Assert.Equal(Today.ToString("yyyy/MM/dd"), CDate(slot.Text).ToString("yyyy/MM/dd"))
+
+        Dim seen As List(Of String) = Answering(
+            Sub() CType(screen.Controls.Find("B_復元_" & Today曜日(), True).Single(), Button).PerformClick(),
+            Function(box) DialogResult.Yes)
+
+        Assert.Contains("のデータに戻します", seen(0))
+        Assert.Contains("のデータに復元をしました", seen(1))
+        Assert.Equal(1, Count("T_データ管理"))
+    End Sub
+
+    <Fact>
+    Public Sub ConnectionResetDeletesEveryComputersRowOnlyWhenConfirmed()
+        Dim menu As FA_メインメニュー = StartMenu()
+        ' A second computer's row, written as that computer's start writes it.
+        Dim thisComputer As String = menu.Label_コンピュータ１
+        menu.Label_コンピュータ１ = "OTHER-PC"
+        GS_接続状況_クライアント作成()
+        menu.Label_コンピュータ１ = thisComputer
+
+        Answering(Sub() menu.システム接続状況リセットToolStripMenuItem.PerformClick(), Function(box) DialogResult.No)
+        Assert.Equal(2, Count("TY_接続状況"))
+
+        Dim seen As List(Of String) = Answering(Sub() menu.システム接続状況リセットToolStripMenuItem.PerformClick(), Function(box) DialogResult.Yes)
+        Assert.Contains("システム接続状況をリセット", seen.Single())
+        Assert.Equal(0, Count("TY_接続状況"))
+    End Sub
+
+    <Fact>
+    Public Sub ProductRegistrationShowsTheLicenceAndRefusesAWrongKey()
+        Dim shown As String = Nothing
+        Dim seen As List(Of String) = Answering(
+            Sub() StartMenu().製品登録ToolStripMenuItem.PerformClick(),
+            Function(box)
+                Dim screen As F_パスワード = TryCast(box, F_パスワード)
+                If screen Is Nothing Then Return DialogResult.OK
+                shown = screen.ラベル_契約状況TextBox.Text
+                screen.ご利用者名TextBox.Text = "利用者"
+                screen.購入数TextBox.Text = "3"
+                screen.パスワードTextBox.Text = "WRONG-KEY"
+                screen.B_登録.PerformClick()
+                Return DialogResult.Cancel
+            End Function)
+
+        Assert.Equal("ライセンス登録がされていません。", shown)
+        Assert.Contains("登録ＫＥＹに間違いがあります", seen.Last())
+        Assert.Equal(0, GF_利用者情報_購入数())
+    End Sub
+
+    <Fact>
+    Public Sub LicenceAgreementMenuShowsTheAgreement()
+        Dim text As String = Nothing
+        Answering(Sub() StartMenu().使用許諾契約書ToolStripMenuItem.PerformClick(),
+                  Function(box)
+                      If TypeOf box Is FZ_使用許諾契約書_表示 Then text = CType(box, FZ_使用許諾契約書_表示).Label_表題.Text
+                      Return DialogResult.OK
+                  End Function)
+        Assert.Equal("使用許諾契約書", text)
+    End Sub
+
+    <Fact>
+    Public Sub OrderMenuOpensTheOrderFormThatPricesTheLicences()
+        Dim total As String = Nothing
+        Answering(Sub() StartMenu().ご注文ToolStripMenuItem.PerformClick(),
+                  Function(box)
+                      Dim screen As F_ご注文 = TryCast(box, F_ご注文)
+                      If screen Is Nothing Then Return DialogResult.OK
+                      screen.新規ご購入数TextBox.Text = "1"
+                      screen.追加ご購入数TextBox.Text = "2"
+                      screen.B_計算.PerformClick()
+                      total = screen.合計金額TextBox.Text
+                      Return DialogResult.OK
+                  End Function)
+        Assert.Equal(7000, CInt(total))
+    End Sub
+
+    <Fact>
+    Public Sub ChangeHistoryMenuListsTheChanges()
+        Dim change As New clsTR_変更内容(1)
+        change.pstr変更日付 = "2024/01/01"
+        change.pstr変更内容 = "初版"
+        Assert.True(change.insert変更内容())
+        Using dialogs As New DialogLog()
+            StartMenu().システム変更履歴ToolStripMenuItem.PerformClick()
+            Dim screen As FZ_システム変更履歴表示 = Application.OpenForms.OfType(Of FZ_システム変更履歴表示)().Single()
+            Assert.Equal("初版", screen.ListView1.Items.Cast(Of ListViewItem)().Single().SubItems(2).Text)
+            Assert.Empty(dialogs.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VersionMenuShowsTheVersion()
+        Dim text As String = Nothing
+        Answering(Sub() StartMenu().バージョン情報ToolStripMenuItem.PerformClick(),
+                  Function(box)
+                      If TypeOf box Is F_AboutBox Then text = String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text))
+                      Return DialogResult.OK
+                  End Function)
+        Assert.Contains(Application.ProductVersion, text)
+    End Sub
+
+    <Fact>
+    Public Sub ExitAsksOverOpenScreensAndThenDropsThisComputersConnection()
+        Dim menu As FA_メインメニュー = StartMenu()
+        Assert.Equal(1, Count("TY_接続状況"))
+
+        Dim seen As List(Of String) = Answering(Sub() menu.システム終了ToolStripMenuItem.PerformClick(), Function(box) DialogResult.Yes)
+
+        Assert.Contains("システムを終了してもよろしいですか", seen.Single())
+        Assert.True(menu.IsDisposed)
+        Assert.Equal(0, Count("TY_接続状況"))
+    End Sub
+End Class
