@@ -222,10 +222,11 @@ Module MD_照会
             GF_データ管理_MaxID = 0
             bl_Rst = cT_データ管理.getデータ管理_MaxID(dt) ' データ管理_MaxID 取得処理
             If bl_Rst = True Then
-                ' Next free ID is the current maximum plus one, e.g. a maximum of 41 gives 42.
+                ' Next free ID is the current maximum plus one, e.g. a maximum of 41 gives 42,
+                ' and 1 on an empty table (the maximum is Null there).
                 ' The code reads Rows(0), so the lookup must return at least one row when it
                 ' reports True.
-                L_データ管理ID = dt.Rows(0).Item("データ管理_MaxID") + 1 ' データ管理_MaxID設定処理
+                L_データ管理ID = Val(dt.Rows(0).Item("データ管理_MaxID").ToString) + 1 ' データ管理_MaxID設定処理
                 GF_データ管理_MaxID = L_データ管理ID
             End If
             Exit Function

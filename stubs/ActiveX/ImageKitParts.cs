@@ -385,7 +385,8 @@ namespace ActiveX
 
         public bool List()
         {
-            DsNameList = SourceName;
+            // The default source, then each source, each followed by a comma.
+            DsNameList = SourceName + "," + SourceName + ",";
             return initialized;
         }
 

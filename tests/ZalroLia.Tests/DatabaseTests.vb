@@ -79,10 +79,11 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub FirstKeyOnAnEmptyTableCanBeRegisteredAndTheNextFollowsIt()
-        Dim first As Long = GF_データ管理_MaxID()
-        Assert.True(Register(CInt(first), "/data/a.jpg", 0, ""))
+        Assert.Equal(1L, GF_データ管理_MaxID())
+        Assert.True(Register(1, "/data/a.jpg", 0, ""))
 
-        Assert.Equal(first + 1, GF_データ管理_MaxID())
+        Assert.Equal(2L, GF_データ管理_MaxID())
+        Assert.Empty(_dialogs.Messages)
     End Sub
 
     <Fact>
