@@ -193,7 +193,7 @@ Public Class F_フォルダ一括登録
 
             入力チェック = "OK"
 
-            If MD_Tree追加.GF_データ種類_CHK(Cmbデータ種類.Text) = "ERR" Then
+            If Cmbデータ種類.Text > " " AndAlso MD_Tree追加.GF_データ種類_CHK(Cmbデータ種類.Text) = "ERR" Then
                 MD_基本.GS_ERRMSG("入力チェック", "データ種類がデータ種類マスターに登録されていません。")
                 入力チェック = "ERR"
                 Exit Function

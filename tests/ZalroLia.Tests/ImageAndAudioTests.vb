@@ -1,0 +1,327 @@
+Imports System.IO
+Imports System.Drawing
+Imports System.Reflection
+
+''' <summary>
+''' Scanning, viewing and editing images, and pairing audio with scores to practise, through the
+''' screens as the program opens them from the 照会 screen, on fresh database files.
+''' </summary>
+<Collection("Database files")>
+Public Class ImageAndAudioTests
+    Implements IDisposable
+
+    Private ReadOnly _files As New JetFiles()
+    Private ReadOnly _answers As New Answers()
+
+    Private ReadOnly _made As New List(Of String)
+
+    ''' <summary>Starts the program as its Main does: the main menu, whose Load opens the 照会 screen.</summary>
+    Public Sub New()
+        For Each folder As String In {"ICON", "ICON_L", "PDF"}
+            Dim target As String = Path.Combine(_files.StartFolder, folder)
+            If Directory.Exists(target) Then Continue For
+            Directory.CreateDirectory(target)
+            _made.Add(target)
+            For Each file As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
+                IO.File.Copy(file, Path.Combine(target, Path.GetFileName(file)))
+            Next
+        Next
+        MainMenu().Show()
+        Assert.Empty(_answers.Messages)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+            open.Dispose()
+        Next
+        _answers.Dispose()
+        For Each folder As String In _made
+            Directory.Delete(folder, True)
+        Next
+        _files.Dispose()
+    End Sub
+
+    ' ---- J15 scan ----
+
+    <Fact>
+    Public Sub ScannerButtonOpensTheScanScreenWhoseScanSavesThePageAndRegistersIt()
+        Dim scan As fm_Scan = ScanOnePage()
+
+        Assert.Equal("Blank Page Scanner", Find(scan, "Combo1").Text)
+        Dim id As Long = G_Scan_データ管理ID(1)
+        Dim png As String = _files.DataFolder & "\Data_Photo\" & id.ToString("000000") & ".png"
+        Assert.True(File.Exists(Local(png)))
+        Dim row As DataRow = Record(id)
+        Assert.True(CBool(row("スキャナー取り込み区分")))
+        Assert.Equal(png, row("保管場所"))
+        Assert.Equal(32, CInt(row("データ種類ID")))
+        Assert.Equal(" スキャナー取り込み未処理分", row("グループ01"))
+        Assert.Equal("縦", row("画像縦横"))
+        Assert.Equal("1 件", Find(scan, "lbl取込件数").Text)
+        Assert.Empty(_answers.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub FreewareWithMoreThan22ScannedPagesIsRefusedTheScanScreen()
+        For id As Integer = 1 To 23
+            Dim page As New clsT_データ管理(id)
+            page.pintデータ種類ID = 32
+            page.pstr説明 = "頁" & id
+            page.pstr保管場所 = _files.DataFolder & "\Data_Photo\" & id.ToString("000000") & ".png"
+            page.pblnスキャナー取り込み区分 = True
+            Assert.True(page.insertデータ管理())
+        Next
+
+        Press(OpenTree(), "B_スキャナー")
+
+        Assert.Empty(Application.OpenForms.OfType(Of fm_Scan)())
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("スキャナー取込件数は20件までです。"))
+    End Sub
+
+    ' ---- J16 view ----
+
+    <Fact>
+    Public Sub ImageDisplayButtonShowsTheScannedPageFullSize()
+        Dim scan As fm_Scan = ScanOnePage()
+
+        Press(scan, "B_画像表示")
+
+        Dim view As fm_Disp = Application.OpenForms.OfType(Of fm_Disp)().Single()
+        Dim shown As Object = Find(view, "ImageKit1")
+        Assert.NotEqual(0, CInt(shown.ImageHandle))
+        Assert.Equal(827, CInt(shown.ImageWidth))
+        Assert.Equal(1169, CInt(shown.ImageHeight))
+        Assert.Empty(_answers.Messages)
+    End Sub
+
+    ' ---- J17 edit ----
+
+    <Fact>
+    Public Sub RotatingByPlusAndMinus90ThenClosingSavesThePngTurned()
+        Dim scan As fm_Scan = ScanOnePage()
+        Dim png As String = Local(_files.DataFolder & "\Data_Photo\" & G_Scan_データ管理ID(1).ToString("000000") & ".png")
+        Dim before As Size = PictureSize(png)
+
+        Press(scan, "B_画像編集")
+        Dim edit As fm_Edit = Application.OpenForms.OfType(Of fm_Edit)().Single()
+        Press(edit, "B_90")
+        Press(edit, "B_90")
+        Press(edit, "B_90M")
+        edit.Close()
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("編集した画像を反映します。"))
+        Assert.Equal(New Size(before.Height, before.Width), PictureSize(png))
+        Assert.True(edit.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub FileReadButtonOfTheEditScreenOpensTheFolderImageList()
+        Dim scan As fm_Scan = ScanOnePage()
+        Press(scan, "B_画像編集")
+        Dim edit As fm_Edit = Application.OpenForms.OfType(Of fm_Edit)().Single()
+
+        Press(edit, "B_ファイル読込")
+
+        Dim files As fm_File = Application.OpenForms.OfType(Of fm_File)().Single()
+        Dim folders As Object = Find(files, "lstDirList")
+        folders.Path = Local(_files.DataFolder & "\Data_Photo")
+        Raise(folders, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+        Assert.Contains(G_Scan_データ管理ID(1).ToString("000000") & ".png", CType(Find(files, "ListBox1"), ListBox).Items.Cast(Of String)())
+    End Sub
+
+    ' ---- J20 / J21 audio with scores ----
+
+    <Fact>
+    Public Sub PairingAudioWithScoresRegistersThreeNumberedRowsUnderTheTune()
+        Register(1, "/music/tune.mp3", 3, False)
+        Register(2, "/music/score1.png", 1, False)
+        Register(3, "/music/score2.png", 1, False)
+        Dim tree As F_照会_Tree = OpenTree()
+        SelectEntry(tree, 1, "/music/tune.mp3") : Press(tree, "B_選択_音源")
+        SelectEntry(tree, 2, "/music/score1.png") : Press(tree, "B_選択_楽譜1")
+        SelectEntry(tree, 3, "/music/score2.png") : Press(tree, "B_選択_楽譜2")
+        Dim first As Long = GF_データ管理_MaxID()
+
+        WhenShown(Of F_音源_楽譜_登録)(Sub(pair)
+                                       Find(pair, "Txt説明").Text = "練習曲"
+                                       Press(pair, "B_登録")
+                                   End Sub)
+        Press(tree, "B_登録処理")
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("登録が完了しました。"))
+        Dim paths As String() = {"/music/tune.mp3", "/music/score1.png", "/music/score2.png"}
+        For i As Integer = 0 To 2
+            Dim row As DataRow = Record(first + i)
+            Assert.Equal(paths(i), row("保管場所"))
+            Assert.Equal(i + 1, CInt(row("追番")))
+            Assert.Equal("練習曲", row("グループ"))
+            Assert.Equal("音楽", row("グループ01"))
+            Assert.Equal("楽器演奏", row("グループ02"))
+            Assert.True(CBool(row("チェック項目01")))
+        Next
+        Assert.Equal("", Find(tree, "Txt音源").Text)
+    End Sub
+
+    <Fact>
+    Public Sub PlayOpensThePractiseScreenForOneOrTwoScoresWithThePlayerToldTheAudio()
+        ' The program loads only full Windows paths (a drive or \\ first); \\usr\… is /usr/… here.
+        Dim score As String = "\" & _files.DataFolder.Replace("/", "\") & "\score.png"
+        Using page As New Bitmap(40, 60)
+            page.Save(Local(score), Imaging.ImageFormat.Png)
+        End Using
+        Register(1, "/music/tune.mp3", 3, True)
+        Register(2, score, 1, True)
+        Dim tree As F_照会_Tree = OpenTree()
+        SelectEntry(tree, 1, "/music/tune.mp3")
+
+        Press(tree, "B_Play")
+
+        Assert.Empty(_answers.Messages)
+        Dim one As F_楽器練習_楽譜01 = Application.OpenForms.OfType(Of F_楽器練習_楽譜01)().Single()
+        Assert.Same(MainMenu(), one.MdiParent)
+        Assert.Equal("/music/tune.mp3", CType(Find(one, "AxWindowsMediaPlayer1"), Object).URL)
+        Assert.Equal(60, CInt(CType(Find(one, "ImageKit1"), Object).ImageHeight))
+
+        Register(3, score, 1, True)
+        Press(tree, "B_Play")
+
+        Dim two As F_楽器練習_楽譜02 = Application.OpenForms.OfType(Of F_楽器練習_楽譜02)().Single()
+        Assert.Equal("/music/tune.mp3", CType(Find(two, "AxWindowsMediaPlayer1"), Object).URL)
+        Assert.Empty(_answers.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PlayWithNothingSelectedOrNoPairedScoreIsRefused()
+        Dim tree As F_照会_Tree = OpenTree()
+        Press(tree, "B_Play")
+        Register(1, "/music/tune.mp3", 3, True)
+        SelectEntry(tree, 1, "/music/tune.mp3")
+        Press(tree, "B_Play")
+
+        Assert.Equal(2, _answers.Messages.Count)
+        Assert.Contains("音源・楽譜をペア登録した音源または楽譜のデータを選択して下さい。", _answers.Messages(0))
+        Assert.Contains("表示する情報がありません。", _answers.Messages(1))
+        Assert.Empty(Application.OpenForms.OfType(Of F_楽器練習_楽譜01)())
+    End Sub
+
+    ' ---- helpers ----
+
+    ''' <summary>The main menu's default instance (My.Forms of the program's assembly), the MDI parent.</summary>
+    Private Shared Function MainMenu() As FA_メインメニュー
+        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Return CType(CallByName(forms, "FA_メインメニュー", CallType.Get), FA_メインメニュー)
+    End Function
+
+    ''' <summary>The 照会 screen that the start opened.</summary>
+    Private Shared Function OpenTree() As F_照会_Tree
+        Return Application.OpenForms.OfType(Of F_照会_Tree)().Single()
+    End Function
+
+    ''' <summary>照会 › スキャナー, then スキャナー取込 on the scan screen: one page from the scanner stand-in.</summary>
+    Private Function ScanOnePage() As fm_Scan
+        Press(OpenTree(), "B_スキャナー")
+        Dim scan As fm_Scan = Application.OpenForms.OfType(Of fm_Scan)().Single()
+        Press(scan, "B_スキャナー取込")
+        Return scan
+    End Function
+
+    ''' <summary>What selecting an entry's node puts in the 照会 screen's fields.</summary>
+    Private Shared Sub SelectEntry(ByVal tree As F_照会_Tree, ByVal id As Integer, ByVal path As String)
+        Find(tree, "Txtデータ管理ID").Text = CStr(id)
+        Find(tree, "Txt保管場所").Text = path
+        Find(tree, "Txt説明").Text = "練習曲"
+        Find(tree, "Cmb分類名01").Text = "音楽"
+        Find(tree, "Cmb分類名02").Text = "楽器演奏"
+        Find(tree, "Txtグループ").Text = "練習曲"
+    End Sub
+
+    Private Shared Sub Register(ByVal id As Integer, ByVal path As String, ByVal type As Integer, ByVal paired As Boolean)
+        Dim entry As New clsT_データ管理(id)
+        entry.pintデータ種類ID = type
+        entry.pstr説明 = "練習曲"
+        entry.pstr保管場所 = path
+        entry.pint追番 = id
+        If paired Then
+            entry.pstrグループ01 = "音楽"
+            entry.pstrグループ02 = "楽器演奏"
+            ' As the pairing screen writes them: the play query matches empty groups, not NULL.
+            entry.pstrグループ03 = "" : entry.pstrグループ04 = "" : entry.pstrグループ05 = ""
+            entry.pstrグループ = "練習曲"
+            entry.pblnチェック項目01 = True
+        End If
+        Assert.True(entry.insertデータ管理())
+    End Sub
+
+    Private Shared Function Record(ByVal id As Long) As DataRow
+        Dim rows As New DataTable
+        Assert.True(New clsT_データ管理(CInt(id)).getデータ管理(rows))
+        Return rows.Rows(0)
+    End Function
+
+    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
+        Return form.Controls.Find(name, True).Single()
+    End Function
+
+    ''' <summary>Clicks a control of a form: raises its Click event, as the user's click does.</summary>
+    Private Shared Sub Press(ByVal form As Form, ByVal name As String)
+        Raise(Find(form, name), "OnClick", EventArgs.Empty)
+    End Sub
+
+    Private Shared Sub Raise(ByVal control As Object, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
+    Private Shared Function Local(ByVal path As String) As String
+        Return path.Replace("\"c, IO.Path.DirectorySeparatorChar)
+    End Function
+
+    Private Shared Function PictureSize(ByVal path As String) As Size
+        Using picture As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(path)))
+            Return picture.Size
+        End Using
+    End Function
+
+    ''' <summary>Runs the action once on the first shown form of type T (a modal screen blocks the caller).</summary>
+    Private Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   If shown Is Nothing Then Return
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   action(shown)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers each message box that opens with its first button (はい / OK) and keeps its text;
+    ''' the program's own modal screens are left open.
+    ''' </summary>
+    Private NotInheritable Class Answers
+        Implements IDisposable
+
+        Public ReadOnly Messages As New List(Of String)
+        Private WithEvents _timer As New Timer With {.Interval = 200}
+
+        Public Sub New()
+            _timer.Start()
+        End Sub
+
+        Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
+            For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not box.Modal OrElse box.GetType().Assembly IsNot GetType(Form).Assembly Then Continue For
+                Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(box.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(box))))
+                Dim buttons As FieldInfo = box.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Dim kind As MessageBoxButtons = If(buttons Is Nothing, MessageBoxButtons.OK, CType(buttons.GetValue(box), MessageBoxButtons))
+                box.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _timer.Stop()
+            _timer.Dispose()
+        End Sub
+    End Class
+End Class
