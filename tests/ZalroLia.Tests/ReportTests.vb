@@ -1,8 +1,10 @@
 Imports System.IO
 Imports System.Reflection
+Imports System.Threading
 
 ''' <summary>
-''' Printing on a paper size: the report program's start with the fields the main program writes.
+''' Printing on a paper size: the report program's start with the fields the main program writes,
+''' and the main program's print button that starts it.
 ''' </summary>
 <Collection("Database files")>
 Public Class ReportTests
@@ -82,6 +84,85 @@ Public Class ReportTests
             Assert.Equal(0, program.ExitCode)
         End Using
         Assert.Empty(_dialogs.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PrintA4OnARegisteredPngStartsTheReportProgramWithItsFields()
+        Register(1, "資料A4", "")
+        Assert.Equal("OK", GF_TK_環境設定_READ())
+        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim menu As FA_メインメニュー = CallByName(forms, "FA_メインメニュー", CallType.Get)
+        menu.Label_コンピュータ１ = "PC-TEST"
+        GS_接続状況_クライアント作成()
+        ' The menu opens the tree screen as a child of the shown main menu; here it stands alone.
+        Dim tree As New F_照会_Tree
+        tree.Show()
+        tree.TreeView1.SelectedNode = FindNode(tree.TreeView1.Nodes, "1")
+        Assert.True(tree.B_印刷A4.Visible)
+
+        ' The program starts the report program from its own folder, with this environment, and waits
+        ' until it ends; a watcher reads its command line and then ends it, as the user would close it.
+        Dim installed As String = Path.Combine(Application.StartupPath, "QUAVORO-ManagerV100_Report.exe")
+        File.Copy(ReportProgram().FileName, installed, True)
+        Environment.SetEnvironmentVariable("MONO_PATH", AppDomain.CurrentDomain.BaseDirectory)
+        Dim watcher As New Thread(AddressOf WatchReportProgram)
+        watcher.Start()
+        Try
+            tree.B_印刷A4.PerformClick()
+        Finally
+            _clicked = True
+            watcher.Join()
+            Environment.SetEnvironmentVariable("MONO_PATH", Nothing)
+            File.Delete(installed)
+        End Try
+
+        Assert.NotNull(_started)
+        Assert.Equal(A4横, _started.Last())
+        Assert.True(_stayedUp, "the report program ended without its report form")
+        Assert.Empty(_dialogs.Messages)
+    End Sub
+
+    Private _started As String()
+    Private _stayedUp As Boolean
+    Private _clicked As Boolean
+
+    Private Shared Function FindNode(ByVal nodes As TreeNodeCollection, ByVal tag As String) As TreeNode
+        For Each node As TreeNode In nodes
+            If CStr(node.Tag) = tag Then Return node
+            Dim found As TreeNode = FindNode(node.Nodes, tag)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ' Finds the report program that this test started (its command line names it, its environment
+    ' holds the MONO_PATH set here; /proc files are read as text, as they report no length), keeps that
+    ' line, waits until its report viewer is loaded, checks that its form keeps it running (with no
+    ' form it ends at once) and ends it. It stops when the click has returned or at the time limit, so
+    ' the button's WaitForExit can never hang.
+    Private Sub WatchReportProgram()
+        Dim marker As String = "MONO_PATH=" & AppDomain.CurrentDomain.BaseDirectory & ChrW(0)
+        Dim limit As Date = Now.AddSeconds(60)
+        Do While Now < limit AndAlso Not Volatile.Read(_clicked)
+            For Each folder As String In Directory.GetDirectories("/proc")
+                Try
+                    Dim line As String() = File.ReadAllText(folder & "/cmdline").TrimEnd(ChrW(0)).Split(ChrW(0))
+                    If Not line.Any(Function(part) part.EndsWith("V100_Report.exe")) Then Continue For
+                    If Not File.ReadAllText(folder & "/environ").Contains(marker) Then Continue For
+                    _started = line
+                    Using program As Process = Process.GetProcessById(CInt(Path.GetFileName(folder)))
+                        Do Until program.HasExited OrElse Now > limit OrElse File.ReadAllText(folder & "/maps").Contains("ReportViewer.WinForms")
+                            Thread.Sleep(200)
+                        Loop
+                        _stayedUp = Not program.WaitForExit(3000)
+                        If Not program.HasExited Then program.Kill()
+                    End Using
+                    Return
+                Catch ex As Exception
+                End Try
+            Next
+            Thread.Sleep(200)
+        Loop
     End Sub
 
     Private Function ReportProgram() As ProcessStartInfo
