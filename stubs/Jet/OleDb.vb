@@ -688,18 +688,38 @@ Namespace Global.System.Data.OleDb
 
     End Class
 
-    ''' <summary>Rows of a Jet query, read from SQLite.</summary>
+    ''' <summary>
+    ''' Rows of a Jet query, read from SQLite. They are read all at once and the file let go, since Jet lets
+    ''' another connection write a table while its rows are being read (SQLite would keep it locked).
+    ''' </summary>
     Public NotInheritable Class OleDbDataReader
         Inherits DbDataReader
 
         Private ReadOnly _command As SqliteCommand
-        Private ReadOnly _inner As SqliteDataReader
         Private ReadOnly _closeConnection As OleDbConnection
+        Private ReadOnly _names As String()
+        Private ReadOnly _types As Type()
+        Private ReadOnly _typeNames As String()
+        Private ReadOnly _schema As DataTable
+        Private ReadOnly _recordsAffected As Integer
+        Private ReadOnly _rows As New List(Of Object())
+        Private _index As Integer = -1
+        Private _closed As Boolean
 
         Friend Sub New(ByVal command As SqliteCommand, ByVal inner As SqliteDataReader, ByVal closeConnection As OleDbConnection)
             _command = command
-            _inner = inner
             _closeConnection = closeConnection
+            Using inner
+                Dim n As Integer = inner.FieldCount
+                _names = Enumerable.Range(0, n).Select(Function(i) inner.GetName(i)).ToArray()
+                _types = Enumerable.Range(0, n).Select(Function(i) inner.GetFieldType(i)).ToArray()
+                _typeNames = Enumerable.Range(0, n).Select(Function(i) inner.GetDataTypeName(i)).ToArray()
+                _schema = If(n = 0, Nothing, inner.GetSchemaTable())
+                Do While inner.Read()
+                    _rows.Add(Enumerable.Range(0, n).Select(Function(i) Convert(inner, i)).ToArray())
+                Loop
+                _recordsAffected = inner.RecordsAffected
+            End Using
         End Sub
 
         ''' <summary>A value as Jet gives it: a date stored as text in another layout is read by the locale.</summary>
@@ -722,25 +742,25 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides ReadOnly Property FieldCount As Integer
             Get
-                Return _inner.FieldCount
+                Return _names.Length
             End Get
         End Property
 
         Public Overrides ReadOnly Property HasRows As Boolean
             Get
-                Return _inner.HasRows
+                Return _rows.Count > 0
             End Get
         End Property
 
         Public Overrides ReadOnly Property IsClosed As Boolean
             Get
-                Return _inner.IsClosed
+                Return _closed
             End Get
         End Property
 
         Public Overrides ReadOnly Property RecordsAffected As Integer
             Get
-                Return _inner.RecordsAffected
+                Return _recordsAffected
             End Get
         End Property
 
@@ -757,46 +777,49 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Overrides Sub Close()
-            _inner.Close()
+            _closed = True
             _command.Dispose()
             If _closeConnection IsNot Nothing Then _closeConnection.Close()
         End Sub
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-            If disposing AndAlso Not _inner.IsClosed Then Close()
+            If disposing AndAlso Not _closed Then Close()
             MyBase.Dispose(disposing)
         End Sub
 
         Public Overrides Function Read() As Boolean
-            Return _inner.Read()
+            _index += 1
+            Return _index < _rows.Count
         End Function
 
         Public Overrides Function NextResult() As Boolean
-            Return _inner.NextResult()
+            Return False
         End Function
 
         Public Overrides Function GetName(ByVal ordinal As Integer) As String
-            Return _inner.GetName(ordinal)
+            Return _names(ordinal)
         End Function
 
         Public Overrides Function GetOrdinal(ByVal name As String) As Integer
-            Return _inner.GetOrdinal(name)
+            Dim i As Integer = Array.FindIndex(_names, Function(n) String.Equals(n, name, StringComparison.OrdinalIgnoreCase))
+            If i < 0 Then Throw New IndexOutOfRangeException(name)
+            Return i
         End Function
 
         Public Overrides Function GetDataTypeName(ByVal ordinal As Integer) As String
-            Return _inner.GetDataTypeName(ordinal)
+            Return _typeNames(ordinal)
         End Function
 
         Public Overrides Function GetFieldType(ByVal ordinal As Integer) As Type
-            Return _inner.GetFieldType(ordinal)
+            Return _types(ordinal)
         End Function
 
         Public Overrides Function GetSchemaTable() As DataTable
-            Return _inner.GetSchemaTable()
+            Return _schema
         End Function
 
         Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
-            Return Convert(_inner, ordinal)
+            Return _rows(_index)(ordinal)
         End Function
 
         Public Overrides Function GetValues(ByVal values() As Object) As Integer
@@ -808,7 +831,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function IsDBNull(ByVal ordinal As Integer) As Boolean
-            Return _inner.IsDBNull(ordinal)
+            Return GetValue(ordinal) Is DBNull.Value
         End Function
 
         Public Overrides Function GetBoolean(ByVal ordinal As Integer) As Boolean
@@ -820,7 +843,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetBytes(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer() As Byte, ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return _inner.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length)
+            Return Copy(CType(GetValue(ordinal), Byte()), dataOffset, buffer, bufferOffset, length)
         End Function
 
         Public Overrides Function GetChar(ByVal ordinal As Integer) As Char
@@ -828,7 +851,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetChars(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer() As Char, ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return _inner.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
+            Return Copy(GetString(ordinal).ToCharArray(), dataOffset, buffer, bufferOffset, length)
         End Function
 
         Public Overrides Function GetDateTime(ByVal ordinal As Integer) As DateTime
@@ -848,7 +871,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetGuid(ByVal ordinal As Integer) As Guid
-            Return _inner.GetGuid(ordinal)
+            Return CType(GetValue(ordinal), Guid)
         End Function
 
         Public Overrides Function GetInt16(ByVal ordinal As Integer) As Short
@@ -865,6 +888,13 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Function GetString(ByVal ordinal As Integer) As String
             Return System.Convert.ToString(GetValue(ordinal), CultureInfo.CurrentCulture)
+        End Function
+
+        Private Shared Function Copy(Of T)(ByVal data As T(), ByVal dataOffset As Long, ByVal buffer As T(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
+            If buffer Is Nothing Then Return data.Length
+            Dim n As Integer = CInt(Math.Max(0, Math.Min(length, data.Length - dataOffset)))
+            Array.Copy(data, dataOffset, buffer, bufferOffset, n)
+            Return n
         End Function
 
         Public Overrides Function GetEnumerator() As IEnumerator

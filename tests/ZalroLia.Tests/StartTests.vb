@@ -85,15 +85,20 @@ Public Class StartTests
         Return seen
     End Function
 
-    ''' <summary>Rows in a table, read through the program's own connection (its OleDb stand-in, which 004 repeats).</summary>
+    ''' <summary>Rows in a table, read through the program's own connection.</summary>
     Private Shared Function Count(ByVal table As String) As Integer
+        Return CInt(Run("SELECT COUNT(*) FROM " & table))
+    End Function
+
+    ''' <summary>Runs SQL through the program's own connection (its OleDb stand-in, which 004 repeats) to the named data base.</summary>
+    Private Shared Function Run(ByVal sql As String, Optional ByVal connectionString As String = "GF_ConnectionString") As Object
         Dim program As Reflection.Assembly = GetType(FA_メインメニュー).Assembly
-        Dim text As Object = program.GetType("ZalroLia.MD_変数宣言").GetMethod("GF_ConnectionString").Invoke(Nothing, Nothing)
+        Dim text As Object = program.GetType("ZalroLia.MD_変数宣言").GetMethod(connectionString).Invoke(Nothing, Nothing)
         Using connection As Common.DbConnection = CType(Activator.CreateInstance(program.GetType("System.Data.OleDb.OleDbConnection"), text), Common.DbConnection)
             connection.Open()
             Dim command As Common.DbCommand = connection.CreateCommand()
-            command.CommandText = "SELECT COUNT(*) FROM " & table
-            Return CInt(command.ExecuteScalar())
+            command.CommandText = sql
+            Return command.ExecuteScalar()
         End Using
     End Function
 
@@ -154,6 +159,50 @@ Public Class StartTests
     End Function
 
     <Fact>
+    Public Sub FirstStartShowsTheAgreementWhoseConsentRecordsTheInstallDate()
+        Run("UPDATE T_利用者 SET インストール日付 = NULL", "GF_ConnectionString_PASS")
+        Dim seen As List(Of String) = Answering(
+            Sub() StartMenu(),
+            Function(box)
+                If TypeOf box Is FZ_使用許諾契約書 Then CType(box, FZ_使用許諾契約書).B_閉じる.PerformClick()
+                Return DialogResult.OK
+            End Function)
+
+        Assert.StartsWith(New FZ_使用許諾契約書().Text & ": ", seen.Single())
+        Assert.Equal(0, CInt(Run("SELECT COUNT(*) FROM T_利用者 WHERE インストール日付 IS NULL", "GF_ConnectionString_PASS")))
+        Assert.Single(Application.OpenForms.OfType(Of F_照会_Tree)())
+    End Sub
+
+    <Fact>
+    Public Sub StartWithAMissingDataBaseShowsTheFirstStartErrorAndExitsWithoutCompacting()
+        File.Delete((_files.DataFolder & "\QUAVORO-ManagerDB.mdb").Replace("\"c, Path.DirectorySeparatorChar))
+        Dim errorTitle As String = New FX_初回起動エラー().Text
+
+        Dim seen As List(Of String) = Answering(Sub() StartMenu(), Function(box) DialogResult.OK)
+
+        Assert.StartsWith("TABLE_NAME_STORE: ", seen(0))
+        Assert.StartsWith(errorTitle & ": ", seen(1))
+        Assert.Equal("DBERR", G_環境設定_ERR)
+    End Sub
+
+    <Fact>
+    Public Sub StartWithASettingsErrorOpensTheSettingsThenTheTreeOnce()
+        Directory.Delete((_files.DataFolder & "\Data_Photo").Replace("\"c, Path.DirectorySeparatorChar), True)
+        Dim settingsShown As Boolean = False
+
+        Dim seen As List(Of String) = Answering(
+            Sub() StartMenu(),
+            Function(box)
+                settingsShown = settingsShown OrElse TypeOf box Is F_環境設定
+                Return DialogResult.OK
+            End Function)
+
+        Assert.Contains("環境設定にエラーがありました", seen(0))
+        Assert.True(settingsShown)
+        Assert.Same(MainMenu(), Application.OpenForms.OfType(Of F_照会_Tree)().Single().MdiParent)
+    End Sub
+
+    <Fact>
     Public Sub CategoryMenuOpensTheCategoryMasterWithItsRows()
         Using dialogs As New DialogLog()
             StartMenu().分類登録ToolStripMenuItem.PerformClick()
@@ -202,6 +251,7 @@ Public Class StartTests
 
         Assert.Equal(_files.DataFolder, shownFolder)
         Assert.Equal(1, seen.Count)
+        Assert.Single(Application.OpenForms.OfType(Of F_照会_Tree)())
         Assert.Equal("OK", GF_TK_環境設定_READ())
         Assert.Equal("楽器演奏", G_設定01)
     End Sub

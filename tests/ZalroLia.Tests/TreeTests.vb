@@ -312,4 +312,21 @@ Public Class TreeTests
         Assert.Equal({"家族"}, tree.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
         Assert.Empty(_replies.Messages)
     End Sub
+
+    <Fact>
+    Public Sub OperationAssistantMarksTheChosenJobsStepsAndOpensTheMasterItNames()
+        Dim tree As F_照会_Tree = OpenTree()
+
+        tree.Cmb操作パターン.SelectedItem = "　　　　　　　　　　　　　　左ツリーを最新表示"
+        Assert.Equal("←「最新表示」ボタンをクリックしました。", tree.lblヘルプ01.Text)
+        Assert.Equal(G_操作デフォルトカラー_BackColor, tree.B_最新表示.BackColor)
+
+        tree.Cmb操作パターン.SelectedItem = "分類マスター関連　　　　　　分類マスターを新規登録"
+        Dim master As F_分類登録 = Application.OpenForms.OfType(Of F_分類登録)().Single()
+        Application.DoEvents()
+        Dim hint As String = master.lblヘルプ01.Text
+        master.Close()
+        Assert.Contains("①分類名を入力します。", hint)
+        Assert.Empty(_replies.Messages)
+    End Sub
 End Class
