@@ -190,6 +190,19 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub OpeningInTheDefaultProgramIsRefusedWithoutAFileAndForAMissingOne()
+        Register(1, "Z:\消えた\b.png", "家族", "ない写真")
+        Dim tree As F_照会_Tree = OpenTree()
+
+        tree.B_既定から起動.PerformClick()
+        _replies.Saw("ファイルが選択されていません。")
+
+        tree.TreeView1.SelectedNode = Find(tree, "ない写真")
+        tree.B_既定から起動.PerformClick()
+        _replies.Saw("保管場所にデータがありません。")
+    End Sub
+
+    <Fact>
     Public Sub FolderPaneListsThisMachinesFoldersAndCanHideRegisteredFiles()
         Register(1, Picture("a.png"), "旅行", "海の写真")
         Picture("b.png")
