@@ -31,9 +31,8 @@ Public Class DatabaseTests
         Assert.Equal("OK", GF_TK_環境設定_READ())
         Assert.Equal(_files.DataFolder, G_メインDBフォルダ)
         Assert.Equal("OK", GF_LINKTABLE_CHK())
-        ' The main menu's default instance names this computer (My.Forms of the program's assembly).
-        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        CType(CallByName(forms, "FA_メインメニュー", CallType.Get), FA_メインメニュー).Label_コンピュータ１ = "PC-TEST"
+        ' The main menu's default instance names this computer.
+        MainMenu().Label_コンピュータ１ = "PC-TEST"
 
         GS_接続状況_クライアント作成()
         GS_接続状況_クライアント作成()

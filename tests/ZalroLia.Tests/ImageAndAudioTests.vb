@@ -13,19 +13,8 @@ Public Class ImageAndAudioTests
     Private ReadOnly _files As New JetFiles()
     Private ReadOnly _answers As New Answers()
 
-    Private ReadOnly _made As New List(Of String)
-
     ''' <summary>Starts the program as its Main does: the main menu, whose Load opens the 照会 screen.</summary>
     Public Sub New()
-        For Each folder As String In {"ICON", "ICON_L", "PDF"}
-            Dim target As String = Path.Combine(_files.StartFolder, folder)
-            If Directory.Exists(target) Then Continue For
-            Directory.CreateDirectory(target)
-            _made.Add(target)
-            For Each file As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
-                IO.File.Copy(file, Path.Combine(target, Path.GetFileName(file)))
-            Next
-        Next
         MainMenu().Show()
         Assert.Empty(_answers.Messages)
     End Sub
@@ -35,9 +24,6 @@ Public Class ImageAndAudioTests
             open.Dispose()
         Next
         _answers.Dispose()
-        For Each folder As String In _made
-            Directory.Delete(folder, True)
-        Next
         _files.Dispose()
     End Sub
 
@@ -206,12 +192,6 @@ Public Class ImageAndAudioTests
 
     ' ---- helpers ----
 
-    ''' <summary>The main menu's default instance (My.Forms of the program's assembly), the MDI parent.</summary>
-    Private Shared Function MainMenu() As FA_メインメニュー
-        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Return CType(CallByName(forms, "FA_メインメニュー", CallType.Get), FA_メインメニュー)
-    End Function
-
     ''' <summary>The 照会 screen that the start opened.</summary>
     Private Shared Function OpenTree() As F_照会_Tree
         Return Application.OpenForms.OfType(Of F_照会_Tree)().Single()
@@ -311,8 +291,7 @@ Public Class ImageAndAudioTests
         Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
             For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not box.Modal OrElse box.GetType().Assembly IsNot GetType(Form).Assembly Then Continue For
-                Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                Messages.Add(box.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(box))))
+                Messages.Add(box.Text & ": " & If(MessageText(box), ""))
                 Dim buttons As FieldInfo = box.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Dim kind As MessageBoxButtons = If(buttons Is Nothing, MessageBoxButtons.OK, CType(buttons.GetValue(box), MessageBoxButtons))
                 box.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)

@@ -21,19 +21,8 @@ Public Class MasterAndBulkTests
     Private ReadOnly _tree As F_照会_Tree
 
     Public Sub New()
-        ' The start checks the help folder; the master screens read the icon folders.
-        For Each folder As String In {"ICON", "ICON_L", "PDF"}
-            Dim target As String = Path.Combine(_files.StartFolder, folder)
-            If Directory.Exists(target) Then Continue For
-            Directory.CreateDirectory(target)
-            _made.Add(target)
-            For Each file As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
-                IO.File.Copy(file, Path.Combine(target, Path.GetFileName(file)))
-            Next
-        Next
         _made.Add(Path.Combine(Path.GetTempPath(), "mbtests"))
-        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        _menu = CType(CallByName(forms, "FA_メインメニュー", CallType.Get), FA_メインメニュー)
+        _menu = MainMenu()
         _timer.Start()
         _menu.Show()
         _tree = Application.OpenForms.OfType(Of F_照会_Tree)().Single()
@@ -58,9 +47,9 @@ Public Class MasterAndBulkTests
         For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not box.Modal OrElse _seen.Contains(box) Then Continue For
             _seen.Add(box)
-            Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim text As String = MessageText(box)
             If text IsNot Nothing Then
-                _messages.Add(CStr(text.GetValue(box)))
+                _messages.Add(text)
                 box.DialogResult = DialogResult.Yes
             ElseIf _steps.Count > 0 Then
                 box.BeginInvoke(_steps.Dequeue(), box)

@@ -90,8 +90,7 @@ Public Class ReportTests
     Public Sub PrintA4OnARegisteredPngStartsTheReportProgramWithItsFields()
         Register(1, "資料A4", "")
         Assert.Equal("OK", GF_TK_環境設定_READ())
-        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim menu As FA_メインメニュー = CallByName(forms, "FA_メインメニュー", CallType.Get)
+        Dim menu As FA_メインメニュー = MainMenu()
         menu.Label_コンピュータ１ = "PC-TEST"
         GS_接続状況_クライアント作成()
         ' The menu opens the tree screen as a child of the shown main menu; here it stands alone.

@@ -7,25 +7,6 @@ Public Class StartTests
 
     Private ReadOnly _files As New JetFiles()
     Private ReadOnly _pictures As String = Path.Combine(Path.GetTempPath(), "StartTests-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly _before As New HashSet(Of String)
-
-    ''' <summary>
-    ''' Adds the folders the program ships beside its databases (the start checks PDF; the tree reads ICON),
-    ''' after noting what the folders the jobs write to (ini, backups, renamed data base) hold.
-    ''' </summary>
-    Public Sub New()
-        For Each folder As String In Watched()
-            If Directory.Exists(folder) Then _before.UnionWith(Directory.GetFileSystemEntries(folder))
-        Next
-        For Each name As String In {"ICON", "ICON_L", "ICON_PG", "F_WORK", "PDF"}
-            Dim target As String = Path.Combine(Application.StartupPath, name)
-            If Not Directory.Exists(target) Then FileIO.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), target)
-        Next
-    End Sub
-
-    Private Shared Function Watched() As String()
-        Return {Application.StartupPath, Path.Combine(Application.StartupPath, "バックアップフォルダ"), Path.Combine(Application.StartupPath, "Data")}
-    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Using New DialogLog()
@@ -37,18 +18,9 @@ Public Class StartTests
                 screen.Close()
             Next
         End Using
-        For Each entry As String In Watched().Where(AddressOf Directory.Exists).SelectMany(AddressOf Directory.GetFileSystemEntries).Where(Function(e) Not _before.Contains(e)).ToList()
-            If Directory.Exists(entry) Then Directory.Delete(entry, True) Else File.Delete(entry)
-        Next
         If Directory.Exists(_pictures) Then Directory.Delete(_pictures, True)
         _files.Dispose()
     End Sub
-
-    ''' <summary>The main menu's default instance (My.Forms of the program), the form Program.Main runs.</summary>
-    Private Shared Function MainMenu() As FA_メインメニュー
-        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Return CType(CallByName(forms, "FA_メインメニュー", CallType.Get), FA_メインメニュー)
-    End Function
 
     ''' <summary>The start as Program.Main runs it, without its message loop: the menu's Load does the start.</summary>
     Private Shared Function StartMenu() As FA_メインメニュー
@@ -69,8 +41,7 @@ Public Class StartTests
             AddHandler timer.Tick,
                 Sub()
                     For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso handled.Add(f)).ToList()
-                        Dim text As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        seen.Add(box.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(box))))
+                        seen.Add(box.Text & ": " & If(MessageText(box), ""))
                         ' Outside the tick: a timer does not tick again while its own handler runs.
                         box.BeginInvoke(New MethodInvoker(
                             Sub()

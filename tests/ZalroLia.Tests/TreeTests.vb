@@ -10,28 +10,18 @@ Public Class TreeTests
 
     Private ReadOnly _files As New JetFiles()
     Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "TreeTests_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly _made As New List(Of String)
     Private ReadOnly _replies As New Replies()
     Private _menu As FA_メインメニュー
     Private _tree As F_照会_Tree
 
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(_folder, "旅行写真"))
-        ' The folders the program ships beside its databases (the start checks PDF; the tree reads ICON).
-        For Each name As String In {"ICON", "ICON_L", "ICON_PG", "F_WORK", "PDF"}
-            Dim target As String = Path.Combine(_files.StartFolder, name)
-            If Directory.Exists(target) Then Continue For
-            FileIO.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), target)
-            _made.Add(target)
-        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If _tree IsNot Nothing Then _tree.Close() : _tree.Dispose()
         If _menu IsNot Nothing Then _menu.Close() : _menu.Dispose()
         _replies.Dispose()
-        File.Delete(Path.Combine(_files.StartFolder, "F_照会_Tree.ini"))
-        _made.ForEach(Sub(folder) Directory.Delete(folder, True))
         Directory.Delete(_folder, True)
         _files.Dispose()
     End Sub
@@ -53,8 +43,7 @@ Public Class TreeTests
             Try
                 For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If Not box.Modal OrElse Not _answered.Add(box) Then Continue For
-                    Dim field As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                    Dim text As String = If(field Is Nothing, box.Text, CStr(field.GetValue(box)))
+                    Dim text As String = If(MessageText(box), box.Text)
                     SyncLock Messages
                         Messages.Add(text)
                     End SyncLock
@@ -97,8 +86,7 @@ Public Class TreeTests
 
     ''' <summary>Starts the program's main menu (its default instance), whose Load opens the 照会 screen, then picks 入力・照会.</summary>
     Private Function OpenTree() As F_照会_Tree
-        Dim forms As Object = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        _menu = CType(CallByName(forms, "FA_メインメニュー", CallType.Get), FA_メインメニュー)
+        _menu = MainMenu()
         _menu.Show()
         _menu.入力_照会ToolStripMenuItem.PerformClick()
         _tree = Application.OpenForms.OfType(Of F_照会_Tree)().Single()
