@@ -18,6 +18,8 @@ Partial Public Class DataSet_印刷用
     
     Private tableQ_データ管理_印刷データ As Q_データ管理_印刷データDataTable
     
+    Private tableTK_環境設定 As TK_環境設定DataTable
+    
     Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -58,6 +60,9 @@ Partial Public Class DataSet_印刷用
             End If
             If (Not (ds.Tables("Q_データ管理_印刷データ")) Is Nothing) Then
                 MyBase.Tables.Add(New Q_データ管理_印刷データDataTable(ds.Tables("Q_データ管理_印刷データ")))
+            End If
+            If (Not (ds.Tables("TK_環境設定")) Is Nothing) Then
+                MyBase.Tables.Add(New TK_環境設定DataTable(ds.Tables("TK_環境設定")))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -113,6 +118,16 @@ Partial Public Class DataSet_印刷用
     Public ReadOnly Property Q_データ管理_印刷データ() As Q_データ管理_印刷データDataTable
         Get
             Return Me.tableQ_データ管理_印刷データ
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property TK_環境設定() As TK_環境設定DataTable
+        Get
+            Return Me.tableTK_環境設定
         End Get
     End Property
     
@@ -195,6 +210,9 @@ Partial Public Class DataSet_印刷用
             If (Not (ds.Tables("Q_データ管理_印刷データ")) Is Nothing) Then
                 MyBase.Tables.Add(New Q_データ管理_印刷データDataTable(ds.Tables("Q_データ管理_印刷データ")))
             End If
+            If (Not (ds.Tables("TK_環境設定")) Is Nothing) Then
+                MyBase.Tables.Add(New TK_環境設定DataTable(ds.Tables("TK_環境設定")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -251,6 +269,12 @@ Partial Public Class DataSet_印刷用
                 Me.tableQ_データ管理_印刷データ.InitVars
             End If
         End If
+        Me.tableTK_環境設定 = CType(MyBase.Tables("TK_環境設定"),TK_環境設定DataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableTK_環境設定) Is Nothing) Then
+                Me.tableTK_環境設定.InitVars
+            End If
+        End If
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -269,6 +293,8 @@ Partial Public Class DataSet_印刷用
         MyBase.Tables.Add(Me.tableT_データ管理)
         Me.tableQ_データ管理_印刷データ = New Q_データ管理_印刷データDataTable()
         MyBase.Tables.Add(Me.tableQ_データ管理_印刷データ)
+        Me.tableTK_環境設定 = New TK_環境設定DataTable()
+        MyBase.Tables.Add(Me.tableTK_環境設定)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -292,6 +318,12 @@ Partial Public Class DataSet_印刷用
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Private Function ShouldSerializeQ_データ管理_印刷データ() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializeTK_環境設定() As Boolean
         Return false
     End Function
     
