@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 Imports System.IO
 
-Module MD_API
+Public Module MD_API
 
     ''' <summary>
     ''' Set only when API_GetFileName ends with "OK"; an "ERR" or failed call leaves the previous
