@@ -2,14 +2,9 @@
 ''' Start-up screen that the main menu shows briefly while it loads.
 ''' </summary>
 Public Class F_Splash
-    Inherits System.Windows.Forms.Form
 
-    Public Sub New()
-        Name = "F_Splash"
+    Private Sub F_Splash_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Text = Application.ProductName
-        FormBorderStyle = FormBorderStyle.None
-        StartPosition = FormStartPosition.CenterScreen
-        ClientSize = New Size(400, 120)
-        Controls.Add(New Label With {.Text = Application.ProductName & "  Ver " & Application.ProductVersion, .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter})
+        L_バージョン.Text = Application.ProductName & "  Ver " & Application.ProductVersion
     End Sub
 End Class
