@@ -162,7 +162,7 @@ Public Class F_分類_データ種類_備考一括変更
             入力チェック = "OK"
 
 
-            If GF_データ種類_CHK(Cmbデータ種類_新.Text) = "ERR" Then
+            If Cmbデータ種類_新.Text > " " AndAlso GF_データ種類_CHK(Cmbデータ種類_新.Text) = "ERR" Then
                 GS_ERRMSG("入力チェック", "データ種類がデータ種類マスターに登録されていません。")
                 入力チェック = "ERR"
                 Exit Function

@@ -352,6 +352,37 @@ Public Class MasterAndBulkTests
     End Sub
 
     <Fact>
+    Public Sub CategoryAndRemarksAloneAreChangedInBulkWithoutANewDataType()
+        Dim travel As Integer = AddCategory("旅行")
+        Dim family As Integer = AddCategory("家族")
+        Dim sea As Integer = AddCategory("海")
+        Register(1, Folder("a") & "\a.jpg", travel, family)
+        Register(2, Folder("a") & "\b.jpg", travel, family)
+        Register(3, Folder("a") & "\c.jpg", travel, 0)
+        SelectCategory("家族")
+        _steps.Enqueue(Sub(bulk As Form)
+                           Assert.Equal("家族", Ctl(bulk, "Txt分類名02_元").Text)
+                           Click(bulk, "B_登録")
+                           Ctl(bulk, "Cmb分類名03_新").Text = "海"
+                           Ctl(bulk, "Txt備考_新").Text = "まとめ"
+                           Click(bulk, "B_登録")
+                           bulk.Close()
+                       End Sub)
+        Click(_tree, "B_分類変更")
+        Await(Function() _steps.Count = 0 AndAlso Not Application.OpenForms.OfType(Of F_分類_データ種類_備考一括変更)().Any())
+
+        Assert.Contains("変更する項目がありません。", _messages(0))
+        Assert.Equal("一括変更処理が完了しました。", _messages.Last())
+        Dim changed As DataTable = Rows("分類ID03 = " & sea)
+        Assert.Equal({1, 2}, changed.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("データ管理ID"))).ToArray())
+        Assert.All(changed.Rows.Cast(Of DataRow)(), Sub(r)
+                                                        Assert.Equal({travel, family, 1}, {CInt(r("分類ID01")), CInt(r("分類ID02")), CInt(r("データ種類ID"))})
+                                                        Assert.Equal("まとめ", r("備考"))
+                                                    End Sub)
+        Assert.NotEqual("まとめ", Rows("データ管理ID = 3").Rows(0)("備考"))
+    End Sub
+
+    <Fact>
     Public Sub StorageFolderIsMovedInBulkWhereTheMovedFileIsThere()
         Dim old As String = Folder("old")
         Dim moved As String = Folder("new")
