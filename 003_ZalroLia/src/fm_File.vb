@@ -3,8 +3,8 @@ Imports AxIMAGEKIT7THUMBLib
 
 ''' <summary>
 ''' Image picker dialog. The user browses a drive and folder, picks a picture from the list or the
-''' thumbnails, and on confirmation the picture is copied to G_Form_ImageKit and the storage path is
-''' set.
+''' thumbnails, and on confirmation the picture is copied to the edit screen's ImageKit1 and ImageKit2
+''' and the storage path is set.
 ''' </summary>
 Public Class fm_File
 	Inherits System.Windows.Forms.Form
@@ -103,7 +103,8 @@ Public Class fm_File
 						Exit Sub
 					End If
 
-					GS_画像コピー_メイン(Me.ImageKit1, G_Form_ImageKit)
+					GS_画像コピー_メイン(Me.ImageKit1, fm_Edit_ImageKit1)
+					GS_画像コピー_メイン(Me.ImageKit1, fm_Edit_ImageKit2)
 
 					System.Windows.Forms.Application.DoEvents()
 

@@ -101,18 +101,27 @@ Public Class ImageAndAudioTests
     End Sub
 
     <Fact>
-    Public Sub FileReadButtonOfTheEditScreenOpensTheFolderImageList()
+    Public Sub FileReadButtonOfTheEditScreenReadsAPictureFromTheFolderListThatIsSavedForThePage()
         Dim scan As fm_Scan = ScanOnePage()
+        Dim png As String = Local(_files.DataFolder & "\Data_Photo\" & G_Scan_データ管理ID(1).ToString("000000") & ".png")
+        Using picture As New Bitmap(400, 300)
+            picture.Save(Local(_files.DataFolder & "\photo.png"), Imaging.ImageFormat.Png)
+        End Using
         Press(scan, "B_画像編集")
         Dim edit As fm_Edit = Application.OpenForms.OfType(Of fm_Edit)().Single()
 
         Press(edit, "B_ファイル読込")
-
         Dim files As fm_File = Application.OpenForms.OfType(Of fm_File)().Single()
         Dim folders As Object = Find(files, "lstDirList")
-        folders.Path = Local(_files.DataFolder & "\Data_Photo")
+        folders.Path = Local(_files.DataFolder)
         Raise(folders, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
-        Assert.Contains(G_Scan_データ管理ID(1).ToString("000000") & ".png", CType(Find(files, "ListBox1"), ListBox).Items.Cast(Of String)())
+        CType(Find(files, "ListBox1"), ListBox).SelectedItem = "photo.png"
+        Press(files, "B_決定")
+        Assert.Equal(400, CInt(CType(Find(edit, "ImageKit1"), Object).ImageWidth))
+        edit.Close()
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("表示している画像を反映します。"))
+        Assert.Equal(New Size(400, 300), PictureSize(png))
     End Sub
 
     ' ---- J20 / J21 audio with scores ----
