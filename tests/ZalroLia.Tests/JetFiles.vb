@@ -5,8 +5,9 @@ Imports System.IO
 ''' in the program's start folder (where its connection strings look; under the test host that
 ''' is the host's folder), with the folders the program ships beside them, makes it the current
 ''' folder, points the front end's links and the settings row at them through the program's own
-''' code, and at the end removes what was not there before from the start, data and backup folders
-''' (what it installed and what the jobs wrote: ini files, backups, pictures).
+''' code, records the installation date as the licence agreement's 同意する does (the tests begin
+''' behind the first start's check), and at the end removes what was not there before from the
+''' start, data and backup folders (what it installed and what the jobs wrote: ini files, backups, pictures).
 ''' </summary>
 Public NotInheritable Class JetFiles
     Implements IDisposable
@@ -45,6 +46,7 @@ Public NotInheritable Class JetFiles
         settings.pblnサーバー機利用 = False
         settings.pstr設定01 = "一般"
         Assert.True(settings.updateTK_環境設定_設定())
+        GF_試用設定()
     End Sub
 
     Private Function Watched() As String()

@@ -130,17 +130,28 @@ Public Class StartTests
     End Function
 
     <Fact>
-    Public Sub FirstStartShowsTheAgreementWhoseConsentRecordsTheInstallDate()
-        Run("UPDATE T_利用者 SET インストール日付 = NULL", "GF_ConnectionString_PASS")
+    Public Sub FirstStartShowsTheAgreementWhoseConsentRecordsTheInstallDateAndTheNextStartOpensTheTree()
+        ' The licence file as the build ships it, in place of the one JetFiles dated.
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QUAVORO-ManagerPASS10.mdb"), Path.Combine(_files.StartFolder, "QUAVORO-ManagerPASS10.mdb"), True)
+        Dim agreement As String = Nothing
         Dim seen As List(Of String) = Answering(
             Sub() StartMenu(),
             Function(box)
-                If TypeOf box Is FZ_使用許諾契約書 Then CType(box, FZ_使用許諾契約書).B_閉じる.PerformClick()
+                Dim screen As FZ_使用許諾契約書 = TryCast(box, FZ_使用許諾契約書)
+                If screen Is Nothing Then Return DialogResult.OK
+                agreement = screen.使用許諾契約書TextBox.Text
+                screen.B_閉じる.PerformClick()
                 Return DialogResult.OK
             End Function)
 
         Assert.StartsWith(New FZ_使用許諾契約書().Text & ": ", seen.Single())
+        Assert.Contains("製品登録", agreement)
         Assert.Equal(0, CInt(Run("SELECT COUNT(*) FROM T_利用者 WHERE インストール日付 IS NULL", "GF_ConnectionString_PASS")))
+        Assert.Single(Application.OpenForms.OfType(Of F_照会_Tree)())
+
+        Application.OpenForms.OfType(Of F_照会_Tree)().Single().Close()
+        MainMenu().Close()
+        Assert.Empty(Answering(Sub() StartMenu(), Function(box) DialogResult.OK))
         Assert.Single(Application.OpenForms.OfType(Of F_照会_Tree)())
     End Sub
 
@@ -330,10 +341,10 @@ Public Class StartTests
         Dim text As String = Nothing
         Answering(Sub() StartMenu().使用許諾契約書ToolStripMenuItem.PerformClick(),
                   Function(box)
-                      If TypeOf box Is FZ_使用許諾契約書_表示 Then text = CType(box, FZ_使用許諾契約書_表示).Label_表題.Text
+                      If TypeOf box Is FZ_使用許諾契約書_表示 Then text = CType(box, FZ_使用許諾契約書_表示).使用許諾契約書TextBox.Text
                       Return DialogResult.OK
                   End Function)
-        Assert.Equal("使用許諾契約書", text)
+        Assert.Contains("製品登録", text)
     End Sub
 
     <Fact>

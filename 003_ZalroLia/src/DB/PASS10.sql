@@ -7,5 +7,6 @@ CREATE TABLE T_利用者 (
   登録日付 DATETIME,
   インストール日付 DATETIME
 );
--- One row: freeware (購入台数 = 0), installed on the day the file is made.
-INSERT INTO T_利用者 (利用者名, パスワード, 購入台数, 登録日付, インストール日付) VALUES ('', '', 0, NULL, datetime('now','localtime'));
+-- One row as a new installation has it: freeware (購入台数 = 0), no installation date yet (the
+-- first start shows the licence agreement, whose 同意する records it).
+INSERT INTO T_利用者 (利用者名, パスワード, 購入台数, 登録日付, インストール日付) VALUES ('', '', 0, NULL, NULL);
