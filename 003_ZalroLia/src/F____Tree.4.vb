@@ -464,7 +464,7 @@ Partial Public Class F_照会_Tree
                 GS_ERRMSG("B_フォルダ選択一括登録_Click", "取り込み元フォルダが正しく選択されていません。ダブルクリックで選択して下さい。")
                 Exit Sub
             End If
-            If (Mid(lstDirList.Path, 2, 1) = ":" And Len(lstDirList.Path) = 3) Then
+            If (Mid(lstDirList.Path, 2, 1) = ":" And Len(lstDirList.Path) = 3) Or lstDirList.Path = "/" Then
                 GS_ERRMSG("B_フォルダ選択一括登録_Click", "ドライブ直下は選択出来ません。ドライブ下位のフォルダから選択して下さい。")
                 Exit Sub
             End If

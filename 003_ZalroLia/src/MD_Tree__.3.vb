@@ -455,7 +455,7 @@ Module MD_Tree表示
                     W_説明_Node_Name = "Nm_" & S_説明キー
                 End If
                 W_説明_Node_Tag = W_NEW_データ管理ID  ' 説明用 key
-                If UCase(Mid(W_NEW_保管場所, 2, 1)) = ":" And GF_ファイル_フォルダ_チェック(W_NEW_保管場所, "データ") = "無" Then
+                If (UCase(Mid(W_NEW_保管場所, 2, 1)) = ":" Or Mid(W_NEW_保管場所, 1, 1) = "/" And IO.Path.DirectorySeparatorChar = "/"c) And GF_ファイル_フォルダ_チェック(W_NEW_保管場所, "データ") = "無" Then
                     W_説明_Node_ImageIndex = G_Idx_Err        ' データ無し時 異常アイコンIndex 変更
                 Else
                     W_説明_Node_ImageIndex = W_NEW_説明_アイコンID

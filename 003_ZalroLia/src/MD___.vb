@@ -473,7 +473,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
                 Exit Function
             End If
 
-            If True_ = (Mid(L_フォルダ, 1, 2) = "\\") Then
+            If True_ = (Mid(L_フォルダ, 1, 2) = "\\" Or Mid(L_フォルダ, 1, 1) = "/" And IO.Path.DirectorySeparatorChar = "/"c) Then
                 Exit Function
             End If
 
@@ -838,7 +838,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
             L_cont1 = Len(L_データセット)
             For L_cont = L_cont1 To 1 Step -1
-                If Mid(L_データセット, L_cont, 1) = "\" Then
+                If Mid(L_データセット, L_cont, 1) = "\" Or Mid(L_データセット, L_cont, 1) = IO.Path.DirectorySeparatorChar Then
                     L_cont2 = L_cont
                     L_cont = 0
 
@@ -913,7 +913,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
             L_cont1 = Len(L_データセット)
             For L_cont = L_cont1 To 1 Step -1
-                If Mid(L_データセット, L_cont, 1) = "\" Then
+                If Mid(L_データセット, L_cont, 1) = "\" Or Mid(L_データセット, L_cont, 1) = IO.Path.DirectorySeparatorChar Then
                     L_cont2 = L_cont - 1
                     L_cont = 0
                 End If

@@ -150,10 +150,9 @@ Public Class ImageAndAudioTests
 
     <Fact>
     Public Sub PlayOpensThePractiseScreenForOneOrTwoScoresWithThePlayerToldTheAudio()
-        ' The program loads only full Windows paths (a drive or \\ first); \\usr\… is /usr/… here.
-        Dim score As String = "\" & _files.DataFolder.Replace("/", "\") & "\score.png"
+        Dim score As String = Local(_files.DataFolder & "\score.png")
         Using page As New Bitmap(40, 60)
-            page.Save(Local(score), Imaging.ImageFormat.Png)
+            page.Save(score, Imaging.ImageFormat.Png)
         End Using
         Register(1, "/music/tune.mp3", 3, True)
         Register(2, score, 1, True)
@@ -173,6 +172,7 @@ Public Class ImageAndAudioTests
 
         Dim two As F_楽器練習_楽譜02 = Application.OpenForms.OfType(Of F_楽器練習_楽譜02)().Single()
         Assert.Equal("/music/tune.mp3", CType(Find(two, "AxWindowsMediaPlayer1"), Object).URL)
+        Assert.Equal(60, CInt(CType(Find(two, "ImageKit2"), Object).ImageHeight))
         Assert.Empty(_answers.Messages)
     End Sub
 

@@ -285,7 +285,7 @@ Public Class MasterAndBulkTests
         CType(Ctl(_tree, "lstDirList"), Object).Path = root
         Dim proposed As String = Nothing
         _steps.Enqueue(Sub(bulk As Form)
-                           ' The screen proposes the chosen folder's name as the second category (the text after the last backslash; a local path here stays whole).
+                           ' The screen proposes the chosen folder's name as the second category.
                            proposed = Ctl(bulk, "Cmb分類名02").Text
                            Ctl(bulk, "Cmb分類名01").Text = "アルバム"
                            Click(bulk, "B_登録")
@@ -294,7 +294,7 @@ Public Class MasterAndBulkTests
                        End Sub)
         Click(_tree, "B_フォルダ選択一括登録")
         Assert.Contains("フォルダ一括登録からの一括登録処理が完了しました。", _messages)
-        Assert.EndsWith("写真", proposed)
+        Assert.Equal("写真", proposed)
 
         Dim added As DataTable = Rows("1 = 1")
         Assert.Equal(2, added.Rows.Count)
@@ -304,6 +304,14 @@ Public Class MasterAndBulkTests
             Assert.Equal("旅行", row("グループ03"))
         Next
         Assert.Equal({1, 2}, added.Rows.Cast(Of DataRow)().OrderBy(Function(r) CStr(r("保管場所"))).Select(Function(r) CInt(r("データ種類ID"))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub FolderRegistrationRefusesTheRootFolder()
+        CType(Ctl(_tree, "lstDirList"), Object).Path = "/"
+        Click(_tree, "B_フォルダ選択一括登録")
+        Assert.Equal({"ドライブ直下は選択出来ません。ドライブ下位のフォルダから選択して下さい。"}, _messages)
+        Assert.Empty(Application.OpenForms.OfType(Of F_フォルダ一括登録)())
     End Sub
 
     <Fact>

@@ -273,8 +273,8 @@ Public Class StartTests
 
         Dim screen As New F_復元()
         screen.Show()
-        screen.Txtバックアップファイル.Text = _files.StartFolder & "\バックアップフォルダ\QUAVORO-ManagerV100RV.mdb"
-        GS_環境設定_復元READ(screen.Txtバックアップファイル.Text)
+        screen.Txtバックアップファイル.Text = Path.Combine(_files.StartFolder, "バックアップフォルダ", "QUAVORO-ManagerV100RV.mdb")
+        Assert.Empty(Answering(Sub() GS_環境設定_復元READ(screen.Txtバックアップファイル.Text), Function(box) DialogResult.OK))
         Dim slot As TextBox = CType(screen.Controls.Find("Txt" & Today曜日() & "1", True).Single(), TextBox)
         Assert.Equal(Today.ToString("yyyy/MM/dd"), CDate(slot.Text).ToString("yyyy/MM/dd"))
 

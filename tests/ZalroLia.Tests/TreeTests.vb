@@ -160,9 +160,7 @@ Public Class TreeTests
 
     <Fact>
     Public Sub SelectingAnImageNodeShowsTheFileInTheImageViewer()
-        ' The viewer loads drive-letter and network (\\…) paths only; this machine resolves the file in the network form.
-        Picture("a.png")
-        Dim file As String = "\\" & _folder.TrimStart("/"c).Replace("/"c, "\"c) & "\a.png"
+        Dim file As String = Picture("a.png")
         Register(1, file, "旅行", "海の写真")
         Dim tree As F_照会_Tree = OpenTree()
 
@@ -174,6 +172,21 @@ Public Class TreeTests
         Assert.False(tree.PictureBox1.Visible)
         Assert.False(tree.WebBrowser.Visible)
         Assert.Equal(40, CInt(tree.ImageKit1.ImageWidth))
+        Assert.Empty(_replies.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub ImageDisplayButtonShowsTheSelectedPictureFullSize()
+        Register(1, Picture("a.png"), "旅行", "海の写真")
+        Dim tree As F_照会_Tree = OpenTree()
+        tree.TreeView1.SelectedNode = Find(tree, "海の写真")
+
+        tree.B_画像表示.PerformClick()
+
+        Dim view As fm_Disp = Application.OpenForms.OfType(Of fm_Disp)().Single()
+        Assert.Equal(40, CInt(view.ImageKit1.ImageWidth))
+        Assert.Equal(30, CInt(view.ImageKit1.ImageHeight))
+        view.Close()
         Assert.Empty(_replies.Messages)
     End Sub
 
@@ -303,7 +316,7 @@ Public Class TreeTests
     <Fact>
     Public Sub StorageErrorViewKeepsOnlyEntriesWhoseFileIsMissing()
         Register(1, Picture("a.png"), "旅行", "ある写真")
-        Register(2, "Z:\消えた\b.png", "家族", "ない写真")
+        Register(2, Path.Combine(_folder, "b.png"), "家族", "ない写真")
         Dim tree As F_照会_Tree = OpenTree()
         tree.Chk入力.Checked = True
 
