@@ -37,6 +37,9 @@ Public Class DatabaseTests
         GS_接続状況_クライアント作成()
         GS_接続状況_クライアント作成()
 
+        ' One row, this computer's: the second call finds it and adds none.
+        Assert.Equal(1, StartTests.Count("TY_接続状況"))
+        Assert.Equal("PC-TEST", StartTests.Run("SELECT コンピュータ FROM TY_接続状況"))
         Assert.Empty(_dialogs.Messages)
     End Sub
 

@@ -57,12 +57,12 @@ Public Class StartTests
     End Function
 
     ''' <summary>Rows in a table, read through the program's own connection.</summary>
-    Private Shared Function Count(ByVal table As String) As Integer
+    Friend Shared Function Count(ByVal table As String) As Integer
         Return CInt(Run("SELECT COUNT(*) FROM " & table))
     End Function
 
     ''' <summary>Runs SQL through the program's own connection (its OleDb stand-in, which 004 repeats) to the named data base.</summary>
-    Private Shared Function Run(ByVal sql As String, Optional ByVal connectionString As String = "GF_ConnectionString") As Object
+    Friend Shared Function Run(ByVal sql As String, Optional ByVal connectionString As String = "GF_ConnectionString") As Object
         Dim program As Reflection.Assembly = GetType(FA_メインメニュー).Assembly
         Dim text As Object = program.GetType("ZalroLia.MD_変数宣言").GetMethod(connectionString).Invoke(Nothing, Nothing)
         Using connection As Common.DbConnection = CType(Activator.CreateInstance(program.GetType("System.Data.OleDb.OleDbConnection"), text), Common.DbConnection)
