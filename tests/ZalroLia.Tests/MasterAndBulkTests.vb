@@ -168,7 +168,8 @@ Public Class MasterAndBulkTests
         Pick(master, "家族旅行", 1)
         Click(master, "btnDelete")
         Assert.False(New clsT_分類名(id).分類名Exist())
-        Assert.Equal({"新規登録しました。", "更新しました。", "削除しました。"}, _messages.Where(Function(m) m.EndsWith("しました。")).ToArray())
+        Assert.Equal({"分類=「旅行」を新規登録してもよろしいですか？", "新規登録しました。", "分類=「家族旅行」を更新してもよろしいですか？", "更新しました。",
+                      "分類名=「家族旅行」を削除してもよろしいですか？", "削除しました。"}, _messages)
     End Sub
 
     <Fact>
@@ -245,7 +246,7 @@ Public Class MasterAndBulkTests
         Pick(master, "写真集", 1)
         Click(master, "btnDelete")
         Assert.Equal(0, GF_データ種類ID_設定("写真集"))
-        Assert.Equal({"新規登録しました。", "削除しました。"}, _messages.Where(Function(m) m.EndsWith("しました。")).ToArray())
+        Assert.Equal({"データ種類=「写真集」を新規登録してもよろしいですか？", "新規登録しました。", "データ種類=「写真集」を削除してもよろしいですか？", "削除しました。"}, _messages)
     End Sub
 
     <Fact>

@@ -74,7 +74,7 @@ Public Class StartTests
     End Function
 
     ''' <summary>Registers a picture file that exists: a T_データ管理 row through the program's own data class.</summary>
-    Private Function Register(ByVal id As Integer, ByVal 説明 As String) As Boolean
+    Private Function Register(ByVal id As Integer, ByVal 説明 As String, Optional ByVal 分類 As String = "") As Boolean
         Directory.CreateDirectory(_pictures)
         Dim file As String = Path.Combine(_pictures, 説明 & ".png")
         Using picture As New Drawing.Bitmap(8, 8)
@@ -82,6 +82,7 @@ Public Class StartTests
         End Using
         Dim record As New clsT_データ管理(id)
         record.pintデータ種類ID = 27
+        record.pstrグループ01 = 分類
         record.pstr説明 = 説明
         record.pstr保管場所 = file
         record.pstr保管フォルダ = _pictures
@@ -94,7 +95,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainOpensTheMenuWithTheTreeOfTheRegisteredFiles()
-        Assert.True(Register(1, "家族写真"))
+        Assert.True(Register(1, "家族写真", "家族"))
         Dim children As New List(Of Form)
         Dim nodes As New List(Of String)
         Using dialogs As New DialogLog(), timer As New Timer With {.Interval = 300}
@@ -121,12 +122,13 @@ Public Class StartTests
             Assert.Empty(dialogs.Messages)
         End Using
         Assert.IsType(Of F_照会_Tree)(children.Single())
-        Assert.Contains("家族写真", nodes)
+        ' The file's node, tagged with its データ管理ID, stands under its category's.
+        Assert.Equal({"家族 0", "家族\家族写真 1"}, nodes)
         Assert.Equal(_files.DataFolder, G_メインDBフォルダ)
     End Sub
 
     Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of String)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n.Text}.Concat(AllNodes(n.Nodes)))
+        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n.FullPath & " " & CStr(n.Tag)}.Concat(AllNodes(n.Nodes)))
     End Function
 
     <Fact>
@@ -171,26 +173,6 @@ Public Class StartTests
         Assert.Contains("環境設定にエラーがありました", seen(0))
         Assert.True(settingsShown)
         Assert.Same(MainMenu(), Application.OpenForms.OfType(Of F_照会_Tree)().Single().MdiParent)
-    End Sub
-
-    <Fact>
-    Public Sub CategoryMenuOpensTheCategoryMasterWithItsRows()
-        Using dialogs As New DialogLog()
-            StartMenu().分類登録ToolStripMenuItem.PerformClick()
-            Dim screen As F_分類登録 = Application.OpenForms.OfType(Of F_分類登録)().Single()
-            Assert.Contains("スキャナー", screen.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
-            Assert.Empty(dialogs.Messages)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub DataTypeMenuOpensTheDataTypeMasterWithItsRows()
-        Using dialogs As New DialogLog()
-            StartMenu().データ種類登録ToolStripMenuItem.PerformClick()
-            Dim screen As F_データ種類登録 = Application.OpenForms.OfType(Of F_データ種類登録)().Single()
-            Assert.Contains("画像", screen.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
-            Assert.Empty(dialogs.Messages)
-        End Using
     End Sub
 
     <Fact>

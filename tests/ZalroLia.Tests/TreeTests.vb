@@ -124,19 +124,6 @@ Public Class TreeTests
     End Function
 
     <Fact>
-    Public Sub MenuOpensTheTreeWithRegisteredFilesUnderTheirCategories()
-        Register(1, Picture("a.png"), "旅行", "海の写真")
-        Register(2, Picture("b.png"), "家族", "誕生日")
-
-        Dim tree As F_照会_Tree = OpenTree()
-
-        Assert.Equal({"家族", "旅行"}, Sorted(tree.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text)))
-        Assert.Equal({"海の写真"}, Sorted(Find(tree, "旅行").Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text)))
-        Assert.Equal(1, CInt(Find(tree, "海の写真").Tag))
-        Assert.Empty(_replies.Messages)
-    End Sub
-
-    <Fact>
     Public Sub SearchKeepsDescriptionsContainingOrStartingWithTheWord()
         Register(1, Picture("a.png"), "旅行", "海の写真")
         Register(2, Picture("b.png"), "旅行", "山の写真")
@@ -232,7 +219,7 @@ Public Class TreeTests
     End Sub
 
     <Fact>
-    Public Sub RegistrationIsRefusedWithoutCategoryForAnUnknownTypeAndForARegisteredPath()
+    Public Sub RegistrationIsRefusedWithoutCategoryForAnUnknownTypeAndForAnotherEntrysPath()
         Dim file As String = Picture("a.png")
         Register(1, file, "旅行", "海の写真")
         Dim tree As F_照会_Tree = OpenTree()
@@ -257,6 +244,16 @@ Public Class TreeTests
 
         Assert.Equal(1, Rows().Rows.Count)
         Assert.Equal({"海の写真"}, Records(tree))
+
+        ' Another file, and an entry changed under its own file, are not taken for registered ones (No would stop them).
+        tree.Txt保管場所.Text = Picture("b.png")
+        tree.B_登録.PerformClick()
+        _replies.Saw("新規登録しました。")
+        tree.TreeView1.SelectedNode = Find(tree, "海の写真")
+        tree.Txt説明.Text = "海辺の写真"
+        tree.B_登録.PerformClick()
+        _replies.Saw("更新しました。")
+        Assert.Equal({"もう一枚", "海辺の写真"}, Records(tree))
     End Sub
 
     <Fact>
