@@ -889,7 +889,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
             L_cont1 = Len(L_データセット)
             For L_cont = L_cont1 To 1 Step -1
-                If Mid(L_データセット, L_cont, 1) = "\" Then
+                If Mid(L_データセット, L_cont, 1) = "\" Or Mid(L_データセット, L_cont, 1) = IO.Path.DirectorySeparatorChar Then
                     L_cont2 = L_cont + 1
                     L_cont = 0
                 End If

@@ -295,6 +295,9 @@ Public Class TreeTests
         Register(2, Picture("b.png"), "旅行", "山の写真")
         Dim tree As F_照会_Tree = OpenTree()
         tree.Chk入力.Checked = True
+        tree.Chk登録ファイル.Checked = True
+        OpenFolder(tree, _folder)
+        Assert.Empty(tree.ListBox1.Items)
 
         tree.TreeView1.SelectedNode = Find(tree, "旅行")
         tree.B_登録解除.PerformClick()
@@ -308,6 +311,8 @@ Public Class TreeTests
         Assert.Equal(2, CInt(Rows().Rows.Cast(Of DataRow)().Single()("データ管理ID")))
         Assert.Equal({"山の写真"}, Records(tree))
         Assert.True(IO.File.Exists(file))
+        ' The kept file is listed again in the folder pane, which hides registered files.
+        Assert.Equal({"a.png"}, Sorted(tree.ListBox1.Items))
     End Sub
 
     <Fact>
