@@ -109,6 +109,7 @@ Public Class FZ_システム変更履歴表示
 
             Exit Sub
         Catch ex As Exception
+            ListView1.Visible = True
             Call GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " zMakeList", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try

@@ -105,6 +105,7 @@ Public Class FZ_システム変更履歴登録
             End If
             ListView1.Visible = True
         Catch ex As Exception
+            ListView1.Visible = True
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " zMakeList", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try

@@ -360,6 +360,17 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ChangeHistoryWithARowWithoutContentShowsTheErrorAndKeepsTheListShown()
+        Run("INSERT INTO TR_変更内容 (変更ID, 変更日付) VALUES (1, '2024/01/01')")
+        Using dialogs As New DialogLog()
+            StartMenu().システム変更履歴ToolStripMenuItem.PerformClick()
+            Dim screen As FZ_システム変更履歴表示 = Application.OpenForms.OfType(Of FZ_システム変更履歴表示)().Single()
+            Assert.Contains("zMakeList", dialogs.Messages.Single())
+            Assert.True(screen.ListView1.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub VersionMenuShowsTheVersion()
         Dim text As String = Nothing
         Answering(Sub() StartMenu().バージョン情報ToolStripMenuItem.PerformClick(),
