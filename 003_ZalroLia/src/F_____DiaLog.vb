@@ -104,7 +104,7 @@ Public Class F_ご注文
             ' The subject and body are percent-encoded as Shift_JIS bytes so the Japanese text
             ' survives inside the mailto URL. The encoding must happen after the full text is
             ' assembled.
-            strSubject = HttpUtility.UrlEncode(strSubject, enc)
+            strSubject = HttpUtility.UrlEncode(strSubject, enc).Replace("+", "%20")
 
             '内容
             Dim strBody As String = "ソフトウェア工房「LORROTRA」" & ChrW(12288) & "宛" & vbNewLine & vbNewLine
@@ -153,7 +153,7 @@ Public Class F_ご注文
             ' is lost. The on-screen note asks the customer to add any missing text after the mail
             ' opens.
             strBody = strBody & vbNewLine & ChrW(12288) & vbNewLine & vbNewLine & ご要望内容TextBox.Text
-            strBody = HttpUtility.UrlEncode(strBody, enc)
+            strBody = HttpUtility.UrlEncode(strBody, enc).Replace("+", "%20")
 
             'メール作成
             Process.Start(String.Format("mailto:{0}?subject={1}&body={2}", strSendEMail, strSubject, strBody))
