@@ -93,49 +93,49 @@ Partial Public Class F_コード譜表示
                 Case LS_Mov_Txt = ""
                     Exit Select
 
-                Case LS_Mov_Txt = "A♭" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "A♭" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "A" And (Len(Txtコード譜.Text) - LL_I) > 0
+                Case LS_Mov_Txt = "A" And (Len(Txtコード譜.Text) - LL_I) >= 0
                     LL_Max_Cnt = LL_Max_Cnt + 1
 
-                Case LS_Mov_Txt = "A♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "A♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "B♭" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "B♭" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "B" And (Len(Txtコード譜.Text) - LL_I) > 0
+                Case LS_Mov_Txt = "B" And (Len(Txtコード譜.Text) - LL_I) >= 0
                     LL_Max_Cnt = LL_Max_Cnt + 1
 
-                Case LS_Mov_Txt = "B♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "B♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "C♭" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "C♭" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt + 1
 
                 Case LS_Mov_Txt = "C" And (Len(Txtコード譜.Text) - LL_I) > 0
                     GoTo Next_Loop
 
-                Case LS_Mov_Txt = "C♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "C♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "D♭" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "D♭" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "D" And (Len(Txtコード譜.Text) - LL_I) > 0
+                Case LS_Mov_Txt = "D" And (Len(Txtコード譜.Text) - LL_I) >= 0
                     LL_Max_Cnt = LL_Max_Cnt + 1
 
-                Case LS_Mov_Txt = "D♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "D♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "E♭" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "E♭" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "E" And (Len(Txtコード譜.Text) - LL_I) > 0
+                Case LS_Mov_Txt = "E" And (Len(Txtコード譜.Text) - LL_I) >= 0
                     LL_Max_Cnt = LL_Max_Cnt + 1
 
-                Case LS_Mov_Txt = "E♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "E♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
                 Case LS_Mov_Txt = "F♭" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
@@ -144,16 +144,16 @@ Partial Public Class F_コード譜表示
                 Case LS_Mov_Txt = "F" And (Len(Txtコード譜.Text) - LL_I) > 0
                     GoTo Next_Loop
 
-                Case LS_Mov_Txt = "F♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "F♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "G♭" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "G♭" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
-                Case LS_Mov_Txt = "G" And (Len(Txtコード譜.Text) - LL_I) > 0
+                Case LS_Mov_Txt = "G" And (Len(Txtコード譜.Text) - LL_I) >= 0
                     LL_Max_Cnt = LL_Max_Cnt + 1
 
-                Case LS_Mov_Txt = "G♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "G♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     LL_Max_Cnt = LL_Max_Cnt - 1
 
             End Select
@@ -287,25 +287,25 @@ Next_Loop:
                 Case LS_Mov_Txt = ""
                     Exit Select
 
-                Case LS_Mov_Txt = "G♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "G♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, LL_I - 1) + "G♯" + Mid(Txtコード譜.Text, LL_I + 2, Len(Txtコード譜.Text) - LL_I - 1)
 
-                Case LS_Mov_Txt = "A♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "A♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, LL_I - 1) + "A♯" + Mid(Txtコード譜.Text, LL_I + 2, Len(Txtコード譜.Text) - LL_I - 1)
 
-                Case LS_Mov_Txt = "B" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "B" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, LL_I - 1) + "B" + Mid(Txtコード譜.Text, LL_I + 2, Len(Txtコード譜.Text) - LL_I - 1)
 
-                Case LS_Mov_Txt = "C♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "C♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, LL_I - 1) + "C♯" + Mid(Txtコード譜.Text, LL_I + 2, Len(Txtコード譜.Text) - LL_I - 1)
 
-                Case LS_Mov_Txt = "D♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "D♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, LL_I - 1) + "D♯" + Mid(Txtコード譜.Text, LL_I + 2, Len(Txtコード譜.Text) - LL_I - 1)
 
-                Case LS_Mov_Txt = "E" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "E" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, LL_I - 1) + "E" + Mid(Txtコード譜.Text, LL_I + 2, Len(Txtコード譜.Text) - LL_I - 1)
 
-                Case LS_Mov_Txt = "F♯" And (Len(Txtコード譜.Text) - LL_I - 1) > 0
+                Case LS_Mov_Txt = "F♯" And (Len(Txtコード譜.Text) - LL_I - 1) >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, LL_I - 1) + "F♯" + Mid(Txtコード譜.Text, LL_I + 2, Len(Txtコード譜.Text) - LL_I - 1)
 
             End Select

@@ -43,9 +43,9 @@ Partial Public Class F_コード譜表示
 
             End Select
 
-            ' Len - i - 1 is the number of characters after the two-character match. A match
-            ' ending at the last character is neither counted nor rewritten, which keeps this
-            ' count equal to the rewrite's result.
+            ' Len - i - 1 is the number of characters after the two-character match, 0 for a
+            ' match that ends the text. The rewrite uses the same tail condition, which keeps
+            ' this count equal to its result.
             Select Case True
                 Case j < 2
                     'Do Nothing
@@ -56,13 +56,13 @@ Partial Public Class F_コード譜表示
                     'Do Nothing
                 Case NowKey = "A♯" And Len(Txtコード譜.Text) - i - 1 > 0
                     'Do Nothing
-                Case NowKey = "B" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "B" And Len(Txtコード譜.Text) - i - 1 >= 0
                     k = k - 1
                 Case NowKey = "C♯" And Len(Txtコード譜.Text) - i - 1 > 0
                     'Do Nothing
                 Case NowKey = "D♯" And Len(Txtコード譜.Text) - i - 1 > 0
                     'Do Nothing
-                Case NowKey = "E" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "E" And Len(Txtコード譜.Text) - i - 1 >= 0
                     k = k - 1
                 Case NowKey = "F♯" And Len(Txtコード譜.Text) - i - 1 > 0
 
@@ -117,22 +117,22 @@ Partial Public Class F_コード譜表示
 
                 Case NowKey = ""
                     'Do Nothing
-                Case NowKey = "B♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "B♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     ' Keeps the head, writes the new name, and appends the tail of Len - i - 1
                     ' characters. For "◆x◆C#m", i=4 gives "◆x◆" + "D♭" + "m". The next position
                     ' then starts at "♭", which matches no case.
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "B♭" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case NowKey = "C" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "C" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "C" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case NowKey = "D♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "D♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "D♭" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case NowKey = "E♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "E♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "E♭" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case NowKey = "F" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "F" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "F" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case NowKey = "G♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "G♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "G♭" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case NowKey = "A♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "A♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "A♭" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
             End Select
         Next
@@ -183,13 +183,13 @@ Partial Public Class F_コード譜表示
                     'Do Nothing
                 Case NowKey = "B♭" And Len(Txtコード譜.Text) - i - 1 > 0
                     'Do Nothing
-                Case NowKey = "C" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "C" And Len(Txtコード譜.Text) - i - 1 >= 0
                     k = k - 1
                 Case NowKey = "D♭" And Len(Txtコード譜.Text) - i - 1 > 0
                     'Do Nothing
                 Case NowKey = "E♭" And Len(Txtコード譜.Text) - i - 1 > 0
                     'Do Nothing
-                Case NowKey = "F" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case NowKey = "F" And Len(Txtコード譜.Text) - i - 1 >= 0
                     k = k - 1
                 Case NowKey = "G♭" And Len(Txtコード譜.Text) - i - 1 > 0
                     'Do Nothing

@@ -185,60 +185,60 @@ Partial Public Class F_コード譜表示
                 Case j < 2
                 Case strCurrent_Chord = ""
 
-                Case strCurrent_Chord = "A♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "A♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "A" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case strCurrent_Chord = "A" And Len(Txtコード譜.Text) - i > 0
+                Case strCurrent_Chord = "A" And Len(Txtコード譜.Text) - i >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "A♯" + Mid(Txtコード譜.Text, i + 1, Len(Txtコード譜.Text) - i)
 
-                Case strCurrent_Chord = "A♯" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "A♯" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "B" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
 
-                Case strCurrent_Chord = "B♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "B♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "B" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case strCurrent_Chord = "B" And Len(Txtコード譜.Text) - i > 0
+                Case strCurrent_Chord = "B" And Len(Txtコード譜.Text) - i >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "C" + Mid(Txtコード譜.Text, i + 1, Len(Txtコード譜.Text) - i)
 
-                Case strCurrent_Chord = "B♯" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "B♯" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "C♯" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
 
-                Case strCurrent_Chord = "C♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "C♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "C" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case strCurrent_Chord = "C" And Len(Txtコード譜.Text) - i > 0
+                Case strCurrent_Chord = "C" And Len(Txtコード譜.Text) - i >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "C♯" + Mid(Txtコード譜.Text, i + 1, Len(Txtコード譜.Text) - i)
 
-                Case strCurrent_Chord = "C♯" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "C♯" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "D" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
 
-                Case strCurrent_Chord = "D♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "D♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "D" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case strCurrent_Chord = "D" And Len(Txtコード譜.Text) - i > 0
+                Case strCurrent_Chord = "D" And Len(Txtコード譜.Text) - i >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "D♯" + Mid(Txtコード譜.Text, i + 1, Len(Txtコード譜.Text) - i)
 
-                Case strCurrent_Chord = "D♯" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "D♯" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "E" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
 
-                Case strCurrent_Chord = "E♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "E♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "E" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case strCurrent_Chord = "E" And Len(Txtコード譜.Text) - i > 0
+                Case strCurrent_Chord = "E" And Len(Txtコード譜.Text) - i >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "F" + Mid(Txtコード譜.Text, i + 1, Len(Txtコード譜.Text) - i)
 
-                Case strCurrent_Chord = "E♯" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "E♯" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "F♯" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
 
-                Case strCurrent_Chord = "F♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "F♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "F" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case strCurrent_Chord = "F" And Len(Txtコード譜.Text) - i > 0
+                Case strCurrent_Chord = "F" And Len(Txtコード譜.Text) - i >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "F♯" + Mid(Txtコード譜.Text, i + 1, Len(Txtコード譜.Text) - i)
 
-                Case strCurrent_Chord = "F♯" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "F♯" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "G" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
 
-                Case strCurrent_Chord = "G♭" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "G♭" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "G" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
-                Case strCurrent_Chord = "G" And Len(Txtコード譜.Text) - i > 0
+                Case strCurrent_Chord = "G" And Len(Txtコード譜.Text) - i >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "G♯" + Mid(Txtコード譜.Text, i + 1, Len(Txtコード譜.Text) - i)
 
-                Case strCurrent_Chord = "G♯" And Len(Txtコード譜.Text) - i - 1 > 0
+                Case strCurrent_Chord = "G♯" And Len(Txtコード譜.Text) - i - 1 >= 0
                     Txtコード譜.Text = Mid(Txtコード譜.Text, 1, i - 1) + "A" + Mid(Txtコード譜.Text, i + 2, Len(Txtコード譜.Text) - i - 1)
 
             End Select

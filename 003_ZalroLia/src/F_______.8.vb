@@ -145,52 +145,51 @@ Partial Public Class F_コード譜表示
 
                 Case strコード単位 = ""
 
-                ' A two-character chord changes the length only if at least one character follows
-                ' it. With length 10, "A♭" at position 9 gives 10 - 9 - 1 = 0, so there is no
-                ' change.
-                Case strコード単位 = C_Ab2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                ' A two-character chord changes the length also where it ends the text: with
+                ' length 10, "A♭" at position 9 gives 10 - 9 - 1 = 0, which still counts.
+                Case strコード単位 = C_Ab2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                ' A single letter changes the length only if it is not the last character.
-                Case strコード単位 = C_A2 And Len(Txtコード譜.Text) - Lng作業位置 > 0
+                ' A single letter changes the length, also as the last character.
+                Case strコード単位 = C_A2 And Len(Txtコード譜.Text) - Lng作業位置 >= 0
                     Lstr長さ = Lstr長さ + 1
-                Case strコード単位 = C_A12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_A12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_Bb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_Bb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
                 ' B, B♯, E and E♯ are matched but leave the length unchanged.
                 Case strコード単位 = C_B2 And Len(Txtコード譜.Text) - Lng作業位置 > 0
 
                 Case strコード単位 = C_B12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
 
-                Case strコード単位 = C_Cb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_Cb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_C2 And Len(Txtコード譜.Text) - Lng作業位置 > 0
+                Case strコード単位 = C_C2 And Len(Txtコード譜.Text) - Lng作業位置 >= 0
                     Lstr長さ = Lstr長さ + 1
-                Case strコード単位 = C_C12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_C12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_Db2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_Db2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_D2 And Len(Txtコード譜.Text) - Lng作業位置 > 0
+                Case strコード単位 = C_D2 And Len(Txtコード譜.Text) - Lng作業位置 >= 0
                     Lstr長さ = Lstr長さ + 1
-                Case strコード単位 = C_D12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_D12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_Eb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_Eb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
                 Case strコード単位 = C_E2 And Len(Txtコード譜.Text) - Lng作業位置 > 0
 
                 Case strコード単位 = C_E12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
 
-                Case strコード単位 = C_Fb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_Fb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_F2 And Len(Txtコード譜.Text) - Lng作業位置 > 0
+                Case strコード単位 = C_F2 And Len(Txtコード譜.Text) - Lng作業位置 >= 0
                     Lstr長さ = Lstr長さ + 1
-                Case strコード単位 = C_F12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_F12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_Gb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_Gb2 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
-                Case strコード単位 = C_G2 And Len(Txtコード譜.Text) - Lng作業位置 > 0
+                Case strコード単位 = C_G2 And Len(Txtコード譜.Text) - Lng作業位置 >= 0
                     Lstr長さ = Lstr長さ + 1
-                Case strコード単位 = C_G12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 > 0
+                Case strコード単位 = C_G12 And Len(Txtコード譜.Text) - Lng作業位置 - 1 >= 0
                     Lstr長さ = Lstr長さ - 1
             End Select
 

@@ -81,54 +81,53 @@ Partial Public Class F_コード譜表示
             Select Case True
                 Case Cnt2 < 2
                 Case ROOT = ""
-                ' A root is rewritten only when at least one character follows it (after the
-                ' accidental for two-character roots), so a root that ends the text stays
-                ' unchanged.
-                Case ROOT = "A♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                ' A root is rewritten also where it ends the text; the tail after it (after the
+                ' accidental for two-character roots) is then empty.
+                Case ROOT = "A♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     ' The two-character root becomes one letter, shortening the text by one. The
                     ' character that followed now sits at Cnt1 + 1 and is checked next.
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "G" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "A" And Len(Me.Txtコード譜.Text) - Cnt1 > 0
+                Case ROOT = "A" And Len(Me.Txtコード譜.Text) - Cnt1 >= 0
                     ' Example: "Am" at Cnt1 becomes "A♭m". The added ♭ lands at Cnt1 + 1, which
                     ' matches no root, so the new letter is not lowered again.
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "A♭" & Mid(Me.Txtコード譜.Text, Cnt1 + 1, Len(Me.Txtコード譜.Text) - Cnt1)
-                Case ROOT = "A♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "A♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "A" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "B♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "B♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "A" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "B" And Len(Me.Txtコード譜.Text) - Cnt1 > 0
+                Case ROOT = "B" And Len(Me.Txtコード譜.Text) - Cnt1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "B♭" & Mid(Me.Txtコード譜.Text, Cnt1 + 1, Len(Me.Txtコード譜.Text) - Cnt1)
-                Case ROOT = "B♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "B♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "B" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "C♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "C♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "B♭" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "C" And Len(Me.Txtコード譜.Text) - Cnt1 > 0
+                Case ROOT = "C" And Len(Me.Txtコード譜.Text) - Cnt1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "B" & Mid(Me.Txtコード譜.Text, Cnt1 + 1, Len(Me.Txtコード譜.Text) - Cnt1)
-                Case ROOT = "C♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "C♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "C" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "D♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "D♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "C" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "D" And Len(Me.Txtコード譜.Text) - Cnt1 > 0
+                Case ROOT = "D" And Len(Me.Txtコード譜.Text) - Cnt1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "D♭" & Mid(Me.Txtコード譜.Text, Cnt1 + 1, Len(Me.Txtコード譜.Text) - Cnt1)
-                Case ROOT = "D♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "D♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "D" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "E♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "E♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "D" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "E" And Len(Me.Txtコード譜.Text) - Cnt1 > 0
+                Case ROOT = "E" And Len(Me.Txtコード譜.Text) - Cnt1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "E♭" & Mid(Me.Txtコード譜.Text, Cnt1 + 1, Len(Me.Txtコード譜.Text) - Cnt1)
-                Case ROOT = "E♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "E♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "E" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "F♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "F♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "E♭" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "F" And Len(Me.Txtコード譜.Text) - Cnt1 > 0
+                Case ROOT = "F" And Len(Me.Txtコード譜.Text) - Cnt1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "E" & Mid(Me.Txtコード譜.Text, Cnt1 + 1, Len(Me.Txtコード譜.Text) - Cnt1)
-                Case ROOT = "F♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "F♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "F" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "G♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "G♭" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "F" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
-                Case ROOT = "G" And Len(Me.Txtコード譜.Text) - Cnt1 > 0
+                Case ROOT = "G" And Len(Me.Txtコード譜.Text) - Cnt1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "G♭" & Mid(Me.Txtコード譜.Text, Cnt1 + 1, Len(Me.Txtコード譜.Text) - Cnt1)
-                Case ROOT = "G♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 > 0
+                Case ROOT = "G♯" And Len(Me.Txtコード譜.Text) - Cnt1 - 1 >= 0
                     Me.Txtコード譜.Text = Mid(Me.Txtコード譜.Text, 1, Cnt1 - 1) & "G" & Mid(Me.Txtコード譜.Text, Cnt1 + 2, Len(Me.Txtコード譜.Text) - Cnt1 - 1)
             End Select
 
