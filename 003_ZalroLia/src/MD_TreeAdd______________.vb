@@ -218,7 +218,7 @@ Module MD_TreeAdd_フォルダ一括登録_登録処理
             ' several rows share an extension the last one wins.
             GF_拡張子からデータ種類ID_設定 = 27
 
-            For W_Index = 0 To W_拡張子_Index
+            For W_Index = 0 To W_拡張子_Index - 1
 
                 If MD_TreeAdd_フォルダ一括登録_登録処理.W_拡張子(W_Index) = W_拡張子 Then
                     GF_拡張子からデータ種類ID_設定 = W_拡張子_データ種類ID(W_Index)
@@ -536,7 +536,7 @@ Module MD_TreeAdd_フォルダ一括登録_登録処理
                     Exit Function
                 Else
                     '次の階層
-                    GF_フォルダ一括登録 = フォルダ一括登録1(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, System.IO.Path.GetFileName(W_ディレクトリ))
+                    If フォルダ一括登録1(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, System.IO.Path.GetFileName(W_ディレクトリ)) = "ERR" Then GF_フォルダ一括登録 = "ERR"
                     Application.DoEvents()       '強制描画処理(WindowsにDoEventsメソッドへ処理が移る)
 
                     Select Case True
@@ -587,7 +587,7 @@ Module MD_TreeAdd_フォルダ一括登録_登録処理
                 Case Else
             End Select
 
-            Call GF_TW_データ管理から追加()
+            If GF_TW_データ管理から追加() <> "OK" Then GF_フォルダ一括登録 = "ERR"
 
             Call GS_処理状況(99)
 
@@ -654,7 +654,7 @@ Module MD_TreeAdd_フォルダ一括登録_登録処理
                     Exit Function
                 Else
                     '次の階層
-                    フォルダ一括登録1 = フォルダ一括登録2(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, System.IO.Path.GetFileName(W_ディレクトリ))
+                    If フォルダ一括登録2(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, System.IO.Path.GetFileName(W_ディレクトリ)) = "ERR" Then フォルダ一括登録1 = "ERR"
                     Application.DoEvents()       '強制描画処理(WindowsにDoEventsメソッドへ処理が移る)
 
                     Select Case True
@@ -718,7 +718,7 @@ Module MD_TreeAdd_フォルダ一括登録_登録処理
                     Exit Function
                 Else
                     '次の階層
-                    フォルダ一括登録2 = フォルダ一括登録3(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, L_グループ02, System.IO.Path.GetFileName(W_ディレクトリ))
+                    If フォルダ一括登録3(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, L_グループ02, System.IO.Path.GetFileName(W_ディレクトリ)) = "ERR" Then フォルダ一括登録2 = "ERR"
                     Application.DoEvents()       '強制描画処理(WindowsにDoEventsメソッドへ処理が移る)
 
                     Select Case True
@@ -786,7 +786,7 @@ Module MD_TreeAdd_フォルダ一括登録_登録処理
                 Else
 
                     '次の階層
-                    フォルダ一括登録3 = フォルダ一括登録4(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, L_グループ02, L_グループ03, System.IO.Path.GetFileName(W_ディレクトリ))
+                    If フォルダ一括登録4(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, L_グループ02, L_グループ03, System.IO.Path.GetFileName(W_ディレクトリ)) = "ERR" Then フォルダ一括登録3 = "ERR"
                     Application.DoEvents()       '強制描画処理(WindowsにDoEventsメソッドへ処理が移る)
 
                     Select Case True
@@ -851,7 +851,7 @@ Module MD_TreeAdd_フォルダ一括登録_登録処理
                     Exit Function
                 Else
                     '次の階層
-                    フォルダ一括登録4 = フォルダ一括登録5(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, L_グループ02, L_グループ03, L_グループ04, System.IO.Path.GetFileName(W_ディレクトリ))
+                    If フォルダ一括登録5(L_フォルダ & "\" & System.IO.Path.GetFileName(W_ディレクトリ), L_フィルタ, L_階層, L_グループ01, L_グループ02, L_グループ03, L_グループ04, System.IO.Path.GetFileName(W_ディレクトリ)) = "ERR" Then フォルダ一括登録4 = "ERR"
                     Application.DoEvents()       '強制描画処理(WindowsにDoEventsメソッドへ処理が移る)
 
                     Select Case True
