@@ -29,7 +29,7 @@ Module MD_TreeNode_ダブリチェック
             GF_グループNODE_ダブリチェック = "OK"
 
             '登録しようとしてるキーNODEの名前
-            If G_NEW_Txt説明_Text > " " Then
+            If G_NEW_Txtグループ_Text > " " Then
                 ' This key must match the Name given to group nodes exactly, or Find never reports
                 ' a match.
                 L_KeyName = "Ng_" & G_NEW_Txtグループ_Text
