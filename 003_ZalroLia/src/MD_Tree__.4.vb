@@ -339,6 +339,7 @@ Module MD_Tree追加
 
             ' No slot 7 is searched, so slot 7 keeps the status it got when packed.
             For W_Node番号 = 1 To W_階層
+                If W_Node_状況(W_Node番号) = "新" Then Exit For
 
                 Select Case W_Node番号
                     Case 1
