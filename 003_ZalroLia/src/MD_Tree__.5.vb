@@ -260,9 +260,13 @@ Module MD_Tree選択
                 ' Must run before ファイル内容, because its ImageKit branch reads the path from
                 ' F_照会_Tree_Txt保管場所, which this call fills.
                 Call GS_データ管理登録_Get()
-                ' Rows(0) relies on a True result meaning at least one row. A null 保管場所 cannot be
-                ' converted to String, so it ends in the Catch below without showing the file.
-                L_F_照会 = LDS_Note.Rows(0).Item("保管場所")
+                ' Rows(0) relies on a True result meaning at least one row. A null 保管場所 is
+                ' treated as an empty path, as GS_データ管理登録_Get does.
+                If LDS_Note.Rows(0).Item("保管場所") Is System.DBNull.Value Then
+                    L_F_照会 = ""
+                Else
+                    L_F_照会 = LDS_Note.Rows(0).Item("保管場所")
+                End If
 
                 Call ファイル内容(L_F_照会)
 
