@@ -29,8 +29,8 @@ Module MD_Tree削除
                 ' Captured before the node is removed and the fields are cleared, so the steps
                 ' below keep the location of the record being removed.
                 wstr保管場所 = F_照会_Tree_Txt保管場所.Text
-                F_照会_Tree_TreeView1.SelectedNode.Remove()
                 If clsT_データ管理.deleteデータ管理() Then
+                    F_照会_Tree_TreeView1.SelectedNode.Remove()
                     Call ListBox1_追加(wstr保管場所)
                     Call GS_MSG("登録解除しました。")
                     ' The image is deleted only when all three conditions hold. The location must
@@ -77,7 +77,7 @@ Module MD_Tree削除
                 Exit Sub
             End If
             Flag = "OFF"
-            For i = 1 To F_照会_Tree_ListBox1.Items.Count - 1
+            For i = 0 To F_照会_Tree_ListBox1.Items.Count - 1
                 If F_照会_Tree_ListBox1.Items(i) = Ws_データセット Then
                     Flag = "ON"
                     ' Setting i past the bound ends the loop at the first match.
