@@ -41,11 +41,12 @@ Module MD_レポート
             With L_ReportViewer1.PrinterSettings
                 For Each L_PaperSize In .PaperSizes
                     ' Only the first two characters of each paper name are compared, so "A4"
-                    ' matches a name such as "A4 210 x 297 mm". The loop does not stop, so when
-                    ' several papers match, the last one wins.
+                    ' matches a name such as "A4 210 x 297 mm". The loop stops at the first
+                    ' paper that matches.
                     If Mid(L_PaperSize.PaperName, 1, 2) = L_用紙サイズ Then
                         .DefaultPageSettings.PaperSize = L_PaperSize
                         L_StrPaperSize = "有り"
+                        Exit For
                     End If
                 Next
             End With
@@ -173,7 +174,7 @@ Module MD_レポート
         '==================================================================================================
 
         Dim L_Parameter As String '渡すパラメータ
-        Dim L_Process As System.Diagnostics.Process '起動"QUAVORO-ManagerV100_Report.exe"
+        Dim L_Process As System.Diagnostics.Process = Nothing '起動"QUAVORO-ManagerV100_Report.exe"
 
         Try
 
@@ -218,6 +219,8 @@ Module MD_レポート
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
             MessageBox.Show(ex.Message, "GS_外部レポート起動", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Finally
+            If L_Process IsNot Nothing Then L_Process.Dispose()
         End Try
 
     End Sub

@@ -15,10 +15,10 @@ Module MD_レポート
                         ' L_用紙サイズ.
                         Case Mid(ps.PaperName, 1, 4) = "A3 ﾉ"
                         Case Mid(ps.PaperName, 1, 2) = L_用紙サイズ
-                            ' There is no Exit For, so when several papers match, the last one in
-                            ' PaperSizes is kept.
+                            ' The loop stops at the first paper that matches.
                             .DefaultPageSettings.PaperSize = ps
                             L_Set = "有り"
+                            Exit For
                     End Select
                 Next
             End With
