@@ -32,9 +32,10 @@ Module MD_接続状況
             End Using
             If L_処理区分 = "OFF" Then
                 Dim L_リターン As Integer
-                L_SQL = "UPDATE TY_接続状況 SET データ管理ID = 0, 処理区分 = '';"
+                L_SQL = "UPDATE TY_接続状況 SET データ管理ID = 0, 処理区分 = '' WHERE コンピュータ = ?;"
                 Using CV As New OleDb.OleDbConnection(GF_ConnectionString)
                     Dim COV As New OleDb.OleDbCommand(L_SQL, CV)
+                    COV.Parameters.Add("コンピュータ", OleDb.OleDbType.VarChar, 255).Value = If(L_コンピュータ, "")
                     CV.Open()
                     L_リターン = COV.ExecuteNonQuery
                 End Using

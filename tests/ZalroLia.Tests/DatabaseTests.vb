@@ -44,6 +44,25 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub StartClearsOnlyThisComputersConnectionRow()
+        Dim menu As FA_メインメニュー = MainMenu()
+        menu.Label_コンピュータ１ = "PC-TEST"
+        GS_接続状況_クライアント作成()
+        GS_接続状況_設定(3, "表示処理")
+        ' Another computer shows record 5, as its display work records it.
+        menu.Label_コンピュータ１ = "OTHER-PC"
+        GS_接続状況_設定(5, "表示処理")
+        menu.Label_コンピュータ１ = "PC-TEST"
+
+        GS_接続状況_クライアント作成()
+
+        Assert.Equal("", StartTests.Run("SELECT 処理区分 FROM TY_接続状況 WHERE コンピュータ = 'PC-TEST'"))
+        Assert.Equal("表示処理", StartTests.Run("SELECT 処理区分 FROM TY_接続状況 WHERE コンピュータ = 'OTHER-PC'"))
+        Assert.Equal(5, CInt(StartTests.Run("SELECT データ管理ID FROM TY_接続状況 WHERE コンピュータ = 'OTHER-PC'")))
+        Assert.Empty(_dialogs.Messages)
+    End Sub
+
+    <Fact>
     Public Sub FirstKeyOnAnEmptyTableCanBeRegisteredAndTheNextFollowsIt()
         Assert.Equal(1L, GF_データ管理_MaxID())
         Assert.True(Register(1, "/data/a.jpg", 0, ""))
