@@ -83,6 +83,9 @@ CHK_020:
             GF_LINKTABLE_CHK = "OK"
             '   メインＤＢのリンク情報の取得　及び　存在チェック
             LINKTABLE("QUAVORO-Manager.mdb")
+            If LINK_CNT < 0 Then
+                GF_LINKTABLE_CHK = "ERR"
+            End If
             ' Does not stop at the first error, so every wrong link gets its own message.
             For TB_CNT As Integer = 1 To LINK_CNT
                 Debug.Print(WK_LINK(TB_CNT))
@@ -167,6 +170,7 @@ CHK_020:
             Cursor.Current = Cursors.Default
             MessageBox.Show(ex.Message, "LINKTABLE", _
              MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            LINK_CNT = -1
 
         End Try
     End Sub

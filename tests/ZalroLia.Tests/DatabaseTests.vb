@@ -63,6 +63,21 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub LinkCheckFailsWhenTheLinkDatabaseCannotBeOpened()
+        ' The link database is opened by its name in the current folder; this one lacks it.
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "LinkCheck-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            Environment.CurrentDirectory = folder
+            Assert.Equal("ERR", GF_LINKTABLE_CHK())
+        Finally
+            Environment.CurrentDirectory = _files.StartFolder
+            IO.Directory.Delete(folder)
+        End Try
+        Assert.StartsWith("LINKTABLE: ", _dialogs.Messages.Single())
+    End Sub
+
+    <Fact>
     Public Sub FirstKeyOnAnEmptyTableCanBeRegisteredAndTheNextFollowsIt()
         Assert.Equal(1L, GF_データ管理_MaxID())
         Assert.True(Register(1, "/data/a.jpg", 0, ""))
