@@ -13,15 +13,13 @@ Partial Module MD_コンバージョン
         ' One Try wraps all 600 calls, so the first failing Rename ends the whole run. Files
         ' renamed before it keep their new names and nothing is undone. Files after it are not
         ' attempted. For example, if @@@-100.pdf is missing, 001 to 099 get the prefix and 101 to
-        ' 600 keep their old names.
+        ' 600 keep their old names. Running the method again skips each file whose old name is
+        ' gone and whose new name exists, so a later run goes on from the file that stopped it.
         Try
 
 
-            ' Rename fails if the source file does not exist or if a file with the target name is
-            ' already there. After a complete run, running again stops at this first call because
-            ' @@@-001.pdf is gone, and nothing else changes. After a partial run, renamed files
-            ' also make the restart fail at 001. Either rename the rest by hand or start the list
-            ' at the first unrenamed number.
+            ' Rename fails if the source file does not exist and the target does not either, or
+            ' if a file with the target name is there beside the source.
             Rename("F:\音楽関連_楽譜\楽譜その他\112_@@@\@@@-001.pdf", "F:\音楽関連_楽譜\楽譜その他\112_@@@\112_@@@-001.pdf")
             ' Source and target must use the same three-digit number. A mismatch, such as @@@-016
             ' to 112_@@@-061, would fail if 061 already had its target name, or would quietly put

@@ -13,13 +13,14 @@ Partial Module MD_コンバージョン
         ' The calls run one after another inside this single Try, so the first one that raises an
         ' error ends the whole run. If call n fails, files 1 to n-1 already carry the new name and
         ' files n to 336 keep the old one. Nothing here puts the earlier renames back. Running the
-        ' method again after such a partial run fails at once on file 001, because its old name is
-        ' gone. A later run therefore never reaches the files that were still pending.
+        ' method again after such a partial run skips each file whose old name is gone and whose
+        ' new name exists, so a later run goes on from the file that stopped the earlier one.
         Try
-            ' Rename raises an error when the source file is missing, when a file with the new
-            ' name already exists, or when the drive or folder cannot be reached. Any of these on
-            ' this first call means no file in the set is renamed. Every old name begins with
-            ' "The" and every new name begins with "131_". So no new name is ever the old name of
+            ' Rename raises an error when the source file is missing and the new name does not
+            ' exist yet, when a file with the new name exists beside the source, or when the drive
+            ' or folder cannot be reached. Any of these on this first call means no file in the
+            ' set is renamed. A call whose source is gone and whose new name exists is skipped.
+            ' Every old name begins with "The" and every new name begins with "131_". So no new name is ever the old name of
             ' another file in the set, and the order of the calls cannot make one rename collide
             ' with another.
             Rename("F:\音楽関連_楽譜\楽譜その他\131_The Ultimate Pop Roc\The Ultimate Pop Roc-001.pdf", "F:\音楽関連_楽譜\楽譜その他\131_The Ultimate Pop Roc\131_The Ultimate Pop Roc-001.pdf")
@@ -384,4 +385,12 @@ Partial Module MD_コンバージョン
     End Sub
 
 
+    ''' <summary>
+    ''' The Rename calls of this module come here: a file whose old name is gone and whose new name
+    ''' exists was renamed by an earlier run and is skipped; any other file is renamed as before.
+    ''' </summary>
+    Private Sub Rename(oldPath As String, newPath As String)
+        If Not System.IO.File.Exists(oldPath) AndAlso System.IO.File.Exists(newPath) Then Return
+        Microsoft.VisualBasic.FileSystem.Rename(oldPath, newPath)
+    End Sub
 End Module
