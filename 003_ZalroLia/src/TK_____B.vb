@@ -483,7 +483,7 @@ Public Class clsTK_環境設定B
             'データアクセス
             objConnection.Open()
             objCommand.CommandText = "SELECT COUNT(*) FROM TK_環境設定B " & _
-                            "WHERE ID = 1"
+                            "WHERE ID = @ID"
 
             objCommand.Parameters.Add(New OleDbParameter("@ID", OleDbType.Integer))
 
