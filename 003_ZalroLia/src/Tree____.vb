@@ -208,11 +208,11 @@ Module MD_Tree登録処理
 
                     Case GF_OLD_NEW変更チェック() = "ERR"
 
-                        Return R_相対位置
+                        R_相対位置 = "ERR" : Return R_相対位置
 
                     Case GF_OLD_NEW_画像変更チェック() = "ERR"
 
-                        Return R_相対位置
+                        R_相対位置 = "ERR" : Return R_相対位置
 
                     Case Else
 
@@ -369,27 +369,27 @@ Module MD_Tree登録処理
                 '2018.6.12変更 保管フォルダへのコピーはスキャナー登録時のみ
 
                 If GF_禁止文字チェック("保管場所", F_照会_Tree_Txt保管場所.Text) = True Then
-                    ' This returns ERR, so no new record is written while the storage path
-                    ' contains a quote. The update branch has no such check.
+                    ' The duplicate path check below is skipped while the storage path contains
+                    ' a quote, and the new record is still written. The update branch has no such check.
                     MessageBox.Show(G_Form_Tree_Msg, "保管場所にクオーテション文字を含んでいて、システム内に保管場所が" & _
                                     "登録されているか確認出来ませんでした。" & _
                                     "そのまま操作は出来ますが、この情報は文字検索が出来ない場合があります。")
-                    R_相対位置 = "ERR" : Return R_相対位置
-                End If
+                Else
 
-                Dim ls_method As New clsT_データ管理(99999)
-                Dim dt_method As New DataTable
-                If ls_method.getデータ管理_保管場所チェック( _
-                    dt_method _
-                    , 99999999 _
-                    , F_照会_Tree_Txt保管場所.Text) Then
-                    'ＯＫメッセージ
+                    Dim ls_method As New clsT_データ管理(99999)
+                    Dim dt_method As New DataTable
+                    If ls_method.getデータ管理_保管場所チェック( _
+                        dt_method _
+                        , 99999999 _
+                        , F_照会_Tree_Txt保管場所.Text) Then
+                        'ＯＫメッセージ
 
-                    DR_更新項目判定 = MessageBox.Show(G_Form_Tree_Msg, "入力されたファイルは、既にシステム内に登録されています。新たに登録しますか？", " ", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
-                    If DR_更新項目判定 = Windows.Forms.DialogResult.No Then
-                        R_相対位置 = "STOP" : Return R_相対位置
+                        DR_更新項目判定 = MessageBox.Show(G_Form_Tree_Msg, "入力されたファイルは、既にシステム内に登録されています。新たに登録しますか？", " ", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+                        If DR_更新項目判定 = Windows.Forms.DialogResult.No Then
+                            R_相対位置 = "STOP" : Return R_相対位置
+                        End If
+
                     End If
-
                 End If
 
                 ' The image is saved only when both scanner import and image edit are checked.
@@ -410,7 +410,12 @@ Module MD_Tree登録処理
                 Call GS_NEW_MEセット()
                 '-----登録処理 -----
 
+                Dim W_データ管理ID As String = F_照会_Tree_Txtデータ管理ID.Text
                 R_相対位置 = 新規登録処理()
+                If R_相対位置 = "ERR" Then
+                    F_照会_Tree_Txtデータ管理ID.Text = W_データ管理ID
+                    Return R_相対位置
+                End If
 
 
                 G_複写_Cmb分類名01_NEW = F_照会_Tree_Cmb分類名01.Text

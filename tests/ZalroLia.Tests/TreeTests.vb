@@ -270,6 +270,24 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub FileWhosePathHoldsAQuoteIsRegisteredAfterTheNotice()
+        Dim file As String = Picture("it's.png")
+        Dim tree As F_照会_Tree = OpenTree()
+        tree.Chk入力.Checked = True
+        tree.Cmb分類名01.Text = "旅行"
+        tree.Txt保管場所.Text = file
+        tree.Txt説明.Text = "海の写真"
+        tree.Cmbデータ種類.Text = "画像"
+
+        tree.B_登録.PerformClick()
+
+        _replies.Saw("保管場所にクオーテション文字を含んでいて")
+        _replies.Saw("新規登録しました。")
+        Assert.Equal(file, Rows().Rows.Cast(Of DataRow)().Single()("保管場所"))
+        Assert.Equal({"海の写真"}, Records(tree))
+    End Sub
+
+    <Fact>
     Public Sub ChangedEntryIsSavedAndMovedToItsNewCategory()
         Register(1, Picture("a.png"), "旅行", "海の写真")
         Dim tree As F_照会_Tree = OpenTree()
