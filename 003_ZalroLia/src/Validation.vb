@@ -12,7 +12,7 @@ Public NotInheritable Class Validation
 
     Public Shared Function IsNumeric(ByVal oTarget As Object) As Boolean
 
-        Return IsNumeric(oTarget.ToString)
+        Return oTarget IsNot Nothing AndAlso IsNumeric(oTarget.ToString)
 
     End Function
 
