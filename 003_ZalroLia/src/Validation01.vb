@@ -11,8 +11,8 @@ Public NotInheritable Class Validation01
 
     Public Shared Function IsNumeric(ByVal oTarget As Object) As Boolean
 
-        ' A Nothing argument throws on ToString here instead of returning False.
-        Return IsNumeric(oTarget.ToString)
+        ' A Nothing argument returns False.
+        Return oTarget IsNot Nothing AndAlso IsNumeric(oTarget.ToString)
 
     End Function
 
