@@ -4,9 +4,10 @@ Module MD_WebBrowser設定
 
     Public Function GF_URL_抽出(ByVal L_File As String) As String
 
+        Dim WK_ファイル As StreamReader = Nothing
+
         Try
 
-            Dim WK_ファイル As StreamReader
             Dim WK_Line As String
 
             WK_ファイル = New StreamReader(L_File)
@@ -41,6 +42,12 @@ Module MD_WebBrowser設定
             MessageBoxButtons.OK, _
             MessageBoxIcon.Warning)
             Exit Function
+
+        Finally
+
+            If WK_ファイル IsNot Nothing Then
+                WK_ファイル.Close()
+            End If
 
         End Try
 
