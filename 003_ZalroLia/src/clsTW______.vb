@@ -590,7 +590,7 @@ Public Class clsTW_データ管理
             cm.Parameters("@分類ID05").Value = pint分類ID05
             cm.Parameters.Add(New OleDbParameter("@説明", OleDbType.Char))
             cm.Parameters("@説明").Value = pstr説明
-            cm.Parameters.Add(New OleDbParameter("@データ管理ID", OleDbType.Char))
+            cm.Parameters.Add(New OleDbParameter("@データ管理ID", OleDbType.Integer))
             cm.Parameters("@データ管理ID").Value = pintデータ管理ID
 
             da.SelectCommand = cm
