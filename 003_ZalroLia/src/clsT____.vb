@@ -438,7 +438,7 @@ Public Class clsT_分類名
             'パラメータ設定する
             '分類ID
             vCMD.Parameters.Add(
-                New OleDb.OleDbParameter("@分類ID", OleDb.OleDbType.Char))
+                New OleDb.OleDbParameter("@分類ID", OleDb.OleDbType.Integer))
             vCMD.Parameters("@分類ID").Value = pint分類ID
             '分類名
             vCMD.Parameters.Add(
