@@ -1489,7 +1489,7 @@ Public Class clsT_データ管理
             objCommand.Parameters.Add(New OleDbParameter("@説明", OleDbType.Char))
             objCommand.Parameters("@説明").Value = Me.pstr説明
 
-            objCommand.Parameters.Add(New OleDbParameter("@データ管理ID", OleDbType.Char))
+            objCommand.Parameters.Add(New OleDbParameter("@データ管理ID", OleDbType.Integer))
             objCommand.Parameters("@データ管理ID").Value = Me.pintデータ管理ID
 
             objDataAdapter.SelectCommand = objCommand
@@ -2365,26 +2365,26 @@ Public Class clsT_データ管理
         strSQL += " スキャナー取り込み区分, 保管フォルダ, 画像縦横, 新規作成日, 更新日 )"
 
         strSQL += " SELECT Q_データ管理_追加登録分.データ管理IDの最大 + " & L_データ管理ID_Max & ", Q_データ管理_追加登録分.データ種類ID,"
-        strSQL += " IIf(Q_データ管理_追加分.説明 Is Null,'',Q_データ管理_追加分.説明) AS 説明x,"
-        strSQL += " IIf(Q_データ管理_追加分.保管場所 Is Null,'',Q_データ管理_追加分.保管場所) AS 保管場所x,"
-        strSQL += " IIf(Q_データ管理_追加分.備考 Is Null,'',Q_データ管理_追加分.備考) AS 備考x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.説明 Is Null,'',Q_データ管理_追加登録分.説明) AS 説明x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.保管場所 Is Null,'',Q_データ管理_追加登録分.保管場所) AS 保管場所x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.備考 Is Null,'',Q_データ管理_追加登録分.備考) AS 備考x,"
 
         strSQL += " Q_データ管理_追加登録分.分類ID01,"
         strSQL += " Q_データ管理_追加登録分.分類ID02, "
         strSQL += " Q_データ管理_追加登録分.分類ID03,"
         strSQL += " Q_データ管理_追加登録分.分類ID04,"
         strSQL += " Q_データ管理_追加登録分.分類ID05, "
-        strSQL += " IIf(Q_データ管理_追加分.グループ01 Is Null,'',Q_データ管理_追加分.グループ01) AS グループ01x,"
-        strSQL += " IIf(Q_データ管理_追加分.グループ02 Is Null,'',Q_データ管理_追加分.グループ02) AS グループ02x,"
-        strSQL += " IIf(Q_データ管理_追加分.グループ03 Is Null,'',Q_データ管理_追加分.グループ03) AS グループ03x,"
-        strSQL += " IIf(Q_データ管理_追加分.グループ04 Is Null,'',Q_データ管理_追加分.グループ04) AS グループ04x,"
-        strSQL += " IIf(Q_データ管理_追加分.グループ05 Is Null,'',Q_データ管理_追加分.グループ05) AS グループ05x,"
-        strSQL += " IIf(Q_データ管理_追加分.グループ Is Null,'',Q_データ管理_追加分.グループ) AS グループx,"
+        strSQL += " IIf(Q_データ管理_追加登録分.グループ01 Is Null,'',Q_データ管理_追加登録分.グループ01) AS グループ01x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.グループ02 Is Null,'',Q_データ管理_追加登録分.グループ02) AS グループ02x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.グループ03 Is Null,'',Q_データ管理_追加登録分.グループ03) AS グループ03x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.グループ04 Is Null,'',Q_データ管理_追加登録分.グループ04) AS グループ04x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.グループ05 Is Null,'',Q_データ管理_追加登録分.グループ05) AS グループ05x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.グループ Is Null,'',Q_データ管理_追加登録分.グループ) AS グループx,"
 
         strSQL += " Q_データ管理_追加登録分.追番,"
         strSQL += " Q_データ管理_追加登録分.スキャナー取り込み区分,"
-        strSQL += " IIf(Q_データ管理_追加分.保管フォルダ Is Null,'',Q_データ管理_追加分.保管フォルダ) AS 保管フォルダx,"
-        strSQL += " IIf(Q_データ管理_追加分.画像縦横 Is Null,'',Q_データ管理_追加分.画像縦横) AS 画像縦横x,"
+        strSQL += " IIf(Q_データ管理_追加登録分.保管フォルダ Is Null,'',Q_データ管理_追加登録分.保管フォルダ) AS 保管フォルダx,"
+        strSQL += " IIf(Q_データ管理_追加登録分.画像縦横 Is Null,'',Q_データ管理_追加登録分.画像縦横) AS 画像縦横x,"
         strSQL += " Q_データ管理_追加登録分.新規作成日,"
         strSQL += " Q_データ管理_追加登録分.更新日"
 
