@@ -300,7 +300,7 @@ Partial Public Class fm_Edit
         End Try
     End Sub
     Private Sub 傾き_RTN(ByVal L_傾き As Double)
-        Dim i_傾き As Short
+        Dim i_傾き As Integer
         Try
             If ImageKit1.ImageHandle = 0 Then Exit Sub
             i_傾き = L_傾き * 100
@@ -326,7 +326,7 @@ Partial Public Class fm_Edit
     ''' the numeric check must stay ahead of the comparisons, which would throw on non-numeric text.
     ''' </summary>
     Private Sub 回転_RTN()
-        Dim i_傾き As Short
+        Dim i_傾き As Integer
         Dim XX As Object
         Try
             角度.BackColor = Color.White

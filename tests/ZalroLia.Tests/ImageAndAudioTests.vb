@@ -124,6 +124,20 @@ Public Class ImageAndAudioTests
         Assert.Equal(New Size(400, 300), PictureSize(png))
     End Sub
 
+    <Fact>
+    Public Sub RotatingBy330DegreesTurnsThePicture()
+        Dim scan As fm_Scan = ScanOnePage()
+        Press(scan, "B_画像編集")
+        Dim edit As fm_Edit = Application.OpenForms.OfType(Of fm_Edit)().Single()
+        Find(edit, "角度").Text = "330"
+
+        Press(edit, "B_回転")
+
+        Assert.Empty(_answers.Messages)
+        Dim turned As Integer = CInt(Math.Round(827 * Math.Cos(Math.PI / 6) + 1169 * Math.Sin(Math.PI / 6)))
+        Assert.Equal(turned, CInt(CType(Find(edit, "ImageKit1"), Object).ImageWidth))
+    End Sub
+
     ' ---- J20 / J21 audio with scores ----
 
     <Fact>
