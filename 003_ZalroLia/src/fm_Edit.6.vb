@@ -43,7 +43,11 @@ Partial Public Class fm_Edit
                     Llbl_End.Visible = True
                     Llbl_End.Left = x_set + ImageKit1.Left - Llbl_End.Width / 2
                     Llbl_End.Top = y_set + ImageKit1.Top - Llbl_End.Height / 2
-                    角度.Text = GF_四捨五入(180 * Math.Atan((Llbl_End.Top - Llbl_Start.Top) / (Llbl_End.Left - Llbl_Start.Left)) / 3.14159265358979, 2)
+                    If (Llbl_End.Top = Llbl_Start.Top) And (Llbl_End.Left = Llbl_Start.Left) Then
+                        角度.Text = 0
+                    Else
+                        角度.Text = GF_四捨五入(180 * Math.Atan((Llbl_End.Top - Llbl_Start.Top) / (Llbl_End.Left - Llbl_Start.Left)) / 3.14159265358979, 2)
+                    End If
             End Select
 
         Catch ex As Exception
