@@ -491,6 +491,7 @@ Public Class fm_File
 			W_sw = Me.ImageKit1.GetImageType()
 			If W_sw = False Then
 				GS_ERRMSG("画像READ", "画像ファイル読込エラー")
+				ファイルTextBox.Text = ""
 				GoTo Exit_Sub
 			End If
 

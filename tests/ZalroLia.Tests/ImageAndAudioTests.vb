@@ -138,6 +138,27 @@ Public Class ImageAndAudioTests
         Assert.Equal(turned, CInt(CType(Find(edit, "ImageKit1"), Object).ImageWidth))
     End Sub
 
+    <Fact>
+    Public Sub FileReadOfAFileThatIsNoPictureKeepsTheFileScreenOpenAndThePageInTheEditScreen()
+        Dim scan As fm_Scan = ScanOnePage()
+        File.WriteAllText(Local(_files.DataFolder & "\note.png"), "no picture")
+        Press(scan, "B_画像編集")
+        Dim edit As fm_Edit = Application.OpenForms.OfType(Of fm_Edit)().Single()
+        Press(edit, "B_ファイル読込")
+        Dim files As fm_File = Application.OpenForms.OfType(Of fm_File)().Single()
+        Dim folders As Object = Find(files, "lstDirList")
+        folders.Path = Local(_files.DataFolder)
+        Raise(folders, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+        CType(Find(files, "ListBox1"), ListBox).SelectedItem = "note.png"
+
+        Press(files, "B_決定")
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("画像ファイル読込エラー"))
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("画像を選択して下さい。"))
+        Assert.False(files.IsDisposed)
+        Assert.Equal(827, CInt(CType(Find(edit, "ImageKit1"), Object).ImageWidth))
+    End Sub
+
     ' ---- J20 / J21 audio with scores ----
 
     <Fact>
