@@ -232,7 +232,7 @@ Partial Public Class fm_Edit
         Dim Ret As Boolean
 
         Try
-            If Combo1.Text = "" Then Call GS_ERRMSG("B_スキャナー取込_Click", "スキャナーを選択して下さい。")
+            If Combo1.Text = "" Then Call GS_ERRMSG("B_スキャナー取込_Click", "スキャナーを選択して下さい。") : Exit Sub
             ImageKit1.Scan.ClearProperty()
             ImageKit1.Scan.DsName = VB.Trim(Combo1.Text)
             ImageKit1.Scan.TransferMode = IMAGEKIT7Lib.ScanTransferConstants.ikScanMemory

@@ -35,6 +35,7 @@ Public Class fm_Paint
             ' freed, the toolbar is hidden, and nothing is copied back or written to the ini file.
             If W_キャンセル = "ON" Then
                 eventArgs.Cancel = False
+                progress = ImageKit1.Scan.Terminate()
                 Call ImageKit_FreeMemory()
                 Call MD_画像処理.GS_ツールバーセット7(ImageKit1, "非表示")
                 Exit Sub
@@ -63,6 +64,7 @@ Public Class fm_Paint
                     Call MD_画像処理.GS_ツールバーセット7(ImageKit1, "非表示")
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                 Case Cp_Result = System.Windows.Forms.DialogResult.No
+                    progress = ImageKit1.Scan.Terminate()
                     Call ImageKit_FreeMemory()
                     Call MD_画像処理.GS_ツールバーセット7(ImageKit1, "非表示")
                 Case Else
@@ -133,8 +135,8 @@ Public Class fm_Paint
             End Select
 
             ' スキャナー抽出 must run before Paint_ini_Read. The saved scanner name is only put into
-            ' Combo1.Text when it equals an item already in the list, so with the order reversed
-            ' the box would always end up blank.
+            ' Combo1.Text when it equals an item already in the list or the name the listing put
+            ' there, so with the order reversed the box would always end up blank.
             Call スキャナー抽出()
             Call Paint_ini_Read()
             ' Resets the cancel flag so that a normal close asks for confirmation.
@@ -237,6 +239,7 @@ Public Class fm_Paint
             ReDim Handle(2)
             If Combo1.Text = "" Then
                 Call MD_基本.GS_ERRMSG("B_スキャナー取込_Click", "スキャナーを選択して下さい。")
+                Exit Sub
             End If
             ImageKit1.Scan.ClearProperty()
             ImageKit1.Scan.DsName = Trim(Combo1.Text)
@@ -804,7 +807,8 @@ Public Class fm_Paint
     ''' <summary>
     ''' Reads only the first line of the file. An empty file makes ReadLine return Nothing, which VB
     ''' compares as equal to "". Setting i to Count ends the loop early: on an empty stored name, an
-    ''' empty item, or an exact match. If nothing matches, Combo1.Text stays blank.
+    ''' empty item, or an exact match. A stored name equal to the listing's Combo1.Text is kept;
+    ''' if nothing else matches, Combo1.Text stays blank.
     ''' </summary>
     Private Sub Paint_ini_Read()
         Dim objReader As System.IO.StreamReader
@@ -820,7 +824,7 @@ Public Class fm_Paint
             Paint_ini = objReader.ReadLine
             W_DsName = Paint_ini
 
-            Combo1.Text = ""
+            If W_DsName <> Combo1.Text Then Combo1.Text = ""
             For i = 0 To Combo1.Items.Count - 1 Step +1
                 Select Case True
                     Case W_DsName = ""
