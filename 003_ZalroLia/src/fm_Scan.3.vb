@@ -68,6 +68,7 @@ Partial Public Class fm_Scan
     Private Sub B_スキャナー取込_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles B_スキャナー取込.Click
 
         Dim LS_msg As Object
+        Dim LI_並び順 As Integer
 
         Try
             Dim ParamsVariant(2) As Long
@@ -92,7 +93,7 @@ Partial Public Class fm_Scan
             MD_画像処理.G_Form_画像編集_CheckBox = 画像編集_CheckBox
             MD_画像処理.G_Form_画像サイズ = 画像サイズTextBox
 
-            If Combo1.Text = "" Then GS_ERRMSG("B_スキャナー取込_Click", "スキャナーを選択して下さい。")
+            If Combo1.Text = "" Then GS_ERRMSG("B_スキャナー取込_Click", "スキャナーを選択して下さい。") : Exit Sub
 
             '20150402【追加】----------------------------------------------------------------------------------#Start
             If Cmb取込方法.Text = "①両面原稿、前から奇数ページ取込" And
@@ -130,6 +131,7 @@ Partial Public Class fm_Scan
             End If
             '20150402【追加】----------------------------------------------------------------------------------#End
 
+            LI_並び順 = W_並び順
             Select Case True
                 ' Sets the page-order counter before the scan, and AfterScan changes it before
                 ' each page. The first true case wins, so a ticked continuation box keeps the
@@ -175,6 +177,8 @@ Partial Public Class fm_Scan
                     GS_ERRMSG("B_スキャナー取込_Click", "画像の取込に失敗しました。(" & ImageKit1.ErrorStatus & ")")
                 End If
                 Me.Cursor = Cursors.Default
+                W_並び順 = LI_並び順
+                Exit Sub
             End If
 
             Me.Cursor = Cursors.Default

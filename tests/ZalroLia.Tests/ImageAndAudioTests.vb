@@ -64,6 +64,18 @@ Public Class ImageAndAudioTests
         Assert.Contains(_answers.Messages, Function(m) m.Contains("スキャナー取込件数は20件までです。"))
     End Sub
 
+    <Fact>
+    Public Sub ScanWithTheScannerBoxEmptyAsksForAScannerAndRegistersNoPage()
+        Press(OpenTree(), "B_スキャナー")
+        Dim scan As fm_Scan = Application.OpenForms.OfType(Of fm_Scan)().Single()
+        Find(scan, "Combo1").Text = ""
+
+        Press(scan, "B_スキャナー取込")
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("スキャナーを選択して下さい。"))
+        Assert.Equal(0, G_Scan_データ管理ID_Index)
+    End Sub
+
     ' ---- J16 view ----
 
     <Fact>
