@@ -74,7 +74,7 @@ Partial Public Class fm_Scan
             W_Cls_Data.pint数字項目07 = G_01_数字項目07
             W_Cls_Data.pint数字項目08 = G_01_数字項目08
             W_Cls_Data.pint数字項目09 = G_01_数字項目09
-            W_Cls_Data.pint数字項目10 = G_01_数字項目01
+            W_Cls_Data.pint数字項目10 = G_01_数字項目10
 
             W_Cls_Data.pblnチェック項目01 = G_01_チェック項目01
             W_Cls_Data.pblnチェック項目02 = G_01_チェック項目02
@@ -173,7 +173,7 @@ Partial Public Class fm_Scan
             W_Cls_Data.pint数字項目07 = G_02_数字項目07
             W_Cls_Data.pint数字項目08 = G_02_数字項目08
             W_Cls_Data.pint数字項目09 = G_02_数字項目09
-            W_Cls_Data.pint数字項目10 = G_02_数字項目01
+            W_Cls_Data.pint数字項目10 = G_02_数字項目10
 
             W_Cls_Data.pblnチェック項目01 = G_02_チェック項目01
             W_Cls_Data.pblnチェック項目02 = G_02_チェック項目02
@@ -486,8 +486,8 @@ Partial Public Class fm_Scan
 
                     Cls_Data.pstr文字項目10 = ListView1.Items(i).SubItems(3).Text
                     Cls_Data.pint数字項目10 = ListView1.Items(i).SubItems(4).Text
-                    If Cls_Data.updateデータ管理_整列() = True Then
-
+                    If Cls_Data.updateデータ管理_整列() = False Then
+                        Return
                     End If
                 End If
             Next
