@@ -20,6 +20,10 @@ Public Class fm_Scan_Disp
     ''' assignment, it stays Nothing and closing does not ask.
     ''' </summary>
     Private W_登録 As String
+    ''' <summary>
+    ''' 画像保存処理 sets this to True when writing the image file fails or throws.
+    ''' </summary>
+    Private W_画像保存エラー As Boolean
 
 
     Private Sub Check4_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check4.CheckStateChanged
@@ -663,6 +667,7 @@ Public Class fm_Scan_Disp
 
                 '画像ファイルの保存
                 画像保存処理(Txt保管場所.Text)
+                If W_画像保存エラー Then Exit Sub
 
                 'インサート処理（数字項目10/文字項目10はセットしない）
                 clsDate.pint数字項目10 = 0 '初期値をセット
@@ -699,12 +704,16 @@ Public Class fm_Scan_Disp
 
             ' With no image loaded nothing is written, but registration still goes on and the
             ' record keeps its path.
+            W_画像保存エラー = False
             If ImageKit1.ImageHandle = 0 Then Exit Try
             If ImageKit1.ImageHandle Then
             End If
 
             GS_画像ファイル保存7(L_更新後画像, ImageKit1)
-            ImageKit1.File.SaveFile(CType(-1, IMAGEKIT7Lib.SaveFileConstants), ImageKit1.ImageHandle)
+            If Not ImageKit1.File.SaveFile(CType(-1, IMAGEKIT7Lib.SaveFileConstants), ImageKit1.ImageHandle) Then
+                GS_ERRMSG("画像保存処理", "画像ファイルの保存に失敗しました。(" & ImageKit1.ErrorStatus & ")")
+                W_画像保存エラー = True
+            End If
 
         Catch ex As Exception
 
@@ -712,6 +721,7 @@ Public Class fm_Scan_Disp
             GS_Cursors_Default()
 
             MessageBox.Show(ex.Message, Me.Name & " 画像保存処理", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            W_画像保存エラー = True
 
         Finally
 
