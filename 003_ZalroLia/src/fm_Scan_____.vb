@@ -3,6 +3,7 @@ Public Class fm_Scan_並び替え
     Private W_ID As Long
     Private W_説明 As String
     Private W_Index As Integer
+    Private W_Item As ListViewItem
     '-------------------------------------------------------------------------------------------
     '   文・サブルーチン　　　　KeyPress  次の入力欄へ
     '
@@ -221,7 +222,7 @@ Public Class fm_Scan_並び替え
     End Sub
 
     ''' <summary>
-    ''' W_ID, W_説明 and W_Index are written only here. B_追加 uses the row captured by the last click.
+    ''' W_ID, W_説明, W_Index and W_Item are set here. B_追加 uses the row captured by the last click and clears W_Item.
     ''' </summary>
     Private Sub ListView1_ItemActivate(ByVal sender As Object, ByVal e As EventArgs)
         Try
@@ -231,6 +232,7 @@ Public Class fm_Scan_並び替え
 
             ' This is a row position, not an ID, and sorting by a column header changes positions.
             W_Index = W_ListView.FocusedItem.Index
+            W_Item = W_ListView.FocusedItem
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name & " ListView1_ItemActivate", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -253,13 +255,15 @@ Public Class fm_Scan_並び替え
     End Sub
 
     Private Sub B_追加_Click(sender As Object, e As EventArgs) Handles B_追加.Click
+        If W_Item Is Nothing OrElse W_Item.ListView IsNot ListView1 Then Exit Sub
         Dim itemData(1) As String
         itemData(0) = W_ID
         itemData(1) = W_説明
         Dim W_lstービュー3 As New ListViewItem(itemData)
         Me.ListView2.Items.Add(W_lstービュー3)
-        ' The row is first copied into ListView2 and then removed from ListView1 by its stored
-        ' position.
-        ListView1.Items(W_Index).Remove()
+        ' The row is first copied into ListView2 and then the clicked item is removed from
+        ' ListView1.
+        W_Item.Remove()
+        W_Item = Nothing
     End Sub
 End Class
