@@ -11,8 +11,8 @@ Public Module MD_API
 
 
     '64bit兼用のため、Longに変更
-    Declare Function GetSaveFileName Lib "comdlg32.dll" Alias "GetSaveFileNameA" (pOpenfilename As OPENFILENAME) As Boolean
-    Declare Function GetOpenFileName Lib "comdlg32.dll" Alias "GetOpenFileNameA" (pOpenfilename As OPENFILENAME) As Boolean
+    Declare Function GetSaveFileName Lib "comdlg32.dll" Alias "GetSaveFileNameA" (ByRef pOpenfilename As OPENFILENAME) As Boolean
+    Declare Function GetOpenFileName Lib "comdlg32.dll" Alias "GetOpenFileNameA" (ByRef pOpenfilename As OPENFILENAME) As Boolean
     ''' <summary>
     ''' Passed to comdlg32, so field order and types decide the memory layout the dialog reads;
     ''' moving or removing a field shifts every later one.
@@ -130,6 +130,8 @@ Public Module MD_API
 
             ' SAVEDIALOG COMPATIBLE EXPLORER STYLE:
             [of].Flags = OFN_HIDEREADONLY
+            [of].lpstrFile = New String(Chr(0), 260)
+            [of].nMaxFile = Len([of].lpstrFile)
 
             ' intRetVal is 0 at this point, so the open dialog is shown; 3 to 5 would route to the
             ' save dialog.
@@ -274,7 +276,7 @@ Public Module MD_API
             Exit Function
         End Try
     End Function
-    Private Function MSA_GetSaveFileName([of] As OPENFILENAME) As Integer
+    Private Function MSA_GetSaveFileName(ByRef [of] As OPENFILENAME) As Integer
 
         Try
             [of].Flags = [of].Flags Or OFN_HIDEREADONLY
@@ -317,7 +319,7 @@ Public Module MD_API
             Exit Function
         End Try
     End Function
-    Private Function MSA_GetOpenFileName([of] As OPENFILENAME) As Integer
+    Private Function MSA_GetOpenFileName(ByRef [of] As OPENFILENAME) As Integer
         Try
             MSA_GetOpenFileName = GetOpenFileName([of])
         Catch ex As Exception
