@@ -1,3 +1,5 @@
+Imports System.Runtime.InteropServices
+
 Module MD_API02
 
 
@@ -18,8 +20,8 @@ Module MD_API02
 
         With fInfo
             ' The shell reads cbSize to know which structure layout it was given.
-            .cbSize = Len(fInfo)
-            .fMask = &H44C
+            .cbSize = Marshal.SizeOf(fInfo)
+            .fMask = &H40C
             .hwnd = GetDesktopWindow()
             ' The "openas" verb shows the shell "Open with" list for sPath instead of launching
             ' its default program.
@@ -27,9 +29,9 @@ Module MD_API02
             .lpFile = sPath
             .lpParameters = vbNullChar
             .lpDirectory = vbNullChar
-            .nShow = 0
-            .hInstApp = 0
-            .lpIDList = 0
+            .nShow = 1
+            .hInstApp = IntPtr.Zero
+            .lpIDList = IntPtr.Zero
         End With
 
         '----------------------------------- 
@@ -47,8 +49,8 @@ Module MD_API02
     End Function
 
     Declare Function ShellExecuteEx Lib "shell32.dll" ( _
-         ByVal ShellExExInfo As SHELLEXECUTEINFO) As Long
-    Declare Function GetDesktopWindow Lib "user32" () As Long
+         ByRef ShellExExInfo As SHELLEXECUTEINFO) As Integer
+    Declare Function GetDesktopWindow Lib "user32" () As IntPtr
 
 
     ''' <summary>
@@ -56,21 +58,21 @@ Module MD_API02
     ''' from it.
     ''' </summary>
     Public Structure SHELLEXECUTEINFO
-        Public cbSize As Long
-        Public fMask As Long
-        Public hwnd As Long
+        Public cbSize As Integer
+        Public fMask As Integer
+        Public hwnd As IntPtr
         Public lpVerb As String
         Public lpFile As String
         Public lpParameters As String
         Public lpDirectory As String
-        Public nShow As Long
-        Public hInstApp As Long
-        Public lpIDList As Long
+        Public nShow As Integer
+        Public hInstApp As IntPtr
+        Public lpIDList As IntPtr
         Public lpClass As String
-        Public hkeyClass As Long
-        Public dwHotKey As Long
-        Public hIcon As Long
-        Public hProcess As Long
+        Public hkeyClass As IntPtr
+        Public dwHotKey As Integer
+        Public hIcon As IntPtr
+        Public hProcess As IntPtr
     End Structure
 
 End Module
