@@ -1143,9 +1143,9 @@ Module MD_変数宣言
     Public Function GF_FR_項目記入(ByVal L_DATA) As String
 
         Try
-            If L_DATA = "0" Then
+            If L_DATA IsNot DBNull.Value AndAlso L_DATA = "0" Then
                 GF_FR_項目記入 = "0"
-            ElseIf L_DATA Is DBNull.Value Or L_DATA = "" Then
+            ElseIf L_DATA Is DBNull.Value OrElse L_DATA = "" Then
 
                 GF_FR_項目記入 = ""
             Else

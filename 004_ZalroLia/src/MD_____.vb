@@ -361,9 +361,9 @@ Module MD_変数宣言
 	Public Function GF_FR_項目記入(ByVal L_DATA) As String
 		Try
 			Select Case True
-				Case L_DATA = "0"
+				Case L_DATA IsNot System.DBNull.Value AndAlso L_DATA = "0"
 					GF_FR_項目記入 = "0"
-				Case L_DATA Is System.DBNull.Value Or L_DATA = ""
+				Case L_DATA Is System.DBNull.Value OrElse L_DATA = ""
 					GF_FR_項目記入 = ""
 				Case Else
 					GF_FR_項目記入 = L_DATA
