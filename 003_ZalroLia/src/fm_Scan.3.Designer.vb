@@ -1,4 +1,0 @@
-Partial Class fm_Scan
-    Inherits System.Windows.Forms.Form
-
-End Class
