@@ -1,5 +1,5 @@
 ' Stand-in for DAO 3.6 (the Jet data access objects), used off Windows. It fills the interfaces
-' that 003's DAO/Interop.DAO.vb declares, and adds the creatable DBEngine: open a database file
+' that the main program's DAO/Interop.DAO.vb declares, and adds the creatable DBEngine: open a database file
 ' (a SQLite file here), list and re-point its linked tables, and compact a file (VACUUM INTO).
 ' A front-end file records its links in the table MSysLinks(Name, Connect, SourceTableName).
 Imports System.Collections

@@ -61,7 +61,7 @@ Public Class StartTests
         Return CInt(Run("SELECT COUNT(*) FROM " & table))
     End Function
 
-    ''' <summary>Runs SQL through the program's own connection (its OleDb stand-in, which 004 repeats) to the named data base.</summary>
+    ''' <summary>Runs SQL through the program's own connection (its OleDb stand-in, which the report program repeats) to the named data base.</summary>
     Friend Shared Function Run(ByVal sql As String, Optional ByVal connectionString As String = "GF_ConnectionString") As Object
         Dim program As Reflection.Assembly = GetType(FA_メインメニュー).Assembly
         Dim text As Object = program.GetType("ZalroLia.MD_変数宣言").GetMethod(connectionString).Invoke(Nothing, Nothing)

@@ -83,7 +83,7 @@ namespace IMAGEKIT7SLIDELib {
         [DispId(9)]
         public virtual extern void Clear();
         
-        // The properties that AxImageKitSlide (002) reads and sets, with its DispIds.
+        // The properties that AxImageKitSlide (AxIMAGEKIT7SLIDELib) reads and sets, with its DispIds.
         [DispId(-501)] public virtual extern uint BackColor { get; set; }
         [DispId(-503)] public virtual extern uint BorderColor { get; set; }
         [DispId(-519)] public virtual extern bool BorderVisible { get; set; }

@@ -236,7 +236,7 @@ namespace AxIMAGEKIT7Lib {
         }
         
         /// <summary>
-        /// Connects the multicaster to the control's events, as 002's AxImageKitSlide does. If either
+        /// Connects the multicaster to the control's events, as AxIMAGEKIT7SLIDELib's AxImageKitSlide does. If either
         /// step throws, the wrapper raises no events.
         /// </summary>
         protected override void CreateSink() {

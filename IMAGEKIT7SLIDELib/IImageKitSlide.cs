@@ -81,7 +81,7 @@ namespace IMAGEKIT7SLIDELib {
         [DispId(9)]
         void Clear();
         
-        // The properties that AxImageKitSlide (002) reads and sets, with its DispIds.
+        // The properties that AxImageKitSlide (AxIMAGEKIT7SLIDELib) reads and sets, with its DispIds.
         [DispId(-501)] uint BackColor { get; set; }
         [DispId(-503)] uint BorderColor { get; set; }
         [DispId(-519)] bool BorderVisible { get; set; }
