@@ -27,7 +27,7 @@ Public Class ImageAndAudioTests
         _files.Dispose()
     End Sub
 
-    ' ---- J15 scan ----
+    ' ---- scan ----
 
     <Fact>
     Public Sub ScannerButtonOpensTheScanScreenWhoseScanSavesThePageAndRegistersIt()
@@ -76,7 +76,7 @@ Public Class ImageAndAudioTests
         Assert.Equal(0, G_Scan_データ管理ID_Index)
     End Sub
 
-    ' ---- J16 view ----
+    ' ---- view ----
 
     <Fact>
     Public Sub ImageDisplayButtonShowsTheScannedPageFullSize()
@@ -92,7 +92,7 @@ Public Class ImageAndAudioTests
         Assert.Empty(_answers.Messages)
     End Sub
 
-    ' ---- J17 edit ----
+    ' ---- edit ----
 
     <Fact>
     Public Sub RotatingByPlusAndMinus90ThenClosingSavesThePngTurned()
@@ -171,7 +171,7 @@ Public Class ImageAndAudioTests
         Assert.Equal(827, CInt(CType(Find(edit, "ImageKit1"), Object).ImageWidth))
     End Sub
 
-    ' ---- J20 / J21 audio with scores ----
+    ' ---- audio with scores ----
 
     <Fact>
     Public Sub PairingAudioWithScoresRegistersThreeNumberedRowsUnderTheTune()
