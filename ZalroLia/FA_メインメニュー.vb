@@ -65,7 +65,9 @@ Public Class FA_メインメニュー
                 If UBound(WK_Process) > 0 Then
                     WK_STR = "このアプリケーションを複数起動することはできません。"
                     MsgBox(WK_STR, vbExclamation)
+                    G_環境設定_ERR = "DBERR"    '起動中のシステムのソフトロック解除・最適化をしない
                     Close()
+                    Return
                 End If
             End If
             Call GF_利用者情報_チェック(Me)
