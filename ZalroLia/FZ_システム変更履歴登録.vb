@@ -302,7 +302,7 @@ Public Class FZ_システム変更履歴登録
     Private Sub クリアー処理()
         Try
             Date変更日付.Text = ""
-            Txt変更内容.Text = " "
+            Txt変更内容.Text = ""
 
             B_登録.Text = "新規登録"
             B_登録.ForeColor = Color.Black
