@@ -134,7 +134,7 @@ Public Class F_フォルダ一括登録
 
     Private Sub F_フォルダ一括登録_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Try
-            操作順表示処理(True, "")
+            操作順表示処理(True, "処理有り")
         Catch ex As Exception
             MD_変数宣言.GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " F_フォルダ一括登録_Shown", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -339,7 +339,8 @@ Public Class F_フォルダ一括登録
             Dim K_key As Boolean
             K_key = True
 
-            If K_key = (G_Cmb操作パターン = "各種ファイルの登録　　　　　音源ファイル(MP3,WMA)の登録") Then
+            If L_処理 <> "処理有り" Then     '初期値セットは画面表示時のみ
+            ElseIf K_key = (G_Cmb操作パターン = "各種ファイルの登録　　　　　音源ファイル(MP3,WMA)の登録") Then
                 Cmb分類名01.Text = "音楽"
                 Cmb分類名02.Text = ""
                 Cmb分類名03.Text = ""
