@@ -425,6 +425,7 @@ Public Class F_分類_データ種類_備考一括変更
 
             'データ種類名称
             If (WK_データ種類名称_ID <> Nothing) Then
+                WK_SQL_WHERE &= " and データ種類ID = " & WK_データ種類名称_ID
             Else
             End If
 
