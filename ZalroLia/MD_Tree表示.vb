@@ -179,6 +179,13 @@ Module MD_Tree表示
                 W_OLD_Node_ImageIndex(I_階層) = 0
             Next
             '
+            W_OLD_分類名01 = ""                                                 ' 前回 OLD KEY クリアー 先頭行のID発番用
+            W_OLD_分類名02 = ""
+            W_OLD_分類名03 = ""
+            W_OLD_分類名04 = ""
+            W_OLD_分類名05 = ""
+            W_OLD_グループ = ""
+            '
             Call 変数_初期セット()                                              ' 変数 SEAT 初期化
             '
             O_検索結果 = O_照会.getListQ_データ管理_説明(DT_結果, G_文字検索)
