@@ -99,9 +99,9 @@ Public Class MasterAndBulkTests
         Return id
     End Function
 
-    Private Shared Sub Register(ByVal id As Integer, ByVal file As String, ByVal 分類ID01 As Integer, ByVal 分類ID02 As Integer)
+    Private Shared Sub Register(ByVal id As Integer, ByVal file As String, ByVal 分類ID01 As Integer, ByVal 分類ID02 As Integer, Optional ByVal データ種類ID As Integer = 1)
         Dim record As New clsT_データ管理(id)
-        record.pintデータ種類ID = 1
+        record.pintデータ種類ID = データ種類ID
         record.pint分類ID01 = 分類ID01
         record.pint分類ID02 = 分類ID02
         record.pstr説明 = "説明" & id
@@ -308,6 +308,30 @@ Public Class MasterAndBulkTests
     End Sub
 
     <Fact>
+    Public Sub FolderRegistrationUnderTheMusicPatternKeepsTheTypedCategoriesWhenTheScreenIsResizedOrItsHelpToggled()
+        _tree.Cmb操作パターン.SelectedItem = "各種ファイルの登録　　　　　音源ファイル(MP3,WMA)の登録"
+        CType(Ctl(_tree, "lstDirList"), Object).Path = Folder("音楽", "ライブ")
+        Dim preset As String() = Nothing
+        Dim kept As String() = Nothing
+        _steps.Enqueue(Sub(bulk As Form)
+                           preset = {Ctl(bulk, "Cmb分類名01").Text, Ctl(bulk, "Cmbデータ種類").Text}
+                           Ctl(bulk, "Cmb分類名01").Text = "クラシック"
+                           Ctl(bulk, "Cmb分類名02").Text = "ピアノ"
+                           Ctl(bulk, "Cmbデータ種類").Text = "ファイル"
+                           bulk.Width += 40
+                           CType(Ctl(bulk, "Chk操作順連続表示"), CheckBox).Checked = True
+                           CType(Ctl(bulk, "Chk操作順連続表示"), CheckBox).Checked = False
+                           kept = {Ctl(bulk, "Cmb分類名01").Text, Ctl(bulk, "Cmb分類名02").Text, Ctl(bulk, "Cmbデータ種類").Text}
+                           bulk.Close()
+                       End Sub)
+        Click(_tree, "B_フォルダ選択一括登録")
+        Await(Function() _steps.Count = 0 AndAlso Not Application.OpenForms.OfType(Of F_フォルダ一括登録)().Any())
+
+        Assert.Equal({"音楽", "サウンド"}, preset)
+        Assert.Equal({"クラシック", "ピアノ", "ファイル"}, kept)
+    End Sub
+
+    <Fact>
     Public Sub FolderRegistrationRefusesTheRootFolder()
         CType(Ctl(_tree, "lstDirList"), Object).Path = "/"
         Click(_tree, "B_フォルダ選択一括登録")
@@ -340,7 +364,10 @@ Public Class MasterAndBulkTests
         Register(1, Folder("a") & "\a.jpg", travel, 0)
         Register(2, Folder("a") & "\b.jpg", travel, 0)
         Register(3, Folder("a") & "\c.jpg", 0, 0)
+        Register(4, Folder("a") & "\d.mp3", travel, 0, 3)
         SelectCategory("旅行")
+        ' Only the pictures of the category: the tree names their data type as well.
+        Ctl(_tree, "Cmbデータ種類").Text = "画像"
         _steps.Enqueue(Sub(bulk As Form)
                            Assert.Equal("旅行", Ctl(bulk, "Txt分類名01_元").Text)
                            Ctl(bulk, "Cmb分類名01_新").Text = "家族"
@@ -358,6 +385,7 @@ Public Class MasterAndBulkTests
                                                         Assert.Equal("まとめ", r("備考"))
                                                     End Sub)
         Assert.Equal(1, CInt(Rows("データ管理ID = 3").Rows(0)("データ種類ID")))
+        Assert.Equal({travel, 3}, {CInt(Rows("データ管理ID = 4").Rows(0)("分類ID01")), CInt(Rows("データ管理ID = 4").Rows(0)("データ種類ID"))})
     End Sub
 
     <Fact>

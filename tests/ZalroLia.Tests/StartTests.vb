@@ -170,6 +170,30 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub SecondStartWhileTheProgramRunsIsRefusedAndKeepsTheRunningOnesConnectionRow()
+        ' The running program: a process of this one's name (a copy of sleep), and its connection row, busy with a bulk job.
+        Directory.CreateDirectory(_pictures)
+        Dim running As String = Path.Combine(_pictures, Process.GetCurrentProcess().ProcessName)
+        File.Copy("/bin/sleep", running)
+        Run("INSERT INTO TY_接続状況 (コンピュータ, データ管理ID, 処理区分) VALUES ('" & SystemInformation.ComputerName & "', 5, '一括処理')")
+        Dim other As Process = Process.Start(running, "60")
+        Try
+            ' Main returns: the start ends after its message.
+            Dim seen As List(Of String) = Answering(Sub() MD_MP3.Program.Main(), Function(box) DialogResult.OK)
+
+            Assert.Contains("複数起動することはできません", seen.Single())
+            Assert.Empty(Application.OpenForms.OfType(Of F_照会_Tree)())
+            Assert.Equal("一括処理", Run("SELECT 処理区分 FROM TY_接続状況 WHERE データ管理ID = 5"))
+        Finally
+            other.Kill()
+            ' Mono keeps a form that closed in its own Load in its list of open forms.
+            For Each closed As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.IsDisposed).ToList()
+                GetType(Application).GetMethod("RemoveForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {closed})
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StartWithASettingsErrorOpensTheSettingsThenTheTreeOnce()
         Directory.Delete((_files.DataFolder & "\Data_Photo").Replace("\"c, Path.DirectorySeparatorChar), True)
         Dim settingsShown As Boolean = False
@@ -368,6 +392,22 @@ Public Class StartTests
             Assert.Contains("zMakeList", dialogs.Messages.Single())
             Assert.True(screen.ListView1.Visible)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChangeHistoryRegistrationRefusesAnEmptyContent()
+        Dim menu As FA_メインメニュー = StartMenu()
+        ' The menu opens the registration screen on the developer's machine.
+        menu.Label_コンピュータ１ = "DEV01-PC"
+        menu.システム変更履歴ToolStripMenuItem.PerformClick()
+        Dim screen As FZ_システム変更履歴登録 = Application.OpenForms.OfType(Of FZ_システム変更履歴登録)().Single()
+        screen.B_クリアー.PerformClick()
+        screen.Date変更日付.Text = "2024/01/01"
+
+        Dim seen As List(Of String) = Answering(Sub() screen.B_登録.PerformClick(), Function(box) DialogResult.Yes)
+
+        Assert.Equal(0, Count("TR_変更内容"))
+        Assert.Contains("変更内容が入力されていません。", seen.Single())
     End Sub
 
     <Fact>

@@ -136,9 +136,12 @@ Public Class TreeTests
 
         tree.B_先頭から検索.PerformClick()
         Assert.Equal({"海の写真"}, Records(tree))
+        ' Each load names its category nodes afresh, also where its first row's categories are the last load's last.
+        Assert.DoesNotContain(All(tree.TreeView1.Nodes), Function(n) n.Name = "Nb_0000000000")
 
         tree.B_クリアー.PerformClick()
         Assert.Equal(3, Records(tree).Length)
+        Assert.DoesNotContain(All(tree.TreeView1.Nodes), Function(n) n.Name = "Nb_0000000000")
 
         tree.B_文字検索.PerformClick()
         _replies.Saw("検索文字を入力して下さい。")
