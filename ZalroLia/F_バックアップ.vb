@@ -57,10 +57,12 @@ Public Class F_バックアップ
         End Try
     End Sub
 
-    Private Sub バックアップ_処理()
+    Private Function バックアップ_処理() As String
         Try
             Dim W_DB_新 As String
             Dim W_DB_旧 As String
+
+            バックアップ_処理 = "ERR"
 
             Select Case Weekday(Today, FirstDayOfWeek.Sunday) - 1
                 Case 0
@@ -84,7 +86,8 @@ Public Class F_バックアップ
             Select Case TxtメインDB.Text
                 Case ""
                 Case Else
-                    DBコピー処理(TxtメインDB.Text, W_DB_新)
+                    'コピーが出来なかった時は、日付を記入しない
+                    If DBコピー処理(TxtメインDB.Text, W_DB_新) <> "OK" Then Exit Function
             End Select
 
             Select Case W_WeekDay
@@ -111,13 +114,16 @@ Public Class F_バックアップ
                     TxtSAT1.Text = Now
             End Select
 
+            バックアップ_処理 = "OK"
+
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             MessageBox.Show(ex.Message, Me.Name & " バックアップ_処理", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
-    End Sub
-    Private Sub DBコピー処理(ByVal L_DB_新 As String, ByVal L_DB_旧 As String)
+    End Function
+    Private Function DBコピー処理(ByVal L_DB_新 As String, ByVal L_DB_旧 As String) As String
         Try
+            DBコピー処理 = "ERR"
 
 
             Dim W_Database As String = ""
@@ -161,11 +167,13 @@ Public Class F_バックアップ
 
             FileCopy(L_DB_新, W_Database)
 
+            DBコピー処理 = "OK"
+
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             MessageBox.Show(ex.Message, Me.Name & " DBコピー処理", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
-    End Sub
+    End Function
 
     Private Sub B_閉じる_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_閉じる.Click
         Try
@@ -215,7 +223,10 @@ Public Class F_バックアップ
             ' データ処理
             '---------------------------------
 
-            Call バックアップ_処理()
+            If バックアップ_処理() <> "OK" Then
+                Cursor.Current = Cursors.Default
+                Exit Sub
+            End If
 
             Call TK_環境設定_UpdateDB()
 

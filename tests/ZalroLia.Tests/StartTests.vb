@@ -273,6 +273,16 @@ Public Class StartTests
         StartMenu()
         Dim folder As String = _files.StartFolder & "\バックアップフォルダ"
 
+        ' The main data base cannot be copied (its folder, a LAN drive, is not there): the error shows, and the backup is neither reported nor dated.
+        Run("UPDATE TK_環境設定 SET メインDBフォルダ = '" & _files.StartFolder & "\LAN' WHERE ID = 1", "GF_ConnectionString_Set")
+        Dim failed As List(Of String) = Backup()
+        Assert.Contains(failed, Function(m) m.StartsWith("F_バックアップ DBコピー処理: "))
+        Assert.DoesNotContain(failed, Function(m) m.EndsWith("バックアップが完了しました。"))
+        Assert.Equal("OK", GF_TK_環境設定_READ())
+        Assert.Equal("YES", GF_バックアップ_CHK())
+        Application.OpenForms.OfType(Of F_バックアップ)().Single().Close()
+        Run("UPDATE TK_環境設定 SET メインDBフォルダ = '" & _files.DataFolder & "' WHERE ID = 1", "GF_ConnectionString_Set")
+
         Assert.Equal({"バックアップが完了しました。"}, Backup().Select(Function(m) m.Substring(m.IndexOf(": ") + 2)))
 
         Assert.True(File.Exists((folder & "\QUAVORO-ManagerDB.mdb" & Today曜日()).Replace("\"c, Path.DirectorySeparatorChar)))
