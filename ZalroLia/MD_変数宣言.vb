@@ -1162,14 +1162,14 @@ Module MD_変数宣言
     ''' Writes to the Text of L_DATA1 instead of returning a value. Blank input assigns Nothing,
     ''' which leaves the box empty.
     ''' </summary>
-    Public Sub GS_FR_日付記入(ByVal L_DATA1 As Object, ByVal L_DATA2 As String)
+    Public Sub GS_FR_日付記入(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
 
         Try
             ' DBNull gets its own branch, tested first, because a late-bound = "" comparison with
             ' DBNull throws.
             If L_DATA2 Is DBNull.Value Then
                 L_DATA1.text = Nothing
-            ElseIf L_DATA2 = "" Then
+            ElseIf CStr(L_DATA2) = "" Then
                 L_DATA1.text = Nothing
             Else
                 L_DATA1.text = L_DATA2
