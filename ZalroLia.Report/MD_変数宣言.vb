@@ -376,7 +376,7 @@ Module MD_変数宣言
 	End Function
 
 	'***データベース　⇒　フォーム****************************************
-	Public Sub GS_FR_日付記入(ByVal L_DATA1 As Object, ByVal L_DATA2 As String)
+	Public Sub GS_FR_日付記入(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
 		'L_DATA1
 		Try
 			Select Case True
@@ -384,7 +384,7 @@ Module MD_変数宣言
 					' Setting Text to Nothing clears the control, so an empty source blanks any
 					' earlier value instead of leaving it in place.
 					L_DATA1.text = Nothing
-				Case L_DATA2 = ""
+				Case CStr(L_DATA2) = ""
 					L_DATA1.text = Nothing
 				Case Else
 					L_DATA1.text = L_DATA2
