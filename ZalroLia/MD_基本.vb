@@ -1177,7 +1177,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
         Try
 
-            If IsDBNull(L_項目) Or L_項目 = "" Then
+            If IsDBNull(L_項目) OrElse L_項目 = "" Then
                 GF_NULL_CHK = 1
                 If L_属性 = "数値" Then
                     Call GS_ERRMSG("GF_NULL_CHK", "入力しないときは" & L_項目名 & "に０を入力してください。")
@@ -1201,7 +1201,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
         Try
 
-            If IsDBNull(L_項目) Or L_項目 = "" Or L_項目 = 0 Then
+            If IsDBNull(L_項目) OrElse L_項目 = "" OrElse L_項目 = 0 Then
                 GF_ZERO_CHK = 1
 
                 Call GS_ERRMSG("GF_ZERO_CHK", L_項目名 & "は必ず入力してください。")
