@@ -567,7 +567,7 @@ Module MD_基本
 
     Function GF_NULL_CHK(ByVal L_項目 As Object, ByVal L_項目名 As String, ByVal L_属性 As String) As Integer
         Try
-            If IsDBNull(L_項目) Or L_項目 = "" Then
+            If IsDBNull(L_項目) OrElse L_項目 = "" Then
                 GF_NULL_CHK = 1
                 If L_属性 = "数値" Then
                     GS_ERRMSG("GF_NULL_CHK", "入力しないときは" + L_項目名 + "に０を入力してください。")
@@ -587,7 +587,7 @@ Module MD_基本
     '必須項目
     Function GF_ZERO_CHK(ByVal L_項目 As Object, ByVal L_項目名 As String) As Integer
         Try
-            If IsDBNull(L_項目) Or L_項目 = "" Or L_項目 = 0 Then
+            If IsDBNull(L_項目) OrElse L_項目 = "" OrElse L_項目 = 0 Then
                 GF_ZERO_CHK = 1
                 GS_ERRMSG("GF_ZERO_CHK", L_項目名 & "は必ず入力してください。")
             Else
