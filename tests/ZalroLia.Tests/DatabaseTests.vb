@@ -85,4 +85,31 @@ Public Class DatabaseTests
         Assert.Equal(2L, GF_データ管理_MaxID())
         Assert.Empty(_dialogs.Messages)
     End Sub
+
+    <Fact>
+    Public Sub NullColumnsOfARowBlankTheDateBoxAndFailTheRequiredChecksInBothPrograms()
+        Dim table As New DataTable
+        table.Columns.Add("日付", GetType(Date))
+        table.Columns.Add("名称", GetType(String))
+        Dim empty As DataRow = table.Rows.Add(DBNull.Value, DBNull.Value)
+        Dim dated As DataRow = table.Rows.Add(#5/6/2024#, "")
+        ' The report program builds its own copies of the two modules.
+        Dim report As Reflection.Assembly = GetType(FR_横_資料A4).Assembly
+        For Each program As Reflection.Assembly In {GetType(FA_メインメニュー).Assembly, report}
+            Dim 変数宣言 As Type = program.GetType("ZalroLia.MD_変数宣言")
+            Dim 基本 As Type = program.GetType("ZalroLia.MD_基本")
+            Dim box As New TextBox With {.Text = "前の日付"}
+            変数宣言.GetMethod("GS_FR_日付記入").Invoke(Nothing, {box, empty("日付")})
+            Assert.Equal("", box.Text)
+            変数宣言.GetMethod("GS_FR_日付記入").Invoke(Nothing, {box, dated("日付")})
+            Assert.Equal(CStr(#5/6/2024#), box.Text)
+
+            Assert.Equal(1, 基本.GetMethod("GF_NULL_CHK").Invoke(Nothing, {empty("名称"), "名称", ""}))
+            Assert.Equal(1, 基本.GetMethod("GF_ZERO_CHK").Invoke(Nothing, {empty("名称"), "名称"}))
+            Assert.Equal(1, 基本.GetMethod("GF_ZERO_CHK").Invoke(Nothing, {dated("名称"), "名称"}))
+        Next
+        Application.DoEvents()
+        Assert.Equal(6, _dialogs.Messages.Count)
+        Assert.All(_dialogs.Messages, Sub(m) Assert.EndsWith(": 名称は必ず入力してください。", m))
+    End Sub
 End Class
