@@ -35,7 +35,7 @@ Module MD_画像処理
         Try
             GF_スライド画像データ_チェック = "無"
             '
-            L_File_Name = ""
+            L_File_Name = Dir(GF_PHOTOフォルダ() & "\", FileAttribute.Directory)
             Do While L_File_Name <> ""
                 Select Case True
                     Case L_File_Name = "."
@@ -595,6 +595,7 @@ Module MD_画像処理
                     '
                     If ret = False Then
                         Call GS_ERRMSG("画像読み込み処理", "画像ファイル読み込みエラー")
+                        GF_画像読み込み処理 = "ERR"
                         Exit Function
                     End If
                     '
