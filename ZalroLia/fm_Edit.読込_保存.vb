@@ -199,6 +199,7 @@ Partial Public Class fm_Edit
             Dim bRet As Boolean = ImageKit1.GetImageType
             If bRet = False Then
                 GS_ERRMSG("画像読み込み処理", "画像ファイル読み込みエラー")
+                画像読み込み処理 = "ERR"
                 Exit Function
             End If
             ImageKit1.ScrollBar = True
