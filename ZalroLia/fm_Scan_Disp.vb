@@ -123,8 +123,8 @@ Public Class fm_Scan_Disp
     End Sub
 
     ''' <summary>
-    ''' Loads the file named in G_画像ファイル into ImageKit1. Returns "ERR" when the file check fails or
-    ''' an exception occurs.
+    ''' Loads the file named in G_画像ファイル into ImageKit1. Returns "ERR" when the file check fails, the
+    ''' file cannot be loaded as an image, or an exception occurs.
     ''' </summary>
     Private Function 画像読み込み処理() As String
         Dim retBool As Boolean
@@ -153,6 +153,7 @@ Public Class fm_Scan_Disp
             retBool = ImageKit1.GetImageType()
             If retBool = False Then
                 GS_ERRMSG("画像読み込み処理", "画像ファイル読み込みエラー")
+                画像読み込み処理 = "ERR"
                 Exit Try
             End If
             ImageKit1.ScrollBar = True
