@@ -166,8 +166,9 @@ Public Class fm_Paint
     End Sub
 	
 	''' <summary>
-	''' Returns "ERR" when G_更新後画像 is blank, when the file check fails, or on an exception. The
-	''' current image is freed first, so after "ERR" the control holds no image.
+	''' Returns "ERR" when G_更新後画像 is blank, when the file check fails, when the file cannot be loaded
+	''' as an image, or on an exception. The current image is freed first, so after "ERR" the control
+	''' holds no image.
 	''' </summary>
 	Private Function 画像読み込み処理() As String
         Dim result As Boolean
@@ -192,7 +193,7 @@ Public Class fm_Paint
             result = ImageKit1.GetImageType
             If Not result Then
                 Call MD_基本.GS_ERRMSG("画像読み込み処理", "画像ファイル読み込みエラー")
-                Exit Function
+                Return "ERR"
             End If
 
             ImageKit1.ScrollBar = True
