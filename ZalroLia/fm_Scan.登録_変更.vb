@@ -181,7 +181,10 @@ Partial Public Class fm_Scan
 
                     Exit Function
                 Else
-                    変更処理(Txtデータ管理ID.Text)
+                    If 変更処理(Txtデータ管理ID.Text) <> "OK" Then
+                        登録処理 = "ERR"
+                        Exit Function
+                    End If
 
                 End If
 
