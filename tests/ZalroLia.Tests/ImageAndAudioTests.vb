@@ -76,6 +76,26 @@ Public Class ImageAndAudioTests
         Assert.Equal(0, G_Scan_データ管理ID_Index)
     End Sub
 
+    <Fact>
+    Public Sub UpdateOfAScannedPageIsReportedCompleteOnlyWhenItsRowWasSaved()
+        Dim scan As fm_Scan = ScanOnePage()
+        Dim id As Long = G_Scan_データ管理ID(1)
+        Find(scan, "Txt説明").Text = "頁一"
+
+        Press(scan, "B_登録")
+        Assert.Equal("頁一", Record(id)("説明"))
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("登録処理が完了しました。"))
+
+        _answers.Messages.Clear()
+        Assert.True(New clsT_データ管理(CInt(id)).deleteデータ管理())
+        Find(scan, "Txt説明").Text = "頁二"
+        Press(scan, "B_登録")
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("T_データ管理が更新出来ませんでした。"))
+        Assert.DoesNotContain(_answers.Messages, Function(m) m.Contains("登録処理が完了しました。"))
+        Assert.Equal("頁一", G_複写_Txt説明_NEW)
+    End Sub
+
     ' ---- view ----
 
     <Fact>
@@ -90,6 +110,18 @@ Public Class ImageAndAudioTests
         Assert.Equal(827, CInt(shown.ImageWidth))
         Assert.Equal(1169, CInt(shown.ImageHeight))
         Assert.Empty(_answers.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub ImageChecksOfTheModuleSeeTheScannedPageAndRefuseAFileThatIsNoPicture()
+        Dim scan As fm_Scan = ScanOnePage()
+        Assert.Equal("有", GF_スライド画像データ_チェック())
+
+        Dim note As String = _files.DataFolder & "\note.png"
+        File.WriteAllText(Local(note), "no picture")
+
+        Assert.Equal("ERR", GF_画像読み込み処理(note, Find(scan, "ImageKit1")))
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("画像ファイル読み込みエラー"))
     End Sub
 
     ' ---- edit ----
