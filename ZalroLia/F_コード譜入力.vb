@@ -38,6 +38,7 @@ Public Class F_コード譜入力
                     e.Cancel = False
                 Else
                     e.Cancel = True
+                    Exit Sub
                 End If
             Else
             End If
@@ -618,7 +619,9 @@ Public Class F_コード譜入力
             コード譜変換()
 
             '登録処理
-            登録処理(CLng(F_照会_Tree_Txtデータ管理ID.Text), 2)
+            If 登録処理(CLng(F_照会_Tree_Txtデータ管理ID.Text), 2) = "ERR" Then
+                Exit Sub
+            End If
             MessageBox.Show("登録が完了しました。")
             '   フォームのリセットと起動元のリフレッシュ
             F_照会_Tree_Txt音源.Text = ""
