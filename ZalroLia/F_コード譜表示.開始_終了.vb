@@ -43,6 +43,7 @@ Partial Public Class F_コード譜表示
 
                 Else
                     e.Cancel = True
+                    Exit Sub
                 End If
 
             Else
