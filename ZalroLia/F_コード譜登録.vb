@@ -289,18 +289,24 @@ Public Class F_コード譜登録
 
             If Txt音源.Text > " " Then
                 If 登録チェック(Txt音源.Text) = "無" Then
-                    Call 新規登録処理(CLng(Txtデータ管理ID_音源.Text), 1)
+                    If 新規登録処理(CLng(Txtデータ管理ID_音源.Text), 1) = "ERR" Then
+                        Exit Sub
+                    End If
                 End If
             End If
             If Txt楽譜1.Text > " " Then
                 If 登録チェック(Txt楽譜1.Text) = "無" Then
-                    Call 新規登録処理(CLng(Txtデータ管理ID_楽譜1.Text), 2)
+                    If 新規登録処理(CLng(Txtデータ管理ID_楽譜1.Text), 2) = "ERR" Then
+                        Exit Sub
+                    End If
                 End If
             End If
 
             If Txt楽譜2.Text > " " Then
                 If 登録チェック(Txt楽譜2.Text) = "無" Then
-                    Call 新規登録処理(CLng(Txtデータ管理ID_楽譜2.Text), 3)
+                    If 新規登録処理(CLng(Txtデータ管理ID_楽譜2.Text), 3) = "ERR" Then
+                        Exit Sub
+                    End If
                 End If
             End If
             System.Windows.Forms.MessageBox.Show("登録が完了しました。")
@@ -554,7 +560,7 @@ Public Class F_コード譜登録
                 End If
 
             Else
-
+                Call GS_ERRMSG("新規登録処理", "登録元のデータがありません。")
             End If
 
         Catch ex As Exception
