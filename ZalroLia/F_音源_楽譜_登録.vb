@@ -283,13 +283,19 @@ Public Class F_音源_楽譜_登録
             End If
 
             If Txt音源.Text > " " Then
-                新規登録処理(Txtデータ管理ID_音源.Text, 1)
+                If 新規登録処理(Txtデータ管理ID_音源.Text, 1) = "ERR" Then
+                    Exit Sub
+                End If
             End If
             If Txt楽譜1.Text > " " Then
-                新規登録処理(Txtデータ管理ID_楽譜1.Text, 2)
+                If 新規登録処理(Txtデータ管理ID_楽譜1.Text, 2) = "ERR" Then
+                    Exit Sub
+                End If
             End If
             If Txt楽譜2.Text > " " Then
-                新規登録処理(Txtデータ管理ID_楽譜2.Text, 3)
+                If 新規登録処理(Txtデータ管理ID_楽譜2.Text, 3) = "ERR" Then
+                    Exit Sub
+                End If
             End If
             MessageBox.Show("登録が完了しました。")
 
@@ -512,6 +518,8 @@ Public Class F_音源_楽譜_登録
                     ' TreeViewNode追加
                     Call GS_TreeView1_NODE追加()
                 End If
+            Else
+                Call GS_ERRMSG("新規登録処理", "登録元のデータがありません。")
             End If
         Catch ex As Exception
             Call GS_Cursors_Default()
