@@ -3,8 +3,8 @@ Imports System.Drawing
 Imports System.Reflection
 
 ''' <summary>
-''' Scanning, viewing and editing images, and pairing audio with scores to practise, through the
-''' screens as the program opens them from the 照会 screen, on fresh database files.
+''' Scanning, viewing and editing images, pairing audio with scores to practise, and the code chart
+''' screens, through the screens as the program opens them from the 照会 screen, on fresh database files.
 ''' </summary>
 <Collection("Database files")>
 Public Class ImageAndAudioTests
@@ -234,14 +234,29 @@ Public Class ImageAndAudioTests
             Assert.True(CBool(row("チェック項目01")))
         Next
         Assert.Equal("", Find(tree, "Txt音源").Text)
+
+        ' A score whose record is gone (removed from another computer meanwhile): nothing is reported done.
+        SelectEntry(tree, 1, "/music/tune.mp3") : Press(tree, "B_選択_音源")
+        Find(tree, "Txtデータ管理ID_楽譜1").Text = "99" : Find(tree, "Txt楽譜1").Text = "/music/gone.png"
+        _answers.Messages.Clear()
+        Dim stayed As Boolean
+        WhenShown(Of F_音源_楽譜_登録)(Sub(pair)
+                                       Find(pair, "Txt説明").Text = "練習曲"
+                                       Press(pair, "B_登録")
+                                       stayed = pair.Visible
+                                       If stayed Then pair.Close()
+                                   End Sub)
+        Press(tree, "B_登録処理")
+
+        Assert.True(stayed)
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("登録元のデータがありません。"))
+        Assert.DoesNotContain(_answers.Messages, Function(m) m.Contains("登録が完了しました。"))
+        Assert.Equal("/music/gone.png", Find(tree, "Txt楽譜1").Text)
     End Sub
 
     <Fact>
     Public Sub PlayOpensThePractiseScreenForOneOrTwoScoresWithThePlayerToldTheAudio()
-        Dim score As String = Local(_files.DataFolder & "\score.png")
-        Using page As New Bitmap(40, 60)
-            page.Save(score, Imaging.ImageFormat.Png)
-        End Using
+        Dim score As String = Score60()
         Register(1, "/music/tune.mp3", 3, True)
         Register(2, score, 1, True)
         Dim tree As F_照会_Tree = OpenTree()
@@ -276,6 +291,78 @@ Public Class ImageAndAudioTests
         Assert.Contains("音源・楽譜をペア登録した音源または楽譜のデータを選択して下さい。", _answers.Messages(0))
         Assert.Contains("表示する情報がありません。", _answers.Messages(1))
         Assert.Empty(Application.OpenForms.OfType(Of F_楽器練習_楽譜01)())
+    End Sub
+
+    ' ---- code charts ----
+
+    <Fact>
+    Public Sub CodeChartInputKeepsItsPictureWhenTheCloseIsRefusedAndReportsNoFailedSaveAsDone()
+        Dim score As String = Score60()
+        Register(2, score, 1, True)
+        WriteChart(2)
+        Dim tree As F_照会_Tree = OpenTree()
+        SelectEntry(tree, 2, score)
+        Find(tree, "Txt音源").Text = "/music/tune.mp3"
+        ' As the 照会 screen's コード譜入力 opens it once its checks pass.
+        OpenScreen(tree, "F_コード譜入力")
+        Dim input As F_コード譜入力 = Application.OpenForms.OfType(Of F_コード譜入力)().Single()
+        Dim kit As Object = Find(input, "ImageKit1")
+        kit.File.FileName = score
+        kit.File.LoadFile(IMAGEKIT7Lib.LoadFileConstants.ikLoad)
+
+        _answers.NoTo = "破棄"
+        input.Close()
+
+        Assert.False(input.IsDisposed)
+        Assert.NotEqual(0, CInt(kit.ImageHandle))
+
+        ' The record is removed from another computer meanwhile: the save fails and says so.
+        Assert.True(New clsT_データ管理(2).deleteデータ管理())
+        _answers.Messages.Clear()
+        Press(input, "B_登録")
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("T_データ管理が更新出来ませんでした。"))
+        Assert.DoesNotContain(_answers.Messages, Function(m) m.Contains("登録が完了しました。"))
+        Assert.Equal("/music/tune.mp3", Find(tree, "Txt音源").Text)
+    End Sub
+
+    <Fact>
+    Public Sub CodeChartDisplayKeepsItsScoreWhenTheCloseIsRefused()
+        Dim score As String = Score60()
+        Register(1, "/music/tune.mp3", 3, True)
+        Register(2, score, 1, True)
+        Register(3, score, 1, True)
+        WriteChart(2)
+        Dim tree As F_照会_Tree = OpenTree()
+        SelectEntry(tree, 2, score)
+        ' As the 照会 screen's コード譜表示 opens it once its checks pass: the paired files, then the screen.
+        MD_Tree楽譜.GF_Play_Display()
+        OpenScreen(tree, "F_コード譜表示")
+        Dim chart As F_コード譜表示 = Application.OpenForms.OfType(Of F_コード譜表示)().Single()
+        Dim kit As Object = Find(chart, "ImageKit1")
+        Assert.Equal(60, CInt(kit.ImageHeight))
+
+        _answers.NoTo = "破棄"
+        chart.Close()
+
+        Assert.False(chart.IsDisposed)
+        Assert.NotEqual(0, CInt(kit.ImageHandle))
+    End Sub
+
+    <Fact>
+    Public Sub CodeChartRegistrationOfARecordThatIsGoneIsNotReportedDone()
+        Dim tree As F_照会_Tree = OpenTree()
+        OpenScreen(tree, "F_コード譜登録")
+        Dim form As F_コード譜登録 = Application.OpenForms.OfType(Of F_コード譜登録)().Single()
+        Find(form, "Txt説明").Text = "練習曲"
+        Find(form, "Txt音源").Text = "/music/tune.mp3"
+        Find(form, "Txtデータ管理ID_音源").Text = "99"
+
+        Press(form, "B_登録")
+
+        Assert.Contains(_answers.Messages, Function(m) m.Contains("登録元のデータがありません。"))
+        Assert.DoesNotContain(_answers.Messages, Function(m) m.Contains("登録が完了しました。"))
+        Assert.False(form.IsDisposed)
     End Sub
 
     ' ---- helpers ----
@@ -318,6 +405,27 @@ Public Class ImageAndAudioTests
             entry.pblnチェック項目01 = True
         End If
         Assert.True(entry.insertデータ管理())
+    End Sub
+
+    ''' <summary>The main program's GS_画面OPEN (the report program holds a module of the same name).</summary>
+    Private Shared Sub OpenScreen(ByVal tree As F_照会_Tree, ByVal name As String)
+        GetType(F_照会_Tree).Assembly.GetType("ZalroLia.MD_画面制御").GetMethod("GS_画面OPEN").Invoke(Nothing, {tree, name})
+    End Sub
+
+    ''' <summary>A 40 x 60 score picture in the data folder.</summary>
+    Private Function Score60() As String
+        Dim score As String = Local(_files.DataFolder & "\score.png")
+        Using page As New Bitmap(40, 60)
+            page.Save(score, Imaging.ImageFormat.Png)
+        End Using
+        Return score
+    End Function
+
+    ''' <summary>A code chart on an entry, as the code chart input screen saves it.</summary>
+    Private Shared Sub WriteChart(ByVal id As Integer)
+        Dim chart As New clsT_データ管理(id)
+        chart.pstr説明 = "練習曲" : chart.pstr文字項目01 = "ポップス" : chart.pstr文字項目02 = "歌手" : chart.pstr文字項目11 = "C G Am F"
+        Assert.True(chart.updateデータ管理_コード譜())
     End Sub
 
     Private Shared Function Record(ByVal id As Long) As DataRow
@@ -363,13 +471,14 @@ Public Class ImageAndAudioTests
     End Sub
 
     ''' <summary>
-    ''' Answers each message box that opens with its first button (はい / OK) and keeps its text;
-    ''' the program's own modal screens are left open.
+    ''' Answers each message box that opens with its first button (はい / OK), or いいえ when its text holds
+    ''' NoTo, and keeps its text; the program's own modal screens are left open.
     ''' </summary>
     Private NotInheritable Class Answers
         Implements IDisposable
 
         Public ReadOnly Messages As New List(Of String)
+        Public NoTo As String = Nothing
         Private WithEvents _timer As New Timer With {.Interval = 200}
 
         Public Sub New()
@@ -379,10 +488,12 @@ Public Class ImageAndAudioTests
         Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
             For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not box.Modal OrElse box.GetType().Assembly IsNot GetType(Form).Assembly Then Continue For
-                Messages.Add(box.Text & ": " & If(MessageText(box), ""))
+                Dim text As String = If(MessageText(box), "")
+                Messages.Add(box.Text & ": " & text)
                 Dim buttons As FieldInfo = box.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Dim kind As MessageBoxButtons = If(buttons Is Nothing, MessageBoxButtons.OK, CType(buttons.GetValue(box), MessageBoxButtons))
-                box.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+                Dim answer As DialogResult = If(NoTo IsNot Nothing AndAlso text.Contains(NoTo), DialogResult.No, DialogResult.Yes)
+                box.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, answer, DialogResult.OK)
             Next
         End Sub
 
