@@ -216,6 +216,7 @@ err1:
                     Me.Close()
 
                 Case DialogResult.No
+                    W_キャンセル = "OFF"
 
             End Select
 
@@ -273,6 +274,7 @@ err1:
             ' 環境設定テーブル　環境設定・更新
             If TK_環境設定_UPADATE() = "ERR" Then
                 e.Cancel = True
+                Exit Sub
             End If
             '設定フォルダ変更処理
             Call 設定_RTN()
