@@ -118,7 +118,7 @@ Public Class F_データ種類登録
         Try
 
             Close()
-            G_データ種類_データ種類ID = 0
+            If IsDisposed Then G_データ種類_データ種類ID = 0
 
 
         Catch ex As Exception
