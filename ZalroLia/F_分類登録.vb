@@ -98,7 +98,7 @@ Public Class F_分類登録
     Private Sub B_閉じる_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_閉じる.Click
         Try
             Me.Close()
-            G_分類_分類ID = 0
+            If Me.IsDisposed Then G_分類_分類ID = 0
         Catch ex As Exception
             GS_Cursors_Default()
             MessageBox.Show(ex.Message, Me.Name + " B_閉じる_Click", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
