@@ -338,7 +338,7 @@ Module MD_画面制御
 
         Try
 
-            GF_起動フォーム_チェック(L_Form_Name)
+            If GF_起動フォーム_チェック(L_Form_Name) = "ERR" Then Exit Sub
 
             '子フォームAcctivate処理
             If GF_画面Activate処理(L_Form_Name) = "起動" Or GF_画面Activate処理(L_Form_Name) = "ERR" Then
