@@ -62,6 +62,7 @@ Dim WK_TimeCount As Long 'タイマーカウント
 					
 				ElseIf Ret = System.Windows.Forms.DialogResult.No Then 
 					eventArgs.Cancel = True 'CLOSE中止
+					W_キャンセル = "OFF"
 					
 				Else
 					eventArgs.Cancel = True 'CLOSE中止（未使用）
