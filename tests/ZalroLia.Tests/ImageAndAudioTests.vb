@@ -145,6 +145,22 @@ Public Class ImageAndAudioTests
     End Sub
 
     <Fact>
+    Public Sub PaintEditorAbortAnsweredNoLetsTheFinishButtonApplyTheEdits()
+        Press(ScanOnePage(), "B_画像編集")
+        Press(Application.OpenForms.OfType(Of fm_Edit)().Single(), "B_ペイント")
+        Dim paint As fm_Paint_Edit = Application.OpenForms.OfType(Of fm_Paint_Edit)().Single()
+        _answers.NoTo = "編集を中止します。"
+
+        Press(paint, "B_中止")
+        Assert.False(paint.IsDisposed)
+        Raise(Find(paint, "B_終了"), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+
+        Assert.True(paint.IsDisposed)
+        Assert.Equal(2, _answers.Messages.Count)
+        Assert.Contains("編集した画像を反映します。", _answers.Messages(1))
+    End Sub
+
+    <Fact>
     Public Sub FileReadButtonOfTheEditScreenReadsAPictureFromTheFolderListThatIsSavedForThePage()
         Dim scan As fm_Scan = ScanOnePage()
         Dim png As String = Local(_files.DataFolder & "\Data_Photo\" & G_Scan_データ管理ID(1).ToString("000000") & ".png")

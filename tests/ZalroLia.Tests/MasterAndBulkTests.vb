@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' The master screens (categories, data types, icons, their pickers) and the bulk jobs of the tree
 ''' screen, each opened as the program opens it: the main menu is shown (its start opens the tree
 ''' screen), then a menu item or a button is clicked. Modal screens are driven by steps that a timer
-''' runs when they appear; message boxes are answered Yes and their text is kept.
+''' runs when they appear; message boxes are answered Yes (No where their text starts with _no) and their text is kept.
 ''' </summary>
 <Collection("Database files")>
 Public Class MasterAndBulkTests
@@ -14,6 +14,7 @@ Public Class MasterAndBulkTests
     Private ReadOnly _files As New JetFiles()
     Private ReadOnly _messages As New List(Of String)
     Private ReadOnly _steps As New Queue(Of Action(Of Form))
+    Private _no As String
     Private ReadOnly _seen As New List(Of Form)
     Private ReadOnly _made As New List(Of String)
     Private WithEvents _timer As New Timer With {.Interval = 100}
@@ -50,7 +51,7 @@ Public Class MasterAndBulkTests
             Dim text As String = MessageText(box)
             If text IsNot Nothing Then
                 _messages.Add(text)
-                box.DialogResult = DialogResult.Yes
+                box.DialogResult = If(_no IsNot Nothing AndAlso text.StartsWith(_no), DialogResult.No, DialogResult.Yes)
             ElseIf _steps.Count > 0 Then
                 box.BeginInvoke(_steps.Dequeue(), box)
             Else
@@ -166,10 +167,13 @@ Public Class MasterAndBulkTests
         Assert.Equal(id, GF_分類ID_設定("家族旅行"))
 
         Pick(master, "家族旅行", 1)
+        ' Closing answered No keeps the screen and the category shown, which the delete then takes.
+        _no = "入力中の情報を破棄"
+        Click(master, "B_閉じる")
         Click(master, "btnDelete")
         Assert.False(New clsT_分類名(id).分類名Exist())
         Assert.Equal({"分類=「旅行」を新規登録してもよろしいですか？", "新規登録しました。", "分類=「家族旅行」を更新してもよろしいですか？", "更新しました。",
-                      "分類名=「家族旅行」を削除してもよろしいですか？", "削除しました。"}, _messages)
+                      "入力中の情報を破棄して終了してもよろしいですか？", "分類名=「家族旅行」を削除してもよろしいですか？", "削除しました。"}, _messages)
     End Sub
 
     <Fact>
@@ -244,9 +248,13 @@ Public Class MasterAndBulkTests
         Assert.NotEqual(0, id)
 
         Pick(master, "写真集", 1)
+        ' Closing answered No keeps the screen and the data type shown, which the delete then takes.
+        _no = "入力中の情報を破棄"
+        Click(master, "B_閉じる")
         Click(master, "btnDelete")
         Assert.Equal(0, GF_データ種類ID_設定("写真集"))
-        Assert.Equal({"データ種類=「写真集」を新規登録してもよろしいですか？", "新規登録しました。", "データ種類=「写真集」を削除してもよろしいですか？", "削除しました。"}, _messages)
+        Assert.Equal({"データ種類=「写真集」を新規登録してもよろしいですか？", "新規登録しました。", "入力中の情報を破棄して終了してもよろしいですか？",
+                      "データ種類=「写真集」を削除してもよろしいですか？", "削除しました。"}, _messages)
     End Sub
 
     <Fact>

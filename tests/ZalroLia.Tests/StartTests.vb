@@ -224,21 +224,36 @@ Public Class StartTests
         Dim menu As FA_メインメニュー = StartMenu()
         Dim refused As List(Of String) = Answering(Sub() menu.環境設定ToolStripMenuItem.PerformClick(), Function(box) DialogResult.OK)
         Assert.Contains("他に起動している画面があります", refused.Single())
+        ' The screens' own opener (the main program's MD_画面制御.GS_画面OPEN) refuses it as well.
+        Dim opener As Reflection.MethodInfo = GetType(FA_メインメニュー).Assembly.GetType("ZalroLia.MD_画面制御").GetMethod("GS_画面OPEN")
+        refused = Answering(Sub() opener.Invoke(Nothing, {menu, "F_環境設定"}), Function(box) DialogResult.OK)
+        Assert.Contains("他に起動している画面があります", refused.Single())
 
         Application.OpenForms.OfType(Of F_照会_Tree)().Single().Close()
         Dim shownFolder As String = Nothing
+        Dim keptOpen As Boolean = False
         Dim seen As List(Of String) = Answering(
             Sub() menu.環境設定ToolStripMenuItem.PerformClick(),
             Function(box)
+                If If(MessageText(box), "").StartsWith("入力内容を破棄") Then Return DialogResult.No
                 Dim screen As F_環境設定 = TryCast(box, F_環境設定)
                 If screen Is Nothing Then Return DialogResult.OK
                 shownFolder = screen.メインDBフォルダTextBox.Text
+                ' 中止 answered No, then closing with the folder cleared: the screen stays open.
+                screen.B_キャンセル.PerformClick()
+                screen.メインDBフォルダTextBox.Text = ""
+                screen.Close()
+                keptOpen = screen.Visible
+                screen.メインDBフォルダTextBox.Text = shownFolder
                 screen.Cmb処理種類.Text = "楽器演奏"
                 Return DialogResult.OK
             End Function)
 
         Assert.Equal(_files.DataFolder, shownFolder)
-        Assert.Equal(1, seen.Count)
+        Assert.True(keptOpen)
+        Assert.Equal(3, seen.Count)
+        Assert.Contains("メインDBフォルダが入力されていません。", seen(2))
+        Assert.Equal("OK", G_環境設定_ERR)
         Assert.Single(Application.OpenForms.OfType(Of F_照会_Tree)())
         Assert.Equal("OK", GF_TK_環境設定_READ())
         Assert.Equal("楽器演奏", G_設定01)
