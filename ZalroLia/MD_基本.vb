@@ -625,7 +625,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
     Public Sub GS_フォームサイズ_設定(ByVal L_Form As Form)
 
 
-        Dim L_cont As Integer
+        Dim L_cont As Double
         Dim L_Control As Control
         Dim L_Control_From As Control
 
@@ -882,7 +882,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
         Dim L_cont As Integer
         Dim L_cont1 As Integer
-        Dim L_cont2 As Integer
+        Dim L_cont2 As Integer = 1
 
         Try
 
@@ -933,7 +933,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
         Try
 
-            GF_データ名_抽出 = ""
+            GF_データ名_抽出 = L_データセット
             L_cont1 = Len(L_データセット)
             For L_cont = L_cont1 To 1 Step -1
                 If Mid(L_データセット, L_cont, 1) = "." Then
@@ -1041,6 +1041,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
                 G_拡張子_処理可能 = False
                 G_拡張子_office_Ver = ""
                 G_拡張子_印刷ボタン表示 = False
+                G_拡張子_データ種類 = ""
 
             End If
 
@@ -1217,7 +1218,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
         End Try
 
     End Function
-    Public Sub GS_記入_ALPH(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Public Sub GS_記入_ALPH(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
 
         Try
 
@@ -1236,7 +1237,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
         End Try
 
     End Sub
-    Public Sub GS_記入_OLE(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Public Sub GS_記入_OLE(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
 
         Try
 
@@ -1318,7 +1319,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
     End Function
 
 
-    Public Sub GS_FORM_記入_項目設定(ByVal L_DATA1 As Object, ByVal L_NAME As String)
+    Public Sub GS_FORM_記入_項目設定(ByRef L_DATA1 As Object, ByVal L_NAME As String)
 
         Try
 
@@ -1369,7 +1370,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
         End Try
 
     End Function
-    Public Sub GS_記入_NULLから変換(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Public Sub GS_記入_NULLから変換(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
 
         Try
 
@@ -1386,7 +1387,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
         End Try
 
     End Sub
-    Public Sub GS_記入_ALPH_FORM_TO(ByVal L_DATA1 As Object, ByVal L_DATA2 As String)
+    Public Sub GS_記入_ALPH_FORM_TO(ByRef L_DATA1 As Object, ByVal L_DATA2 As String)
 
         Try
 
@@ -1426,7 +1427,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
 
     End Function
 
-    Public Sub GS_記入_NUM(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Public Sub GS_記入_NUM(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
 
         Try
 
@@ -1575,7 +1576,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
             dbl整数 = Val(str整数)
 
             If long整数 >= 5 Then
-                dbl整数 = dbl整数 + 1
+                dbl整数 = dbl整数 + Math.Sign(x)
             End If
             GF_四捨五入 = dbl整数 / 10 ^ N
 
@@ -1639,7 +1640,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
             str整数 = ""
             For cont = 1 To Len(str小数)
                 If Mid(str小数, cont, 1) = "." Then
-                    long整数 = Val(Mid(str小数, cont + 1, 1))
+                    long整数 = Val(Mid(str小数, cont + 1))
                     Exit For
                 Else
                     str整数 = str整数 & Mid(str小数, cont, 1)
@@ -1649,7 +1650,7 @@ ByVal lpResult As System.Text.StringBuilder) As Integer
             dbl整数 = Val(str整数)
 
             If long整数 > 0 Then
-                dbl整数 = dbl整数 + 1
+                dbl整数 = dbl整数 + Math.Sign(x)
             End If
             GF_切り上げ = dbl整数 / 10 ^ N
 
