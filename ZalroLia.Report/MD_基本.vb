@@ -165,7 +165,7 @@ Module MD_基本
 
     Sub GS_フォームサイズ_設定(ByVal L_Form As System.Windows.Forms.Form)
         Try
-            Dim L_COUNT As Integer
+            Dim L_COUNT As Double
             Dim PControl As Control
             Dim PControlA As Control
             Dim L_TYPE_NAME As String
@@ -373,7 +373,7 @@ Module MD_基本
 
     Function GF_データセット_抽出(ByVal L_データセット As String) As String
         Try
-            Dim L_FIRST As Integer
+            Dim L_FIRST As Integer = 1
             Dim L_LEN As Integer = Len(L_データセット)
             For L_AI = Len(L_データセット) To 1 Step -1
                 If Mid(L_データセット, L_AI, 1) = "\" Then
@@ -410,7 +410,7 @@ Module MD_基本
     Function GF_データ名_抽出(ByVal L_データセット As String) As String
         Try
             Dim L_LEN As Integer = Len(L_データセット)
-            GF_データ名_抽出 = ""
+            GF_データ名_抽出 = L_データセット
             For L_I = Len(L_データセット) To 1 Step -1
                 If Mid(L_データセット, L_I, 1) = "." Then
                     GF_データ名_抽出 = Mid(L_データセット, 1, L_I - 1)
@@ -511,7 +511,7 @@ Module MD_基本
                     Case (GetAttr(WK_フォルダA & WK_フォルダ) And vbDirectory) = vbDirectory
                         'フォルダの場合はなにもしない。
 
-                    Case Right(WK_フォルダ, 4) = ".JPG"
+                    Case UCase(Right(WK_フォルダ, 4)) = ".JPG"
                         Kill(WK_フォルダA & WK_フォルダ)
 
                     Case Else
@@ -603,7 +603,7 @@ Module MD_基本
 #Region "記入処理"
 
 
-    Sub GS_記入_ALPH(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Sub GS_記入_ALPH(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
         Try
             Select Case True
                 Case IsDBNull(L_DATA2) : L_DATA1 = Nothing
@@ -615,7 +615,7 @@ Module MD_基本
             MessageBox.Show(ex.Message, "GS_記入_ALPH", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
-    Sub GS_記入_OLE(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Sub GS_記入_OLE(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
         Try
             Select Case True
                 Case IsDBNull(L_DATA2) : L_DATA1 = Nothing
@@ -671,7 +671,7 @@ Module MD_基本
         End Try
     End Function
 
-    Sub GS_FORM_記入_項目設定(ByVal L_DATA1 As Object, ByVal L_NAME As String)
+    Sub GS_FORM_記入_項目設定(ByRef L_DATA1 As Object, ByVal L_NAME As String)
         Try
 
 
@@ -709,7 +709,7 @@ Module MD_基本
             MessageBox.Show(ex.Message, "GF_記入_ALPH_FORM_TO", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Function
-    Sub GS_記入_NULLから変換(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Sub GS_記入_NULLから変換(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
         Try
             Select Case True
                 Case IsDBNull(L_DATA2) : L_DATA1 = ""
@@ -720,7 +720,7 @@ Module MD_基本
             MessageBox.Show(ex.Message, "GS_記入_NULLから変換", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
-    Sub GS_記入_ALPH_FORM_TO(ByVal L_DATA1 As Object, ByVal L_DATA2 As String)
+    Sub GS_記入_ALPH_FORM_TO(ByRef L_DATA1 As Object, ByVal L_DATA2 As String)
         Try
             Select Case True
                 Case IsDBNull(L_DATA2) : L_DATA1 = Nothing
@@ -749,7 +749,7 @@ Module MD_基本
     End Function
 
 
-    Sub GS_記入_NUM(ByVal L_DATA1 As Object, ByVal L_DATA2 As Object)
+    Sub GS_記入_NUM(ByRef L_DATA1 As Object, ByVal L_DATA2 As Object)
         Try
             Select Case True
                 Case IsDBNull(L_DATA2) : L_DATA1 = 0
@@ -860,7 +860,7 @@ Module MD_基本
                 str3 = str3 & Mid(str1, j, 1)
             Next
             ans = Val(str3)
-            If Num >= 5 Then ans = ans + 1
+            If Num >= 5 Then ans = ans + Math.Sign(x)
             Return ans / 10 ^ N
         Catch ex As Exception
             GF_四捨五入 = 0
@@ -905,13 +905,13 @@ Module MD_基本
             Dim j As Long
             For j = 1 To Len(str1)
                 If Mid(str1, j, 1) = "." Then
-                    Num = Val(Mid(str1, j + 1, 1))
+                    Num = Val(Mid(str1, j + 1))
                     Exit For
                 End If
                 str3 = str3 & Mid(str1, j, 1)
             Next
             ans = Val(str3)
-            If Num >= 0 Then ans = ans + 1
+            If Num > 0 Then ans = ans + Math.Sign(x)
             Return ans / 10 ^ N
         Catch ex As Exception
             GF_切り上げ = 0
