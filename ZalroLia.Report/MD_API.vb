@@ -10,7 +10,7 @@ Public Module MD_API
     Public G_API_ファイル As String
 
 
-    '64bit兼用のため、Longに変更
+    '64bit兼用のため、ハンドルとポインタはIntPtr
     Declare Function GetSaveFileName Lib "comdlg32.dll" Alias "GetSaveFileNameA" (ByRef pOpenfilename As OPENFILENAME) As Boolean
     Declare Function GetOpenFileName Lib "comdlg32.dll" Alias "GetOpenFileNameA" (ByRef pOpenfilename As OPENFILENAME) As Boolean
     ''' <summary>
@@ -18,26 +18,26 @@ Public Module MD_API
     ''' moving or removing a field shifts every later one.
     ''' </summary>
     Public Structure OPENFILENAME
-        Public lStructSize As Long      ' SIZE OF STRUCT
-        Public hwndOwner As Long        ' HANDLE TO OWNER WINDOW
-        Public hInstance As Long        ' HANDLE TO APPLICATION INSTANCE
+        Public lStructSize As Integer   ' SIZE OF STRUCT
+        Public hwndOwner As IntPtr      ' HANDLE TO OWNER WINDOW
+        Public hInstance As IntPtr      ' HANDLE TO APPLICATION INSTANCE
         Public lpstrFilter As String    ' FILE FILTER STRING
-        Public lpstrCustomFilter As Long ' PTR TO CUSTOM FILTER
-        Public nMaxCustrFilter As Long  ' MAX SIZE OF CUSTOM FILTER
-        Public nFilterIndex As Long     ' PREFERRED FILTER
+        Public lpstrCustomFilter As IntPtr ' PTR TO CUSTOM FILTER
+        Public nMaxCustrFilter As Integer ' MAX SIZE OF CUSTOM FILTER
+        Public nFilterIndex As Integer  ' PREFERRED FILTER
         Public lpstrFile As String      ' FILENAME STRING
-        Public nMaxFile As Long         ' MAX SIZE OF FILENAME STRING
+        Public nMaxFile As Integer      ' MAX SIZE OF FILENAME STRING
         Public lpstrFileTitle As String ' FILE TITLE STRING
-        Public nMaxFileTitle As Long    ' MAXIMUM TITLE LENGTH
+        Public nMaxFileTitle As Integer ' MAXIMUM TITLE LENGTH
         Public lpstrInitialDir As String ' INIT DIRECTORY
         Public lpstrTitle As String     ' DIALOG TITLE
-        Public Flags As Long            ' DIALOG FLAGS FOR INIT
-        Public nFileOffset As Integer  ' OFFSET TO FILE PORTION OF PATH
-        Public nFileExtension As Integer ' OFFSET TO EXTENSION FILENAME
+        Public Flags As Integer         ' DIALOG FLAGS FOR INIT
+        Public nFileOffset As Short    ' OFFSET TO FILE PORTION OF PATH
+        Public nFileExtension As Short ' OFFSET TO EXTENSION FILENAME
         Public lpstrDefExt As String    ' DEFAULT EXTENSION IF NOT SPECIFIED BY USER
-        Public lCustrData As Long       ' DATA PASSED TO CUSTOM HOOK
-        Public lpfnHook As Long         ' PTR TO ENABLE TEMPLATE CUSTOMIZE HOOK
-        Public lpTemplateName As Long   ' MAPPING INDICATOR FOR DIALOGS
+        Public lCustrData As IntPtr     ' DATA PASSED TO CUSTOM HOOK
+        Public lpfnHook As IntPtr       ' PTR TO ENABLE TEMPLATE CUSTOMIZE HOOK
+        Public lpTemplateName As IntPtr ' MAPPING INDICATOR FOR DIALOGS
     End Structure
 
 
@@ -280,6 +280,7 @@ Public Module MD_API
 
         Try
             [of].Flags = [of].Flags Or OFN_HIDEREADONLY
+            [of].lStructSize = Marshal.SizeOf([of])
 
             ' The Boolean result becomes an Integer, so True arrives as -1, not 1; callers compare
             ' against 0.
@@ -305,6 +306,8 @@ Public Module MD_API
         Dim intReturn As Integer
         Try
             strReturnFileName = ""
+            [of].lpstrFile = New String(Chr(0), 260)
+            [of].nMaxFile = Len([of].lpstrFile)
             intReturn = MSA_GetSaveFileName([of])
             If intReturn <> 0 Then
                 strReturnFileName = Left([of].lpstrFile, InStr([of].lpstrFile, Chr(0)) - 1)
@@ -321,6 +324,7 @@ Public Module MD_API
     End Function
     Private Function MSA_GetOpenFileName(ByRef [of] As OPENFILENAME) As Integer
         Try
+            [of].lStructSize = Marshal.SizeOf([of])
             MSA_GetOpenFileName = GetOpenFileName([of])
         Catch ex As Exception
             MSA_GetOpenFileName = CInt(0)
@@ -343,6 +347,8 @@ Public Module MD_API
 
         Try
             strReturnFileName = ""
+            [of].lpstrFile = New String(Chr(0), 260)
+            [of].nMaxFile = Len([of].lpstrFile)
             intReturn = MSA_GetOpenFileName([of])
             If intReturn <> 0 Then
                 strReturnFileName = Left([of].lpstrFile, InStr([of].lpstrFile, Chr(0)) - 1)
