@@ -87,7 +87,7 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub NullColumnsOfARowBlankTheDateBoxAndFailTheRequiredChecksInBothPrograms()
+    Public Sub NullColumnsOfARowBlankTheDateBoxFillTheCallersVariableAndFailTheRequiredChecksInBothPrograms()
         Dim table As New DataTable
         table.Columns.Add("日付", GetType(Date))
         table.Columns.Add("名称", GetType(String))
@@ -107,6 +107,18 @@ Public Class DatabaseTests
             Assert.Equal(1, 基本.GetMethod("GF_NULL_CHK").Invoke(Nothing, {empty("名称"), "名称", ""}))
             Assert.Equal(1, 基本.GetMethod("GF_ZERO_CHK").Invoke(Nothing, {empty("名称"), "名称"}))
             Assert.Equal(1, 基本.GetMethod("GF_ZERO_CHK").Invoke(Nothing, {dated("名称"), "名称"}))
+
+            ' The fillers write into the caller's variable, the first argument.
+            For Each fill As Object() In New Object()() {New Object() {"GS_記入_ALPH", empty("名称"), Nothing}, New Object() {"GS_記入_OLE", empty("名称"), Nothing},
+                                                         New Object() {"GS_記入_NULLから変換", empty("名称"), ""}, New Object() {"GS_記入_NUM", empty("名称"), 0},
+                                                         New Object() {"GS_記入_ALPH_FORM_TO", "", Nothing}}
+                Dim args As Object() = {"前の値", fill(1)}
+                基本.GetMethod(CStr(fill(0))).Invoke(Nothing, args)
+                Assert.Equal(fill(2), args(0))
+            Next
+            Dim named As Object() = {empty("名称"), "既定の名称"}
+            基本.GetMethod("GS_FORM_記入_項目設定").Invoke(Nothing, named)
+            Assert.Equal("既定の名称", named(0))
         Next
         Application.DoEvents()
         Assert.Equal(6, _dialogs.Messages.Count)

@@ -199,6 +199,34 @@ Public Class ImageAndAudioTests
     End Sub
 
     <Fact>
+    Public Sub AngleBetweenTwoClickedPointsClimbingToTheRightIsRoundedToTwoPlaces()
+        Dim scan As fm_Scan = ScanOnePage()
+        Press(scan, "B_画像編集")
+        Dim edit As fm_Edit = Application.OpenForms.OfType(Of fm_Edit)().Single()
+        CType(Find(edit, "Chk角度ポイント"), CheckBox).Checked = True
+        Dim picture As Control = Find(edit, "ImageKit1").Controls(0)
+        For Each point As Point In {New Point(50, 80), New Point(150, 50)}
+            Raise(picture, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, point.X, point.Y, 0))
+        Next
+
+        ' Atan(-30 / 100) is -16.699 degrees.
+        Assert.Equal("-16.7", Find(edit, "角度").Text)
+        Assert.Empty(_answers.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub RoundingInBothProgramsGoesAwayFromZeroAndRoundsUpAnyFraction()
+        For Each program As Assembly In {GetType(fm_Edit).Assembly, GetType(FR_横_資料A4).Assembly}
+            Dim 基本 As Type = program.GetType("ZalroLia.MD_基本")
+            Dim round As Func(Of String, Double, Long, Double) = Function(name, x, places) CDbl(基本.GetMethod(name).Invoke(Nothing, {x, places}))
+            Assert.Equal(-2.5, round("GF_四捨五入", -2.46, 1))
+            Assert.Equal(1.2, round("GF_切り上げ", 1.2, 1))
+            Assert.Equal(3, round("GF_切り上げ", 2.05, 0))
+            Assert.Equal(-1.3, round("GF_切り上げ", -1.21, 1))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub FileReadOfAFileThatIsNoPictureKeepsTheFileScreenOpenAndThePageInTheEditScreen()
         Dim scan As fm_Scan = ScanOnePage()
         File.WriteAllText(Local(_files.DataFolder & "\note.png"), "no picture")

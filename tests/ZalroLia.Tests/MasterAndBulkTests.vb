@@ -291,6 +291,7 @@ Public Class MasterAndBulkTests
         Dim root As String = Folder("写真")
         IO.File.WriteAllText(Path.Combine(Folder("写真", "旅行"), "a.jpg"), "x")
         IO.File.WriteAllText(Path.Combine(Folder("写真", "旅行"), "b.pdf"), "x")
+        IO.File.WriteAllText(Path.Combine(Folder("写真", "旅行"), "readme"), "x")
         CType(Ctl(_tree, "lstDirList"), Object).Path = root
         Dim proposed As String = Nothing
         _steps.Enqueue(Sub(bulk As Form)
@@ -306,13 +307,15 @@ Public Class MasterAndBulkTests
         Assert.Equal("写真", proposed)
 
         Dim added As DataTable = Rows("1 = 1")
-        Assert.Equal(2, added.Rows.Count)
+        Assert.Equal(3, added.Rows.Count)
         For Each row As DataRow In added.Rows
             Assert.Equal("アルバム", row("グループ01"))
             Assert.Equal(proposed, row("グループ02"))
             Assert.Equal("旅行", row("グループ03"))
         Next
-        Assert.Equal({1, 2}, added.Rows.Cast(Of DataRow)().OrderBy(Function(r) CStr(r("保管場所"))).Select(Function(r) CInt(r("データ種類ID"))).ToArray())
+        Dim inOrder As DataRow() = added.Rows.Cast(Of DataRow)().OrderBy(Function(r) CStr(r("保管場所"))).ToArray()
+        Assert.Equal({1, 2, 27}, inOrder.Select(Function(r) CInt(r("データ種類ID"))).ToArray())
+        Assert.Equal({"a", "b", "readme"}, inOrder.Select(Function(r) CStr(r("説明"))).ToArray())
     End Sub
 
     <Fact>

@@ -75,6 +75,20 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub FolderClearingOfTheReportProgramDeletesItsJpegPagesWhateverTheCase()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "ReportTests_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(folder, "頁"))
+        For Each name As String In {"a.jpg", "B.JPG", "c.txt"}
+            File.WriteAllText(Path.Combine(folder, "頁", name), "x")
+        Next
+
+        GetType(FR_横_資料A4).Assembly.GetType("ZalroLia.MD_基本").GetMethod("GS_フォルダ_削除1").Invoke(Nothing, {folder, "頁"})
+
+        Assert.Equal({"c.txt"}, Directory.GetFiles(Path.Combine(folder, "頁")).Select(Function(f) Path.GetFileName(f)).ToArray())
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
     Public Sub WrongOrMissingFieldsOpenNoReportAndTheProgramEnds()
         StartReport("FR_横_資料A5¢¢資料A4¢横")
         Assert.Empty(Application.OpenForms)

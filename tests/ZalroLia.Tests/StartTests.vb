@@ -211,6 +211,18 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub FormSizeSettingScalesTheControlsByTheFormsWidthInBothPrograms()
+        For Each program As Reflection.Assembly In {GetType(FA_メインメニュー).Assembly, GetType(FR_横_資料A4).Assembly}
+            Using form As New Form With {.Width = 512}
+                Dim box As New TextBox With {.Left = 100, .Width = 200}
+                form.Controls.Add(box)
+                program.GetType("ZalroLia.MD_基本").GetMethod("GS_フォームサイズ_設定").Invoke(Nothing, {form})
+                Assert.Equal({50, 100}, {box.Left, box.Width})
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub HelpMenuOpensTheManual()
         Using dialogs As New DialogLog()
             StartMenu().操作説明ToolStripMenuItem.PerformClick()

@@ -235,6 +235,28 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub FilePickedInTheFolderPaneProposesOnlyItsOwnDataType()
+        Picture("a.png")
+        File.WriteAllText(Path.Combine(_folder, "memo.rtf"), "x")
+        Dim tree As F_照会_Tree = OpenTree()
+        tree.Chk入力.Checked = True
+        OpenFolder(tree, _folder)
+
+        tree.ListBox1.SelectedItem = "a.png"
+        Assert.Equal("画像", tree.Cmbデータ種類.Text)
+        tree.ListBox1.SelectedItem = "memo.rtf"
+        Assert.Equal("memo", tree.Txt説明.Text)
+        Assert.Equal("", tree.Cmbデータ種類.Text)
+
+        ' A name without a folder is the whole name, and one without an extension its own data name, in both programs.
+        For Each program As Reflection.Assembly In {GetType(F_照会_Tree).Assembly, GetType(FR_横_資料A4).Assembly}
+            Assert.Equal("a.png", program.GetType("ZalroLia.MD_基本").GetMethod("GF_データセット_抽出").Invoke(Nothing, {"a.png"}))
+            Assert.Equal("README", program.GetType("ZalroLia.MD_基本").GetMethod("GF_データ名_抽出").Invoke(Nothing, {"README"}))
+        Next
+        Assert.Empty(_replies.Messages)
+    End Sub
+
+    <Fact>
     Public Sub RegistrationIsRefusedWithoutCategoryForAnUnknownTypeAndForAnotherEntrysPath()
         Dim file As String = Picture("a.png")
         Register(1, file, "旅行", "海の写真")
